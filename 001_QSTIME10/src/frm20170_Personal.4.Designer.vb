@@ -1,0 +1,4 @@
+Partial Class frm20170_Personal
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,162 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm1200_NetzwerkOrdner
+    Inherits System.Windows.Forms.Form
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm1200_NetzwerkOrdner))
+        Me.txtFOLDER = New System.Windows.Forms.TextBox()
+        Me.lblFOLDER = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lbl02 = New System.Windows.Forms.Label()
+        Me.lbl01 = New System.Windows.Forms.Label()
+        Me.butFOLDER = New System.Windows.Forms.Button()
+        Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
+        Me.butWEITER = New System.Windows.Forms.Button()
+        Me.butENDE = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'txtFOLDER
+        '
+        Me.txtFOLDER.Location = New System.Drawing.Point(216, 268)
+        Me.txtFOLDER.Name = "txtFOLDER"
+        Me.txtFOLDER.Size = New System.Drawing.Size(388, 21)
+        Me.txtFOLDER.TabIndex = 42
+        Me.txtFOLDER.TabStop = False
+        '
+        'lblFOLDER
+        '
+        Me.lblFOLDER.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.lblFOLDER.Location = New System.Drawing.Point(50, 267)
+        Me.lblFOLDER.Name = "lblFOLDER"
+        Me.lblFOLDER.Size = New System.Drawing.Size(160, 20)
+        Me.lblFOLDER.TabIndex = 49
+        Me.lblFOLDER.Text = "Netzwerkordner:"
+        Me.lblFOLDER.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.Peru
+        Me.Label1.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.White
+        Me.Label1.Location = New System.Drawing.Point(0, 0)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(700, 35)
+        Me.Label1.TabIndex = 48
+        Me.Label1.Text = "NORDEVIK Time - Erste Schritte"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lbl02
+        '
+        Me.lbl02.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.lbl02.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl02.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.lbl02.Location = New System.Drawing.Point(50, 115)
+        Me.lbl02.Name = "lbl02"
+        Me.lbl02.Size = New System.Drawing.Size(600, 100)
+        Me.lbl02.TabIndex = 47
+        Me.lbl02.Text = "Herzlich willkommen zu NORDEVIK Time!"
+        Me.lbl02.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lbl01
+        '
+        Me.lbl01.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.lbl01.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl01.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.lbl01.Location = New System.Drawing.Point(50, 80)
+        Me.lbl01.Name = "lbl01"
+        Me.lbl01.Size = New System.Drawing.Size(600, 35)
+        Me.lbl01.TabIndex = 46
+        Me.lbl01.Text = "Netzwerk-Ordner"
+        Me.lbl01.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'butFOLDER
+        '
+        Me.butFOLDER.Location = New System.Drawing.Point(610, 267)
+        Me.butFOLDER.Name = "butFOLDER"
+        Me.butFOLDER.Size = New System.Drawing.Size(40, 23)
+        Me.butFOLDER.TabIndex = 50
+        Me.butFOLDER.Text = "..."
+        Me.butFOLDER.UseVisualStyleBackColor = True
+        '
+        'butWEITER
+        '
+        Me.butWEITER.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.butWEITER.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.butWEITER.Image = My.Resources.Resources.rechts_24px
+        Me.butWEITER.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.butWEITER.Location = New System.Drawing.Point(550, 370)
+        Me.butWEITER.Name = "butWEITER"
+        Me.butWEITER.Size = New System.Drawing.Size(100, 71)
+        Me.butWEITER.TabIndex = 44
+        Me.butWEITER.Text = "weiter"
+        Me.butWEITER.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.butWEITER.UseVisualStyleBackColor = True
+        '
+        'butENDE
+        '
+        Me.butENDE.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.butENDE.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.butENDE.Image = My.Resources.Resources.links_24px
+        Me.butENDE.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.butENDE.Location = New System.Drawing.Point(50, 370)
+        Me.butENDE.Name = "butENDE"
+        Me.butENDE.Size = New System.Drawing.Size(100, 71)
+        Me.butENDE.TabIndex = 45
+        Me.butENDE.Text = "zurück"
+        Me.butENDE.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.butENDE.UseVisualStyleBackColor = True
+        '
+        'frm1200_NetzwerkOrdner
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(700, 480)
+        Me.Controls.Add(Me.butFOLDER)
+        Me.Controls.Add(Me.txtFOLDER)
+        Me.Controls.Add(Me.lblFOLDER)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.butWEITER)
+        Me.Controls.Add(Me.butENDE)
+        Me.Controls.Add(Me.lbl02)
+        Me.Controls.Add(Me.lbl01)
+        Me.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "frm1200_NetzwerkOrdner"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "NORDEVIK Time - NetzwerkOrdner"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents txtFOLDER As System.Windows.Forms.TextBox
+    Friend WithEvents lblFOLDER As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents butWEITER As System.Windows.Forms.Button
+    Friend WithEvents butENDE As System.Windows.Forms.Button
+    Friend WithEvents lbl02 As System.Windows.Forms.Label
+    Friend WithEvents lbl01 As System.Windows.Forms.Label
+    Friend WithEvents butFOLDER As System.Windows.Forms.Button
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+End Class
