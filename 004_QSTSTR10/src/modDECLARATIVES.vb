@@ -10,11 +10,6 @@ Imports System.Text.RegularExpressions
 ''' be opened exclusively, and pause while the UI keeps running.
 ''' </summary>
 Module modDECLARATIVES
-    ''' <summary>
-    ''' Returns nonzero when wininet reports a connection, and fills lpdwFlags with a bit mask that
-    ''' TestInternet tests against the constants below.
-    ''' </summary>
-    Private Declare Function InternetGetConnectedState Lib "wininet.dll" (ByRef lpdwFlags As Integer, ByVal dwReserved As Integer) As Integer
     ''Konstanten für InternetGetConnectedState
     Private Const INTERNET_CONNECTION_MODEM = &H1
     ''' <summary>

@@ -31,7 +31,6 @@ Public Class frmMAIN
     Dim bolRSLT As Boolean = True
     Dim bolUSRCHK As Boolean = True
 
-    Private Declare Function InternetGetConnectedState Lib "wininet.dll" Alias "InternetGetConnectedState" (ByRef lpdwFlags As Integer, ByVal dwReserved As Integer) As Integer
 
     Private Const INTERNET_CONNECTION_MODEM = 1
     Private Const INTERNET_CONNECTION_LAN = 2
@@ -306,7 +305,7 @@ Public Class frmMAIN
             strSFILE = Replace(strPROGPATH, "QSTIME10.EXE", strDFILE, 1, -1, CompareMethod.Binary)
             strZFILE = Replace(DatabasePathBox.Text, "QTMFIL10.accdb", strDFILE, 1, -1, CompareMethod.Binary)
 
-            Dim strZPATH As String = Replace(DatabasePathBox.Text, "\QTMFIL10.accdb", "", 1, -1, CompareMethod.Binary)
+            Dim strZPATH As String = Path.GetDirectoryName(DatabasePathBox.Text)
             If Directory.Exists(strZPATH) = True Then
                 If File.Exists(strZFILE) = False Then FileCopy(strSFILE, strZFILE)
             End If
@@ -440,7 +439,7 @@ Public Class frmMAIN
         strPcFTPURL = Strings.Left(strLCKEY210, 32)
         strPcFTPUSR = Mid(strLCKEY210, 16 * 2 + 1, 16)
         strPcFTPPWD = Mid(strLCKEY210, 16 * 3 + 1, 20)
-        FtpTargetPath = Mid(strLCKEY210, 69, Len(strLCKEY210) - 69)
+        FtpTargetPath = Mid(strLCKEY210, 69, Len(strLCKEY210) - 68)
 
         Dim sessionOptions As New WinSCP.SessionOptions With {
             .Protocol = WinSCP.Protocol.Sftp,

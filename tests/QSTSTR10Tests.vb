@@ -1,0 +1,80 @@
+''' <summary>Der Starter QSTSTR10: Updates einspielen, Weiterleitung, Lizenztage, Abgleich mit dem Server.</summary>
+<TestFixture>
+Public Class QSTSTR10Tests
+    Private strDIR As String
+    Private frm As QSTSTR10.frmMAIN
+
+    <SetUp>
+    Public Sub Vorbereiten()
+        strDIR = NeueInstallation("1")
+        SetzeTageSeitErsterNutzung(0)
+    End Sub
+
+    <TearDown>
+    Public Sub Aufraeumen()
+        If frm IsNot Nothing AndAlso Not frm.IsDisposed Then frm.Dispose()
+        For Each p In Programme("QSTFST10.EXE").Concat(Programme("QSTIME10.EXE"))
+            p.Kill()
+        Next
+        For Each strDAT In {"QST_TEST_NEU.TXT", "REPORTS/QST_TEST.lst", "PROTOKOLL_UPDATE.TXT"}
+            File.Delete(Path.Combine(Application.StartupPath, strDAT))
+        Next
+    End Sub
+
+    Private Sub Starten()
+        QSTSTR10.modLockNET.oLCK1 = Nothing ' wie in einem neuen Prozess: die Lizenzprüfung läuft erneut
+        QSTSTR10.modLockNET.bolPcLIZENZ = True
+        MeldungenBeantworten()
+        frm = New QSTSTR10.frmMAIN
+        frm.Show()
+    End Sub
+
+    Private Function Protokoll() As String
+        Dim strDAT As String = Path.Combine(Application.StartupPath, "PROTOKOLL_UPDATE.TXT")
+        Return If(File.Exists(strDAT), File.ReadAllText(strDAT), "")
+    End Function
+
+    Private Sub SetzeTageSeitErsterNutzung(intTAGE As Integer)
+        Dim strDAT As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "sevLock", "FirstUse.txt")
+        Directory.CreateDirectory(Path.GetDirectoryName(strDAT))
+        File.WriteAllText(strDAT, Today.AddDays(-intTAGE).ToString("yyyy-MM-dd"))
+    End Sub
+
+    <Test>
+    Public Sub Erststart_spielt_Updates_ein_und_startet_den_Assistenten()
+        strDIR = NeueInstallation("0")
+        Directory.CreateDirectory(Path.Combine(strDIR, "UPDATE"))
+        File.WriteAllText(Path.Combine(strDIR, "UPDATE", "QST_TEST_NEU.TXT"), "neu")
+        File.WriteAllText(Path.Combine(strDIR, "UPDATE", "QST_TEST.lst"), "layout")
+        Starten()
+        Assert.That(Warten(Function() Protokoll().Contains("starte")), "Protokoll: " & Protokoll())
+        Assert.That(File.ReadAllText(Path.Combine(Application.StartupPath, "QST_TEST_NEU.TXT")), [Is].EqualTo("neu"))
+        Assert.That(File.Exists(Path.Combine(Application.StartupPath, "REPORTS", "QST_TEST.lst")))
+        Assert.That(Protokoll(), Does.Contain("kopiere").And.Contain("QSTFST10.EXE"))
+        Assert.That(RegWert("wizzard"), [Is].EqualTo("1"))
+        Assert.That(Warten(Function() Programme("QSTFST10.EXE").Count > 0), "Assistent nicht gestartet")
+    End Sub
+
+    <Test>
+    Public Sub Folgestart_startet_das_Hauptprogramm()
+        Starten()
+        Assert.That(Warten(Function() Protokoll().Contains("starte") Or Meldung("nicht gefunden")), Protokoll())
+        Assert.That(Protokoll() & String.Join("", Meldungen), Does.Contain("QSTIME10.EXE"))
+        Assert.That(RegWert("wizzard"), [Is].EqualTo("1"))
+    End Sub
+
+    <Test>
+    Public Sub Lizenztage_warnen_ab_24_und_beenden_ueber_30()
+        SetzeTageSeitErsterNutzung(25)
+        Starten()
+        Assert.That(Warten(Function() Protokoll().Contains("starte") Or Meldung("nicht gefunden")))
+        Assert.That(Meldung("seit über 25 Tagen"), "Warnung fehlt")
+        Aufraeumen()
+        Meldungen.Clear()
+        SetzeTageSeitErsterNutzung(31)
+        Starten()
+        Assert.That(Warten(Function() Meldung("seit über 30 Tagen"), 10), "keine Meldung")
+        Warten(Function() False, 2)
+        Assert.That(Protokoll(), Does.Not.Contain("starte"))
+    End Sub
+End Class

@@ -1,0 +1,137 @@
+Imports System.Data
+Imports Microsoft.Win32
+Imports Mono.Data.Sqlite
+
+<Assembly: Apartment(Threading.ApartmentState.STA)>
+
+''' <summary>
+''' Hilfen der Tests: ein Installationsordner mit frischen Datenbanken aus db/*.sql, der Registry-Schlüssel
+''' darauf, Meldungsfenster beantworten (Text merken) und warten, während die Formulare laufen.
+''' </summary>
+Public Module TestHelper
+    Public Meldungen As New List(Of String)
+    Public Fehler As New List(Of String)
+    Public Antworten As New Queue(Of DialogResult)
+    Private WithEvents timBOX As Timer
+
+    Public Function RepoRoot() As String
+        Dim strDIR As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until Directory.Exists(Path.Combine(strDIR, "db"))
+            strDIR = Path.GetDirectoryName(strDIR)
+        Loop
+        Return strDIR
+    End Function
+
+    ''' <summary>Legt einen Ordner an wie die Installation (Datenbanken, REPORTS) und setzt die Registry darauf.</summary>
+    Public Function NeueInstallation(Optional strWIZZARD As String = "1") As String
+        Dim strDIR As String = Path.Combine(Path.GetTempPath(), "qst_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Path.Combine(strDIR, "REPORTS"))
+        For Each strDB In {"QTMFIL10", "QTMLOC10", "QTMMES10", "QTMTMP10", "QTMJOU10"}
+            Using cn As New SqliteConnection("Data Source=" & Path.Combine(strDIR, strDB & ".accdb"))
+                cn.Open()
+                Using cm As SqliteCommand = cn.CreateCommand()
+                    cm.CommandText = File.ReadAllText(Path.Combine(RepoRoot(), "db", strDB & ".sql"))
+                    cm.ExecuteNonQuery()
+                End Using
+            End Using
+        Next
+        Registry.CurrentUser.DeleteSubKeyTree("Software\BRIVIVEL\QSYTIME", False)
+        Dim regKEY As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\BRIVIVEL\QSYTIME")
+        regKEY.SetValue("basepath", Path.Combine(strDIR, "QTMFIL10.accdb"))
+        regKEY.SetValue("progpath", Path.Combine(Application.StartupPath, "QSTIME10.EXE"))
+        regKEY.SetValue("wizzard", strWIZZARD)
+        regKEY.Close()
+        Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run").Close()
+        Meldungen.Clear()
+        Fehler.Clear()
+        Return strDIR
+    End Function
+
+    ''' <summary>Wurzel des SFTP-Servers der Tests (tests/run.sh: sshd, Benutzer qsftp, chroot).</summary>
+    Public Const SftpWurzel As String = "/srv/qsftp"
+
+    ''' <summary>Zugangsdaten, wie sie die zweite Schlüsseldatei liefert: Host (32), Benutzer (16), Kennwort (20), Fingerabdruck.</summary>
+    Public Function SftpZugang() As String
+        Return "127.0.0.1".PadRight(32) & "qsftp".PadRight(16) & "Qst-Test-Kennwort-20" & Environment.GetEnvironmentVariable("QST_SFTP_FPT")
+    End Function
+
+    ''' <summary>Legt auf dem SFTP-Server einen neuen Kundenordner an und gibt die Kundennummer zurück.</summary>
+    Public Function SftpKundenordner() As String
+        Dim strKDNR As String = New Random().Next(10000, 99999).ToString()
+        Directory.CreateDirectory(Path.Combine(SftpWurzel, strKDNR))
+        Return strKDNR
+    End Function
+
+    Public Function RegWert(strNAME As String, Optional strKEY As String = "Software\BRIVIVEL\QSYTIME") As Object
+        Return Registry.CurrentUser.OpenSubKey(strKEY).GetValue(strNAME)
+    End Function
+
+    ''' <summary>Liest eine Datenbank des Installationsordners direkt (SQLite), an den Formularen vorbei.</summary>
+    Public Function Lesen(strDATEI As String, strSQL As String, ParamArray werte() As Object) As DataTable
+        Dim dt As New DataTable
+        Using cn As New SqliteConnection("Data Source=" & strDATEI)
+            cn.Open()
+            Using cm As SqliteCommand = cn.CreateCommand()
+                cm.CommandText = strSQL
+                For Each w In werte
+                    cm.Parameters.Add(New SqliteParameter With {.Value = w})
+                Next
+                dt.Load(cm.ExecuteReader())
+            End Using
+        End Using
+        Return dt
+    End Function
+
+    ''' <summary>Beantwortet jedes Meldungsfenster (der Reihe nach aus Antworten, sonst OK) und merkt sich seinen Text.</summary>
+    Public Sub MeldungenBeantworten()
+        If timBOX Is Nothing Then
+            timBOX = New Timer With {.Interval = 100}
+            AddHandler Application.ThreadException, Sub(s, e) Fehler.Add(e.Exception.ToString())
+        End If
+        timBOX.Start()
+    End Sub
+
+    Private Sub timBOX_Tick(sender As Object, e As EventArgs) Handles timBOX.Tick
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If frm.GetType().Name = "MessageBoxForm" Then
+                Dim fi = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Meldungen.Add(CStr(fi.GetValue(frm)))
+                frm.DialogResult = If(Antworten.Count > 0, Antworten.Dequeue(), DialogResult.OK)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Lässt die Nachrichtenschleife laufen, bis die Bedingung gilt oder die Zeit um ist.</summary>
+    Public Function Warten(bedingung As Func(Of Boolean), Optional intSEK As Integer = 20) As Boolean
+        Dim datENDE As DateTime = Now.AddSeconds(intSEK)
+        Do Until bedingung()
+            If Now > datENDE Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>Laufende Programme (Mono zeigt sie als mono-sgen): über die Befehlszeile in /proc gefunden.</summary>
+    Public Function Programme(strEXE As String) As List(Of Process)
+        Dim lst As New List(Of Process)
+        For Each strPROC In Directory.GetDirectories("/proc")
+            Dim intID As Integer
+            If Integer.TryParse(Path.GetFileName(strPROC), intID) AndAlso intID <> Process.GetCurrentProcess().Id Then
+                Try
+                    If File.ReadAllText(Path.Combine(strPROC, "cmdline")).Contains(strEXE) Then lst.Add(Process.GetProcessById(intID))
+                Catch ex As Exception
+                End Try
+            End If
+        Next
+        Return lst
+    End Function
+
+    Public Sub SetzeFeld(obj As Object, strNAME As String, wert As Object)
+        obj.GetType().GetField(strNAME, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(obj, wert)
+    End Sub
+
+    Public Function Meldung(strTEIL As String) As Boolean
+        Return Meldungen.Any(Function(m) m.Contains(strTEIL))
+    End Function
+End Module

@@ -1,0 +1,47 @@
+#!/bin/bash
+# Baut alles und führt alle Tests aus: SFTP (sshd) und SMTP-Empfänger auf 127.0.0.1, NUnit unter Mono und Xvfb.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+dotnet build QSYTIME.slnx -nologo -v q -clp:ErrorsOnly
+runner=~/.nuget/packages/nunit.consolerunner/3.16.3/tools
+# SFTP: Benutzer qsftp, eingesperrt in /srv/qsftp; die Tests legen darunter ihre Ordner an
+id qsftp >/dev/null 2>&1 || useradd -M -s /usr/sbin/nologin qsftp
+echo 'qsftp:Qst-Test-Kennwort-20' | chpasswd
+mkdir -p /srv/qsftp /run/sshd /tmp/qst_sshd && chown root:root /srv/qsftp && chmod 755 /srv/qsftp
+[ -f /tmp/qst_sshd/host ] || ssh-keygen -q -t ed25519 -N '' -f /tmp/qst_sshd/host
+cat > /tmp/qst_sshd/config <<CFG
+ListenAddress 127.0.0.1
+Port 22
+HostKey /tmp/qst_sshd/host
+PidFile /tmp/qst_sshd/pid
+UsePAM no
+PasswordAuthentication yes
+AllowUsers qsftp
+Subsystem sftp internal-sftp
+Match User qsftp
+  ChrootDirectory /srv/qsftp
+  ForceCommand internal-sftp -d /
+CFG
+[ -f /tmp/qst_sshd/pid ] && kill "$(cat /tmp/qst_sshd/pid)" 2>/dev/null && sleep 1 || true
+/usr/sbin/sshd -f /tmp/qst_sshd/config
+export QST_SFTP_FPT="ssh-ed25519 255 $(ssh-keygen -l -E sha256 -f /tmp/qst_sshd/host.pub | awk '{print $2}')"
+# SMTP-Empfänger: jede Mail als Datei unter $QST_MAILDIR
+export QST_MAILDIR=$(mktemp -d)
+export QST_SMTP_PORT=$(python3 -c 'import socket;s=socket.socket();s.bind(("127.0.0.1",0));print(s.getsockname()[1])')
+/usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:$QST_SMTP_PORT -c aiosmtpd.handlers.Mailbox "$QST_MAILDIR/box" &
+smtp=$!
+trap 'kill $smtp 2>/dev/null; kill "$(cat /tmp/qst_sshd/pid)" 2>/dev/null || true' EXIT
+# eigener HOME: Registry (~/.mono/registry) und DaysUsed-Datei der Tests bleiben getrennt vom Benutzer.
+# Der Testläufer läuft im Installationsordner, so ist er der Programmordner (Application.StartupPath) der Programme.
+export HOME=$(mktemp -d)
+./install.sh "$HOME/QUISYTIME" >/dev/null
+cp -r "$runner"/. "$HOME/QUISYTIME"/
+rc=0
+MONO_IOMAP=all LANG=de_DE.UTF-8 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$HOME/QUISYTIME/nunit3-console.exe" --inprocess \
+  tests/bin/Debug/net48/QSYTIME.Tests.dll --result=/tmp/qst_TestResult.xml --labels=Before || rc=$?
+python3 - <<PY
+import xml.etree.ElementTree as E
+r=E.parse('/tmp/qst_TestResult.xml').getroot()
+print(f"{r.get('passed')} passed, {r.get('failed')} failed, {r.get('skipped')} skipped")
+PY
+exit $rc
