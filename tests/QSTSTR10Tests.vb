@@ -64,6 +64,28 @@ Public Class QSTSTR10Tests
     End Sub
 
     <Test>
+    Public Sub Hinter_der_Lizenzpruefung_holt_er_Updates_und_stempelt_die_Lizenz()
+        QSTSTR10.modLockNET.sevLockInit() ' bildet die Namen der Prüf- und Update-Dateien
+        Dim strKDNR As String = SftpKundenordner()
+        Dim strUPD As String = Path.Combine(SftpWurzel, QSTSTR10.modLockNET.strPcFTPUPD.Trim("/"c))
+        Directory.CreateDirectory(strUPD)
+        File.WriteAllText(Path.Combine(strUPD, "OK.TXT"), "v2")
+        File.WriteAllText(Path.Combine(strUPD, "QST_TEST_NEU2.TXT"), "neu2")
+        File.WriteAllText(Path.Combine(SftpWurzel, strKDNR, "OK.TXT"), "v2")
+        File.WriteAllText(Path.Combine(SftpWurzel, strKDNR, QSTSTR10.modLockNET.strPcFTPCHK), "")
+        Directory.CreateDirectory(Path.Combine(Application.StartupPath, "UPDATE"))
+        Directory.CreateDirectory(Path.Combine(strDIR, "UPDATE"))
+        Lesen(Path.Combine(strDIR, "QTMFIL10.accdb"), "INSERT INTO tblLizenz (LIZENZ, LZDAT) VALUES ('X', '2020-01-01 00:00:00')")
+        QSTSTR10.modDECLARATIVES.strLCKEY101 = strKDNR
+        QSTSTR10.modDECLARATIVES.strLCKEY210 = SftpZugang()
+        QSTSTR10.modDECLARATIVES.strLCKEY211 = New String("x"c, 28)
+        Starten()
+        Assert.That(Warten(Function() frm.IsDisposed, 30), "Protokoll: " & Protokoll())
+        Assert.That(File.ReadAllText(Path.Combine(strDIR, "UPDATE", "QST_TEST_NEU2.TXT")), [Is].EqualTo("neu2"))
+        Assert.That(CDate(Lesen(Path.Combine(strDIR, "QTMFIL10.accdb"), "SELECT LZDAT FROM tblLizenz").Rows(0)(0)), [Is].EqualTo(Today))
+    End Sub
+
+    <Test>
     Public Sub Lizenztage_warnen_ab_24_und_beenden_ueber_30()
         SetzeTageSeitErsterNutzung(25)
         Starten()

@@ -82,7 +82,7 @@ Public Class frmMAIN
             strPcBASEPATH = Path.Combine(strPcBASEPATH, strPcFILNAME)
 
             'Pfad zur UPDATE_OK file
-            strPcOKFILE = Path.Combine(strPcPROGPATH, strPcOKFILE)
+            strPcOKFILE = Path.Combine(strWINSCPPATH, strPcOKFILE)
             strPcPROGPATH = Path.Combine(strPcPROGPATH, "QSTIME10.EXE")
 
             strBUG = "102"
