@@ -96,6 +96,7 @@ Public Module TestHelper
             If frm.GetType().Name = "MessageBoxForm" Then
                 Dim fi = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Meldungen.Add(CStr(fi.GetValue(frm)))
+                Console.WriteLine("MELDUNG: " & Meldungen.Last())
                 frm.DialogResult = If(Antworten.Count > 0, Antworten.Dequeue(), DialogResult.OK)
             End If
         Next

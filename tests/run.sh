@@ -22,15 +22,14 @@ Match User qsftp
   ChrootDirectory /srv/qsftp
   ForceCommand internal-sftp -d /
 CFG
-[ -f /tmp/qst_sshd/pid ] && kill "$(cat /tmp/qst_sshd/pid)" 2>/dev/null && sleep 1 || true
-/usr/sbin/sshd -f /tmp/qst_sshd/config
+kill -0 "$(cat /tmp/qst_sshd/pid 2>/dev/null)" 2>/dev/null || /usr/sbin/sshd -f /tmp/qst_sshd/config
 export QST_SFTP_FPT="ssh-ed25519 255 $(ssh-keygen -l -E sha256 -f /tmp/qst_sshd/host.pub | awk '{print $2}')"
 # SMTP-Empfänger: jede Mail als Datei unter $QST_MAILDIR
 export QST_MAILDIR=$(mktemp -d)
 export QST_SMTP_PORT=$(python3 -c 'import socket;s=socket.socket();s.bind(("127.0.0.1",0));print(s.getsockname()[1])')
 /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:$QST_SMTP_PORT -c aiosmtpd.handlers.Mailbox "$QST_MAILDIR/box" &
 smtp=$!
-trap 'kill $smtp 2>/dev/null; kill "$(cat /tmp/qst_sshd/pid)" 2>/dev/null || true' EXIT
+trap 'kill $smtp 2>/dev/null || true' EXIT
 # eigener HOME: Registry (~/.mono/registry) und DaysUsed-Datei der Tests bleiben getrennt vom Benutzer.
 # Der Testläufer läuft im Installationsordner, so ist er der Programmordner (Application.StartupPath) der Programme.
 export HOME=$(mktemp -d)
@@ -38,7 +37,7 @@ export HOME=$(mktemp -d)
 cp -r "$runner"/. "$HOME/QUISYTIME"/
 rc=0
 MONO_IOMAP=all LANG=de_DE.UTF-8 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$HOME/QUISYTIME/nunit3-console.exe" --inprocess \
-  tests/bin/Debug/net48/QSYTIME.Tests.dll --result=/tmp/qst_TestResult.xml --labels=Before || rc=$?
+  tests/bin/Debug/net48/QSYTIME.Tests.exe "$@" --result=/tmp/qst_TestResult.xml --labels=Before || rc=$?
 python3 - <<PY
 import xml.etree.ElementTree as E
 r=E.parse('/tmp/qst_TestResult.xml').getroot()

@@ -78,6 +78,7 @@ Public Class frm10000_Kennwort
                 myProcess.StartInfo.FileName = strPcPROGPATH
                 myProcess.Start()
                 Application.Exit()
+                Exit Sub
             End If
 
 
@@ -209,6 +210,7 @@ Public Class frm10000_Kennwort
             Else
 
                 Application.Exit()
+                Exit Sub
 
             End If
 

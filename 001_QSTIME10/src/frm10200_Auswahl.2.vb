@@ -18,7 +18,7 @@ Partial Public Class frm10200_Auswahl
     ''' Runs the shutdown sequence. The order matters: confirmation first, then ending the helper
     ''' process, then the file swap, then exit.
     ''' </summary>
-    Private Sub frm1020_Auswahl_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frm1020_Auswahl_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' The flag is set before the question, so it stays True even when the user answers No.
         bolCLOSE = True
         strMELD = "Möchten Sie QUISY Time beenden?"

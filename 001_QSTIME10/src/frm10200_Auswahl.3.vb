@@ -9,7 +9,7 @@ Partial Public Class frm10200_Auswahl
     ''' <summary>
     ''' Hintergrundbild
     ''' </summary>
-    Private Sub frm1020_Auswahl_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub frm1020_Auswahl_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' The background image is loaded only when every check passes: .tPF_OPEN, then .tPF_FIND,
         ' then a non-empty .tPFBILD path that exists on disk. If any of them fails, the form keeps
@@ -69,7 +69,7 @@ Partial Public Class frm10200_Auswahl
     ''' window. Most controls sit at fixed offsets from the right edge (Me.Width - n) or from the
     ''' bottom (Me.Height - n).
     ''' </summary>
-    Private Sub frm10200_Auswahl_Resize(sender As System.Object, e As System.EventArgs)
+    Private Sub frm10200_Auswahl_Resize(sender As System.Object, e As System.EventArgs) Handles MyBase.Resize
 
         ' This is half the height, rounded to an integer through Format. For example, a height of
         ' 900 gives intTOP = 450, which the top navigation bar uses further down.

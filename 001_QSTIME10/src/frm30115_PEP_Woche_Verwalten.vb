@@ -35,6 +35,7 @@ Public Class frm30115_PEP_Woche_Verwalten
     ''' Scratch values shared by both time-box validation handlers.
     ''' </summary>
     Dim intST, intMI As Integer         ' Stunden und Minuten Uhrzeit
+    Dim bol30115_1 As Boolean           ' nur eigene Abteilung (Config_30115.cfg EIGABTL=1)
     '
     '**********************************************************************************
     '

@@ -16,17 +16,6 @@ Partial Public Class frm40400_Monatsabschluss
 	Private bolFREI As Boolean
 	Private strDATUM As String
 
-	Private dblPNUEAUS02 As Double
-	Private dblPNUEAUS03 As Double
-	Private dblPNUEAUS04 As Double
-	Private dblPNUEAUS05 As Double
-	Private dblPNUEAUS06 As Double
-	Private dblPNUEAUS07 As Double
-	Private dblPNUEAUS08 As Double
-	Private dblPNUEAUS09 As Double
-	Private dblPNUEAUS10 As Double
-	Private dblPNUEAUS11 As Double
-	Private dblPNUEAUS12 As Double
 
 	''' <summary>
 	''' Target minutes per weekday, indexed by the Weekday number 1 to 7, so the array must reach

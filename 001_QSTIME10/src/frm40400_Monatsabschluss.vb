@@ -17,12 +17,6 @@ Partial Public Class frm40400_Monatsabschluss
     Dim strVONPN As String
     Dim strBISPN As String
 
-    Dim bolFREIDI As Boolean                 'Dienstag frei
-    Dim bolFREIMI As Boolean                 'Mittwoch frei
-    Dim bolFREIDO As Boolean                 'Donnerstag frei
-    Dim bolFREIFR As Boolean                 'Freitag frei
-    Dim bolFREISA As Boolean                 'Samstag frei
-    Dim bolFREISO As Boolean                 'Sonntag frei
     Dim bolFREIFT As Boolean                 'Feiertag frei
     ''' <summary>
     ''' Number of weekdays (Monday to Sunday) not flagged free for the site, from 0 to 7. The

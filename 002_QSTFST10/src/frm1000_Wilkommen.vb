@@ -167,6 +167,7 @@ Public Class frm1000_Wilkommen
             strCONFIL = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & strTMPD & ";"
             strCONFIL = strCONFIL & "Jet OLEDB:Database Password=" & strTMPK
 
+            conFIL.Close()                      ' nach erneutem [weiter] nicht doppelt öffnen
             conFIL.ConnectionString = strCONFIL
 
             ' The connection is opened before the password form is shown and is not closed here.
@@ -192,7 +193,18 @@ Public Class frm1000_Wilkommen
 
         ' Process.Start opens the PDF with the program Windows has registered for that file type.
         strDATCONV = strPcINSTPATH & "QT_FIRST_STEPS.PDF"
-        Process.Start(strDATCONV)
+        Try
+            If Environment.OSVersion.Platform = PlatformID.Unix And IO.File.Exists(strDATCONV) Then
+                ' Linux: Mono gibt die Datei an kein Anzeigeprogramm weiter, das macht xdg-open
+                Process.Start("xdg-open", """" & Replace(strDATCONV, "\", "/") & """")
+            Else
+                Process.Start(strDATCONV)
+            End If
+        Catch ex As Exception
+            ' Unter Mono beendet eine nicht abgefangene Ausnahme den Assistenten
+            strPcERRMES = "Fehler Anzeige PDF: " & ex.Message & vbLf & "Reason: " & Strings.Right(ex.StackTrace, 50) & vbLf & "Source: " & ex.Source
+            MessageBox.Show(strPcERRMES, "QUISY Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
 
     End Sub
 

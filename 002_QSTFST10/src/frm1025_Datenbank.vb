@@ -62,6 +62,7 @@ Public Class frm1025_Datenbank
         ' The connection string is set and the connection opened only when that file exists.
         If (File.Exists(strPcWAS) = True) Then
             strCONFIL = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & strPcWAS & ";"
+            conFIL.Close()                      ' nach erneutem [weiter] nicht doppelt öffnen
             conFIL.ConnectionString = strCONFIL
             conFIL.Open()
             ' Shows the next step without closing or hiding this form.

@@ -130,6 +130,7 @@ Public Class frm1250_EMAIL
                 drPA.Item("PFEMPWD") = strPcSMTPPWD
                 drPA.Item("PFEMPORT") = CStr(intPcSMTPPORT)
                 drPA.Item("PFEMEIG") = strPcSMTPEIG
+                drPA.Item("PFEMSSL") = IIf(bolPcSMTPSSL = True, TriState.True, TriState.False)
                 drPA.Item("PFFTPADR") = strPcFTPADR
                 drPA.Item("PFFTPUSR") = strPcFTPUSR
                 drPA.Item("PFFTPPWD") = strPcFTPPWD

@@ -185,7 +185,12 @@ Public Class frmMAIN
         ' The PDF is opened with whatever program Windows associates with the file type; it is
         ' expected in the install folder.
         Dim strPC As String = Path.Combine(strPcINSTPATH, "LIZENZ.PDF")
-        System.Diagnostics.Process.Start(strPC)
+        If Environment.OSVersion.Platform = PlatformID.Unix And File.Exists(strPC) Then
+            ' Linux: Mono gibt die Datei an kein Anzeigeprogramm weiter, das macht xdg-open
+            System.Diagnostics.Process.Start("xdg-open", """" & strPC & """")
+        Else
+            System.Diagnostics.Process.Start(strPC)
+        End If
     End Sub
 
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
@@ -212,12 +217,12 @@ Public Class frmMAIN
         Dim searchRemoteFile As String = "/PREISE"
 
         ' Fixed layout of strLCKEY110: characters 1-32 host, 33-48 user, 49-68 password, from 69
-        ' the host key fingerprint. For a 120-character key, Mid(key, 69, 51) yields characters
-        ' 69-119. Left and Mid do not trim, so padding spaces stay in each part.
+        ' to the end the host key fingerprint. Left and Mid do not trim, so padding spaces stay in
+        ' each part.
         strPcFTPADR = Microsoft.VisualBasic.Left(strLCKEY110, 32)
         strPcFTPUSR = Mid(strLCKEY110, 33, 16)
         strPcFTPPWD = Mid(strLCKEY110, 49, 20)
-        strPcFTPFPT = Mid(strLCKEY110, 69, Len(strLCKEY110) - 69)
+        strPcFTPFPT = Mid(strLCKEY110, 69)
 
         Dim sessionOptions As New SessionOptions
         With sessionOptions

@@ -33,7 +33,6 @@ Module modLockNET
     ''' Returns a nonzero value when a connection exists and writes the flag bits into lpdwFlags
     ''' through ByRef. dwReserved is always passed as 0.
     ''' </summary>
-    Private Declare Function InternetGetConnectedState Lib "wininet.dll" (ByRef lpdwFlags As Integer, ByVal dwReserved As Integer) As Integer
 
     ''' <summary>
     ''' Filled only by sevLockInit, and only when bolPcLIZENZ ends up False; otherwise it stays 0.

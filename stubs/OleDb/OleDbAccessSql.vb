@@ -14,9 +14,9 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' Access SQL to SQLite: ? and @name placeholders become positional ?, #mm/dd/yyyy# literals and True/False
-        ''' become stored values, Left( is quoted (a keyword in SQLite), "DELETE t.* FROM t" and "FROM(t)" lose the Access parts, "UPDATE t SET t.col" loses
-        ''' the qualifier, DDL gets COUNTER as auto-increment key, TEXT compared without case and BIT as NOT NULL
-        ''' DEFAULT 0. "CREATE INDEX … WITH PRIMARY" and "DROP INDEX i ON t" of the primary key rebuild the table.
+        ''' become stored values, Left( is quoted (a keyword in SQLite), "DELETE t.* FROM t" and "FROM(t)" lose the
+        ''' Access parts, "UPDATE t SET t.col" loses the qualifier, DDL gets COUNTER as auto-increment key, TEXT
+        ''' compared without case and BIT as never Null (a Null written becomes 0, as in Access). "CREATE INDEX … WITH PRIMARY" and "DROP INDEX i ON t" of the primary key rebuild the table.
         ''' Text inside '…' literals stays as it is.
         ''' </summary>
         Friend Shared Function funSQL(strSQL As String, con As SqliteConnection) As String
@@ -40,7 +40,7 @@ Namespace Global.System.Data.OleDb
                 If bolDDL Then
                     s = Regex.Replace(s, "\bCOUNTER\s+PRIMARY\s+KEY\b", "INTEGER PRIMARY KEY AUTOINCREMENT", RegexOptions.IgnoreCase)
                     s = Regex.Replace(s, "\b(TEXT|MEMO|CHAR|VARCHAR)\b(\s*\(\s*\d+\s*\))?", "$0 COLLATE NOCASE", RegexOptions.IgnoreCase)
-                    s = Regex.Replace(s, "\b(BIT|YESNO)\b", "$1 NOT NULL DEFAULT 0", RegexOptions.IgnoreCase)
+                    s = Regex.Replace(s, "\b(BIT|YESNO)\b", "$1 NOT NULL ON CONFLICT REPLACE DEFAULT 0", RegexOptions.IgnoreCase)
                 End If
                 arrTEIL(i) = s
             Next

@@ -14,6 +14,13 @@ Namespace Global.System.Data.OleDb
         ''' <summary>The open SQLite connection, Nothing while closed.</summary>
         Friend Inner As SqliteConnection
 
+        ''' <summary>The Access functions are added to SQLite once, before the first connection opens.</summary>
+        Shared Sub New()
+            For Each typ As Type In {GetType(OleDbFunctionFormat), GetType(OleDbFunctionDatePart), GetType(OleDbFunctionLeft), GetType(OleDbFunctionDate)}
+                SqliteFunction.RegisterFunction(typ)
+            Next
+        End Sub
+
         Public Sub New()
         End Sub
 

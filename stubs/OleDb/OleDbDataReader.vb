@@ -77,12 +77,13 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' The SQLite schema table with the Access types. Key columns are reported only with key information, for a
-        ''' result from one table that holds its whole primary key; a lone INTEGER key is the Access COUNTER
-        ''' (auto-increment). Results from several tables report no keys and allow nulls everywhere (outer joins).
+        ''' result from one table that holds its whole primary key; an AUTOINCREMENT key is the Access COUNTER.
+        ''' Results from several tables report no keys and allow nulls everywhere (outer joins); Yes/No columns allow
+        ''' nulls in the DataTable (the file stores a Null as 0).
         ''' </summary>
         Public Overrides Function GetSchemaTable() As DataTable
             Dim tab As DataTable = rdrSQL.GetSchemaTable()
-            Dim lstTAB As List(Of String) = (From row As DataRow In tab.Rows Where Not Convert.IsDBNull(row("BaseTableName")) Select CStr(row("BaseTableName")).ToUpperInvariant()).Distinct().ToList()
+            Dim lstTAB As List(Of String) = (From row As DataRow In tab.Rows Where Not Convert.IsDBNull(row("BaseTableName")) Select CStr(row("BaseTableName"))).Distinct(StringComparer.OrdinalIgnoreCase).ToList()
             Dim intPK As Integer = -1
             If bolKEYINFO AndAlso lstTAB.Count = 1 Then
                 Using cmd As New SqliteCommand("SELECT count(*) FROM pragma_table_info(?) WHERE pk > 0", cmdSQL.Connection)
@@ -95,9 +96,9 @@ Namespace Global.System.Data.OleDb
                 row("DataType") = arrTYP(CInt(row("ColumnOrdinal")))
                 row("BaseCatalogName") = DBNull.Value
                 row("IsKey") = intPK > 0 AndAlso CBool(row("IsKey")) AndAlso setKEY.Add(CStr(row("BaseColumnName")))
-                row("IsAutoIncrement") = CBool(row("IsKey")) AndAlso intPK = 1 AndAlso String.Equals(CStr(row("DataTypeName")), "INTEGER", StringComparison.OrdinalIgnoreCase)
+                row("IsAutoIncrement") = CBool(row("IsKey")) AndAlso CBool(row("IsAutoIncrement"))
                 If intPK < 0 Then row("IsUnique") = False
-                If lstTAB.Count > 1 Then row("AllowDBNull") = True
+                If lstTAB.Count > 1 OrElse arrTYP(CInt(row("ColumnOrdinal"))) Is GetType(Boolean) Then row("AllowDBNull") = True
             Next
             If setKEY.Count <> intPK Then
                 For Each row As DataRow In tab.Rows

@@ -8,7 +8,7 @@ Imports sev.Lock
 Imports sev.Files.Conversions
 Imports sev.Files
 
-Namespace Global.SOLLABEX
+Namespace Global.QSTIME10
 Partial Public Class frm10200_Auswahl
     Inherits System.Windows.Forms.Form
 
@@ -21,7 +21,6 @@ Partial Public Class frm10200_Auswahl
     ''' come back, then re-arms itself for five minutes. Opening vacation management from the button
     ''' also stops that timer.
     ''' </summary>
-    Friend WithEvents timURLAUB As System.Windows.Forms.Timer
 
     '---------------------------------------------------------------
     Private Sub ÜBERNAHMEPLANZEITENToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ÜBERNAHMEPLANZEITENToolStripMenuItem.Click

@@ -1,5 +1,5 @@
 Imports QSTIME10
-Namespace Global.SOLLABEX
+Namespace Global.QSTIME10
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frm20210_Stempeluhren
     Inherits System.Windows.Forms.Form

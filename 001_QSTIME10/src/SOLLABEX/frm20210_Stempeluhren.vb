@@ -1,5 +1,5 @@
 Imports QSTIME10
-Namespace Global.SOLLABEX
+Namespace Global.QSTIME10
 ''' <summary>
 ''' The screen works on the tblStempeluhr rows that match strPcMANR and strPcSTORT. Each action
 ''' reloads dgv01 from cDB.dtSUF afterwards, so the grid shows what is stored after every save or
