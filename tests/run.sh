@@ -24,12 +24,11 @@ Match User qsftp
 CFG
 kill -0 "$(cat /tmp/qst_sshd/pid 2>/dev/null)" 2>/dev/null || /usr/sbin/sshd -f /tmp/qst_sshd/config
 export QST_SFTP_FPT="ssh-ed25519 255 $(ssh-keygen -l -E sha256 -f /tmp/qst_sshd/host.pub | awk '{print $2}')"
-# SMTP-Empfänger: jede Mail als Datei unter $QST_MAILDIR
-export QST_MAILDIR=$(mktemp -d)
-export QST_SMTP_PORT=$(python3 -c 'import socket;s=socket.socket();s.bind(("127.0.0.1",0));print(s.getsockname()[1])')
-/usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:$QST_SMTP_PORT -c aiosmtpd.handlers.Mailbox "$QST_MAILDIR/box" &
-smtp=$!
-trap 'kill $smtp 2>/dev/null || true' EXIT
+# SMTP: die Tests haben ihren eigenen Empfänger (SmtpSink.vb); hier nur sein Zertifikat für STARTTLS
+export QST_SMTP_PFX=/tmp/qst_sshd/smtp.pfx
+[ -f $QST_SMTP_PFX ] || { openssl req -x509 -newkey rsa:2048 -nodes -subj /CN=localhost -days 3650 \
+  -keyout /tmp/qst_sshd/smtp.key -out /tmp/qst_sshd/smtp.crt 2>/dev/null
+  openssl pkcs12 -export -legacy -in /tmp/qst_sshd/smtp.crt -inkey /tmp/qst_sshd/smtp.key -out $QST_SMTP_PFX -passout pass:qst; }
 # eigener HOME: Registry (~/.mono/registry) und DaysUsed-Datei der Tests bleiben getrennt vom Benutzer.
 # Der Testläufer läuft im Installationsordner, so ist er der Programmordner (Application.StartupPath) der Programme.
 export HOME=$(mktemp -d)
