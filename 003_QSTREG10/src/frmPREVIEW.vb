@@ -36,8 +36,8 @@ Public Class frmPREVIEW
             LL.Variables.Add("EMAIL", strPcMAIL)
             LL.Variables.Add("KONTAKT", strPcKONTAKT)
             Dim strKDDELI As String
-            ' strPcWVKDNR must hold at least ten characters: "1234567890" becomes "12345 / 67890".
-            strKDDELI = strPcWVKDNR.Substring(0, 5) + " / " + strPcWVKDNR.Substring(5, 5)
+            ' "1234567890" becomes "12345 / 67890"; a shorter number ("12345678") keeps its rest after the slash.
+            strKDDELI = Strings.Left(strPcWVKDNR, 5) + " / " + Mid(strPcWVKDNR, 6, 5)
             LL.Variables.Add("WVKDNR", strKDDELI)
             ' If intPcAUSWAHL is not 1 to 4, no MODUL variable is added.
             Select Case intPcAUSWAHL

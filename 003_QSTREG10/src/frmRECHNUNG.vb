@@ -110,9 +110,9 @@ Public Class frmRECHNUNG
                 ' the order.
                 intRETWERT = MessageBox.Show(strPcMELD, "Bitte bestätigen!", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
                 If intRETWERT = vbYes Then
-                    ' Takes the number from the shared values set in LostFocus, which change only
-                    ' on exactly five characters, not from the boxes' current text.
-                    strPcWVKDNR = strPcWVK1 + strPcWVK2
+                    ' Takes the number from the boxes as the preview (Button2) does; txtWVK1 holds at
+                    ' least five characters here, an empty txtWVK2 counts as "00000".
+                    strPcWVKDNR = txtWVK1.Text & If(txtWVK2.TextLength > 0, txtWVK2.Text, "00000")
                     ' --> FTP-Upload
                     ' Inhalt zusammenstellen (getrennt mit TAB)
                     strPcINH = strPcNAME1 & vbTab ' Name 1
