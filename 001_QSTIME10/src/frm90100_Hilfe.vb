@@ -32,6 +32,7 @@ Public Class frm90100_Hilfe
         ' stay.
         If (My.Settings.frm90100_Hilfe_Position.IsEmpty) Then
         Else
+            Me.StartPosition = FormStartPosition.Manual ' Mono zentriert sonst erst nach Load
             Me.Size = My.Settings.frm90100_Hilfe_Size
             Me.Location = My.Settings.frm90100_Hilfe_Position
         End If
@@ -67,13 +68,23 @@ Public Class frm90100_Hilfe
         Else
             strFrage = "mailto:service@helpdesk.example?subject='QUISY Time / Frage zum Programm'&body='Bitte geben Sie hier Ihre Frage ein'"
         End If
-        Diagnostics.Process.Start(strFrage)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            ' Linux: Mono gibt die Adresse an kein Mailprogramm weiter, das macht xdg-open
+            Diagnostics.Process.Start("xdg-open", """" & strFrage & """")
+        Else
+            Diagnostics.Process.Start(strFrage)
+        End If
     End Sub
 
     Private Sub butHANDBUCH_Click(sender As Object, e As EventArgs) Handles butHANDBUCH.Click
         Dim strPPPathHB As String
         ' strPcPROGPATH = PROGPATH QUISY Time 6 \ QSTIME10.exe
         strPPPathHB = Replace(strPcPROGPATH, "QSTIME10.EXE", "QT_HANDBUCH.PDF")
-        Diagnostics.Process.Start(strPPPathHB)
+        If Environment.OSVersion.Platform = PlatformID.Unix And IO.File.Exists(strPPPathHB) Then
+            ' Linux: Mono gibt die Datei an kein Anzeigeprogramm weiter, das macht xdg-open
+            Diagnostics.Process.Start("xdg-open", """" & strPPPathHB & """")
+        Else
+            Diagnostics.Process.Start(strPPPathHB)
+        End If
     End Sub
 End Class

@@ -223,9 +223,9 @@ Public Class frmSUCHE
         lblTYP.Text = "suche Bundesland"
         Dim strSQL As String = "SELECT tblBundesland.BLKURZ, tblBundesland.BLBEZ FROM tblBundesland ORDER BY tblBundesland.BLKURZ;"
         Dim dt As New DataTable
-        ' No Open call is made here, and ExecuteReader on an OleDbCommand needs its connection
-        ' already open.
+        ' conMES may have been closed by tBL_FIND or the Staaten/Objekte search, so it is opened when closed.
         Using cm As OleDb.OleDbCommand = cDB.CRECOMM_MES(strSQL)
+            If cm.Connection.State = ConnectionState.Closed Then cm.Connection.Open()
             Using dr As OleDb.OleDbDataReader = cm.ExecuteReader
                 dt.Load(dr)
                 With dgv01
