@@ -31,7 +31,7 @@ export QST_SMTP_PFX=/tmp/qst_sshd/smtp.pfx
   openssl pkcs12 -export -legacy -in /tmp/qst_sshd/smtp.crt -inkey /tmp/qst_sshd/smtp.key -out $QST_SMTP_PFX -passout pass:qst; }
 # eigener HOME: Registry (~/.mono/registry) und DaysUsed-Datei der Tests bleiben getrennt vom Benutzer.
 # Der Testläufer läuft im Installationsordner, so ist er der Programmordner (Application.StartupPath) der Programme.
-export HOME=$(mktemp -d)
+export HOME=$(mktemp -d) TMPDIR=$(mktemp -d)
 ./install.sh "$HOME/QUISYTIME" >/dev/null
 cp -r "$runner"/. "$HOME/QUISYTIME"/
 rc=0
