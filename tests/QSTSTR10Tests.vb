@@ -58,9 +58,10 @@ Public Class QSTSTR10Tests
     <Test>
     Public Sub Folgestart_startet_das_Hauptprogramm()
         Starten()
-        Assert.That(Warten(Function() Protokoll().Contains("starte") Or Meldung("nicht gefunden")), Protokoll())
-        Assert.That(Protokoll() & String.Join("", Meldungen), Does.Contain("QSTIME10.EXE"))
+        Assert.That(Warten(Function() Protokoll().Contains("starte")), Protokoll() & String.Join(" | ", Meldungen))
+        Assert.That(Protokoll(), Does.Contain("QSTIME10.EXE"))
         Assert.That(RegWert("wizzard"), [Is].EqualTo("1"))
+        Assert.That(Warten(Function() Programme("QSTIME10.EXE").Count > 0), "Hauptprogramm nicht gestartet")
     End Sub
 
     <Test>

@@ -2,7 +2,8 @@
 ''' Startet ein Programm in einem eigenen Prozess wie der Benutzer (für Wege, die mit End den Prozess beenden):
 ''' mono QSYTIME.Tests.exe PROGRAMM [Feld=Wert …]. Die Felder (z. B. strLCKEY211) sind die, die die zweite
 ''' Schlüsseldatei der Installation liefert; ohne sie ist es der Start aus dem README. Meldungsfenster werden
-''' beantwortet (QST_ANTWORTEN=Yes,No,…) und ihr Text steht als "MELDUNG: …" auf der Ausgabe.
+''' beantwortet (QST_ANTWORTEN=Yes,No,…) und ihr Text steht als "MELDUNG: …" auf der Ausgabe. Eingaben in das
+''' erste Fenster: QST_EINGABEN=txtUSR=admin;txtPWD=x;butOK (Steuerelement=Text; ohne "=" wird es geklickt).
 ''' </summary>
 Module Starter
     Sub Main(args() As String)
@@ -15,6 +16,18 @@ Module Starter
             Antworten.Enqueue(CType([Enum].Parse(GetType(DialogResult), strANTWORT), DialogResult))
         Next
         MeldungenBeantworten()
+        Dim strEINGABEN As String = Environment.GetEnvironmentVariable("QST_EINGABEN") & ""
+        Dim timEIN As New Timer With {.Interval = 500, .Enabled = strEINGABEN <> ""}
+        AddHandler timEIN.Tick, Sub()
+                                    If Application.OpenForms.Count = 0 OrElse Not Application.OpenForms(0).Visible Then Exit Sub
+                                    ' nicht aus einem DoEvents heraus, das noch im Laden des Fensters läuft
+                                    If New StackTrace().GetFrames().Any(Function(f) f.GetMethod().Name = "DoEvents") Then Exit Sub
+                                    timEIN.Stop()
+                                    For Each strEIN In strEINGABEN.Split(";"c)
+                                        Dim ctl As Control = Application.OpenForms(0).Controls.Find(strEIN.Split("="c)(0), True)(0)
+                                        If strEIN.Contains("=") Then ctl.Text = strEIN.Split("="c)(1) Else CType(ctl, Button).PerformClick()
+                                    Next
+                                End Sub
         asm.EntryPoint.Invoke(Nothing, New Object() {args.Take(0).ToArray()})
     End Sub
 

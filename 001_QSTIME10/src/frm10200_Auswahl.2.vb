@@ -19,6 +19,8 @@ Partial Public Class frm10200_Auswahl
     ''' process, then the file swap, then exit.
     ''' </summary>
     Private Sub frm1020_Auswahl_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        ' Mono ruft FormClosing beim Application.Exit unten noch einmal auf: nach dem Ja nicht erneut fragen
+        If bolEXIT Then Exit Sub
         ' The flag is set before the question, so it stays True even when the user answers No.
         bolCLOSE = True
         strMELD = "Möchten Sie QUISY Time beenden?"
@@ -89,6 +91,7 @@ Partial Public Class frm10200_Auswahl
         End If
 
         ' Ends the message loop and closes all forms.
+        bolEXIT = True
         Application.Exit()
     End Sub
 

@@ -73,6 +73,7 @@ Partial Public Class frm10200_Auswahl
     ''' on them must allow for Nothing until a value is assigned.
     ''' </summary>
     Dim strMELD As String
-    Dim strSTART As String
+    Dim strSTART As String = "QSTSTR10.exe"
+    Dim bolEXIT As Boolean
 
 End Class
