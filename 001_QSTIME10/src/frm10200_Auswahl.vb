@@ -69,8 +69,8 @@ Partial Public Class frm10200_Auswahl
     Friend WithEvents Label4 As Label
 
     ''' <summary>
-    ''' Dim at class level makes these fields Private; they start as Nothing, so string operations
-    ''' on them must allow for Nothing until a value is assigned.
+    ''' Dim at class level makes these fields Private; strMELD starts as Nothing, strSTART names the
+    ''' starter that FormClosing ends and replaces from UPDATE.
     ''' </summary>
     Dim strMELD As String
     Dim strSTART As String = "QSTSTR10.exe"
