@@ -68,23 +68,13 @@ Public Class frm90100_Hilfe
         Else
             strFrage = "mailto:service@helpdesk.example?subject='QUISY Time / Frage zum Programm'&body='Bitte geben Sie hier Ihre Frage ein'"
         End If
-        If Environment.OSVersion.Platform = PlatformID.Unix Then
-            ' Linux: Mono gibt die Adresse an kein Mailprogramm weiter, das macht xdg-open
-            Diagnostics.Process.Start("xdg-open", """" & strFrage & """")
-        Else
-            Diagnostics.Process.Start(strFrage)
-        End If
+        subSHELLOPEN(strFrage)
     End Sub
 
     Private Sub butHANDBUCH_Click(sender As Object, e As EventArgs) Handles butHANDBUCH.Click
         Dim strPPPathHB As String
         ' strPcPROGPATH = PROGPATH QUISY Time 6 \ QSTIME10.exe
         strPPPathHB = Replace(strPcPROGPATH, "QSTIME10.EXE", "QT_HANDBUCH.PDF")
-        If Environment.OSVersion.Platform = PlatformID.Unix And IO.File.Exists(strPPPathHB) Then
-            ' Linux: Mono gibt die Datei an kein Anzeigeprogramm weiter, das macht xdg-open
-            Diagnostics.Process.Start("xdg-open", """" & strPPPathHB & """")
-        Else
-            Diagnostics.Process.Start(strPPPathHB)
-        End If
+        subSHELLOPEN(strPPPathHB)
     End Sub
 End Class

@@ -194,12 +194,7 @@ Public Class frm1000_Wilkommen
         ' Process.Start opens the PDF with the program Windows has registered for that file type.
         strDATCONV = strPcINSTPATH & "QT_FIRST_STEPS.PDF"
         Try
-            If Environment.OSVersion.Platform = PlatformID.Unix And IO.File.Exists(strDATCONV) Then
-                ' Linux: Mono gibt die Datei an kein Anzeigeprogramm weiter, das macht xdg-open
-                Process.Start("xdg-open", """" & Replace(strDATCONV, "\", "/") & """")
-            Else
-                Process.Start(strDATCONV)
-            End If
+            subSHELLOPEN(strDATCONV)
         Catch ex As Exception
             ' Unter Mono beendet eine nicht abgefangene Ausnahme den Assistenten
             strPcERRMES = "Fehler Anzeige PDF: " & ex.Message & vbLf & "Reason: " & Strings.Right(ex.StackTrace, 50) & vbLf & "Source: " & ex.Source

@@ -185,12 +185,7 @@ Public Class frmMAIN
         ' The PDF is opened with whatever program Windows associates with the file type; it is
         ' expected in the install folder.
         Dim strPC As String = Path.Combine(strPcINSTPATH, "LIZENZ.PDF")
-        If Environment.OSVersion.Platform = PlatformID.Unix And File.Exists(strPC) Then
-            ' Linux: Mono gibt die Datei an kein Anzeigeprogramm weiter, das macht xdg-open
-            System.Diagnostics.Process.Start("xdg-open", """" & strPC & """")
-        Else
-            System.Diagnostics.Process.Start(strPC)
-        End If
+        subSHELLOPEN(strPC)
     End Sub
 
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick

@@ -27,12 +27,7 @@ Public Class frmRECHNUNG
         Dim strEXE As String = System.IO.Path.Combine(strPcINSTPATH, "LIZENZ.PDF")
         ' The shell opens LIZENZ.PDF from strPcINSTPATH with whatever program is registered for
         ' .PDF files.
-        If Environment.OSVersion.Platform = PlatformID.Unix And File.Exists(strEXE) Then
-            ' Linux: Mono gibt die Datei an kein Anzeigeprogramm weiter, das macht xdg-open
-            Process.Start("xdg-open", """" & strEXE & """")
-        Else
-            Process.Start(strEXE)
-        End If
+        subSHELLOPEN(strEXE)
     End Sub
 
     ''' <summary>
