@@ -256,13 +256,7 @@ Public Class QSTFST10Tests
         Aufraeumen_Formulare()
         Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\BRIVIVEL\QSYTIME").SetValue("basepath", strDB)
         QSTIME10.modDECLARATIVES.strLCKEY211 = New String("x"c, 14)
-        Dim frmKW As New QSTIME10.frm10000_Kennwort
-        frmKW.Show()
-        frmKW.txtUSR.Text = "admin"
-        frmKW.txtPWD.Text = "Geheim1"
-        frmKW.butOK.PerformClick()
-        Assert.That(Warten(Function() Application.OpenForms.OfType(Of QSTIME10.frm10200_Auswahl).Any(), 20),
-                    "Hauptmenü nicht geöffnet: " & String.Join(" | ", Meldungen) & String.Join(" | ", Fehler))
+        Assert.That(QSTIME10Anmelden("admin", "Geheim1"), [Is].Not.Null, "Hauptmenü nicht geöffnet: " & String.Join(" | ", Meldungen) & String.Join(" | ", Fehler))
         Assert.That({QSTIME10.modDECLARATIVES.strPcUSER, QSTIME10.modDECLARATIVES.strPcMANR, QSTIME10.modDECLARATIVES.strPcSTORT,
                      QSTIME10.modDECLARATIVES.strPcBTRBEZ}, [Is].EqualTo({"admin", "1", "1", "Krone GmbH"}))
     End Sub

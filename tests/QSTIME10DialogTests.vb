@@ -14,28 +14,16 @@ Public Class QSTIME10DialogTests
 
     <SetUp>
     Public Sub Vorbereiten()
-        ' wie ein neuer Prozess: frische Datenobjekte, die Lizenzprüfung läuft erneut
-        cDB.DB_CLOSE()
-        cDB = New clsDB
-        cMES = New clsMES
-        modLockNET.oLCK1 = Nothing
-        modLockNET.bolPcLIZENZ = True
+        strDIR = QSTIME10Neu()
         intRESP = 0
-        strDIR = NeueInstallation()
         strFIL = Path.Combine(strDIR, "QTMFIL10.accdb")
-        ' QSTIME10 öffnet LOC, MES und TMP im Programmordner: dort frische Kopien
-        For Each strDB In {"QTMLOC10", "QTMMES10", "QTMTMP10"}
-            File.Copy(Path.Combine(strDIR, strDB & ".accdb"), Path.Combine(Application.StartupPath, strDB & ".accdb"), True)
-        Next
-        ' was die zweite Schlüsseldatei liefert: Kunde, Lizenznehmer, Datenbankkennwort (ab Zeichen 15, hier leer)
+        ' was die zweite Schlüsseldatei außerdem liefert: Kunde und Lizenznehmer
         strLCKEY101 = "4711"
         strLCKEY102 = "Krone GmbH"
         strLCKEY103 = "Hauptstr. 1"
         strLCKEY104 = "12345"
         strLCKEY105 = "Berlin"
         strLCKEY106 = "DE"
-        strLCKEY211 = New String("x"c, 14)
-        MeldungenBeantworten()
     End Sub
 
     <TearDown>
@@ -57,11 +45,7 @@ Public Class QSTIME10DialogTests
         Lesen(strFIL, "INSERT INTO tblKennwort (KWNAME, KWKENN, KWMANR, KWSTORT) VALUES ('admin', 'Start12', '1', '1')")
         Lesen(strFIL, "INSERT INTO tblParameter (PFMANR, PFSTORT, PFPENR, PFSTDKAL, PFBUNR, PFINTVAL, PFFREISA, PFFREISO, PFFREIFT, " &
               "PFSMTP, PFEMUSR, PFEMPWD, PFEMPORT, PFEMEIG, PFEMSSL) VALUES ('1', '1', 1, 1, 1, 5, 1, 1, 1, '127.0.0.1', 'zeit@krone.example', 'Mail-Kennwort', '25', '', 1)")
-        Dim frm As New frm10000_Kennwort
-        frm.Show()
-        frm.txtUSR.Text = "admin"
-        frm.txtPWD.Text = "Start12"
-        frm.butOK.PerformClick()
+        QSTIME10Anmelden("admin", "Start12")
         Assert.That(strPcUSER, [Is].EqualTo("admin"), String.Join(" / ", Meldungen))
     End Sub
 

@@ -5,40 +5,17 @@ Imports QSTIME10
 Public Class QSTIME10StartTests
     Private strDIR As String
     Private strFIL As String
-    Private frmKW As frm10000_Kennwort
 
     <SetUp>
     Public Sub Vorbereiten()
-        NeuerProzess()
-        strDIR = NeueInstallation()
+        strDIR = QSTIME10Neu()
         strFIL = Path.Combine(strDIR, "QTMFIL10.accdb")
-        ' LOC, MES und TMP öffnet QSTIME10 im Programmordner (progpath): frische Dateien dorthin
-        For Each strDB In {"QTMLOC10", "QTMMES10", "QTMTMP10"}
-            File.Copy(Path.Combine(strDIR, strDB & ".accdb"), Path.Combine(Application.StartupPath, strDB & ".accdb"), True)
-        Next
         ' was der Assistent (QSTFST10) anlegt: Mandant, Standort, Parameter und die Anmeldung admin
         Lesen(strFIL, "INSERT INTO tblMandant (MANR, MABEZ) VALUES ('1', 'Krone GmbH')")
         Lesen(strFIL, "INSERT INTO tblStandort (SONR, SOBEZ, SOBULA) VALUES ('1', 'Hamburg', 'HH')")
         Lesen(strFIL, "INSERT INTO tblParameter (PFMANR, PFSTORT, PFPENR, PFSTDKAL, PFBUNR, PFINTVAL, PFFREISA, PFFREISO, PFFREIFT) " &
               "VALUES ('1', '1', 1, 1, 1, 5, -1, -1, -1)")
         Lesen(strFIL, "INSERT INTO tblKennwort (KWNAME, KWKENN, KWMANR, KWSTORT) VALUES ('admin', 'Geheim', '1', '1')")
-        Dim strDAT As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "sevLock", "FirstUse.txt")
-        Directory.CreateDirectory(Path.GetDirectoryName(strDAT))
-        File.WriteAllText(strDAT, Today.ToString("yyyy-MM-dd")) ' erster Nutzungstag: keine Warnung
-        ' was die zweite Schlüsseldatei liefert: das Datenbankkennwort ab dem 15. Zeichen (hier leer)
-        strLCKEY211 = New String("x"c, 14)
-        MeldungenBeantworten()
-    End Sub
-
-    ''' <summary>Wie in einem neuen Prozess: Verbindungen zu, die Lizenzprüfung läuft erneut.</summary>
-    Private Sub NeuerProzess()
-        Application.DoEvents() ' holt die Quit-Nachricht eines Application.Exit ab (Mono), sonst endet der nächste Dialog sofort
-        cDB.conMES.Close()
-        cDB = New clsDB
-        modLockNET.oLCK1 = Nothing
-        modLockNET.oLCK2 = Nothing
-        modLockNET.bolPcLIZENZ = True
-        strLCKEY100 = "<SEVLOCK_LICENSE_KEY>"
     End Sub
 
     <TearDown>
@@ -57,25 +34,15 @@ Public Class QSTIME10StartTests
         Return Application.OpenForms.OfType(Of frm10200_Auswahl).FirstOrDefault()
     End Function
 
-    Private Function Anmelden(strUSR As String, strPWD As String) As frm10200_Auswahl
-        frmKW = New frm10000_Kennwort
-        frmKW.Show()
-        frmKW.txtUSR.Text = strUSR
-        frmKW.txtPWD.Text = strPWD
-        frmKW.butOK.PerformClick()
-        Warten(Function() Auswahl() IsNot Nothing, 10)
-        Return Auswahl()
-    End Function
-
     <Test>
     Public Sub Anmeldung_aktualisiert_die_Datenbank_und_oeffnet_die_Hauptauswahl()
         Lesen(strFIL, "INSERT INTO tblZeitmodell (ZMMANR, ZMSTORT, ZMNR, ZMBEZ) VALUES ('1', '1', 'VZ', 'Vollzeit')")
         Lesen(strFIL, "INSERT INTO tblZeitmodellTag (ZTZMLFD, ZTTAG, ZTAZ) VALUES (1, 1, 8), (1, 2, 8), (1, 3, 8), (1, 4, 8), (1, 5, 8)")
         Lesen(strFIL, "INSERT INTO tblPersonal (PNMANR, PNSTORT, PNNR, PNAKTIV, PNNACH, PNZMNR) VALUES ('1', '1', '100', -1, 'Muster', 'VZ')")
-        Dim frm As frm10200_Auswahl = Anmelden("admin", "Geheim")
+        Dim frm As frm10200_Auswahl = QSTIME10Anmelden("admin", "Geheim")
         Assert.That(frm, [Is].Not.Null, String.Join(" | ", Meldungen))
         Assert.That(frm.lbl02.Text, [Is].EqualTo("Krone GmbH in " & vbCrLf & "Hamburg"))
-        Assert.That(frmKW.IsDisposed)
+        Assert.That(Application.OpenForms.OfType(Of frm10000_Kennwort).Any(), [Is].False)
         Assert.That(Meldungen, [Is].Empty)
         ' DB_OPEN: neue Tabellen und Felder, Sollzeit einmalig in Minuten
         Assert.That(Lesen(strFIL, "SELECT name FROM sqlite_master WHERE name = 'tblProtokollDSGVO'").Rows.Count, [Is].EqualTo(1))
@@ -109,7 +76,7 @@ Public Class QSTIME10StartTests
 
     <Test>
     Public Sub Haken_Assistent_startet_QSTFST10()
-        frmKW = New frm10000_Kennwort
+        Dim frmKW As New frm10000_Kennwort
         frmKW.Show()
         frmKW.CBXWIZZ.Checked = True
         frmKW.butOK.PerformClick()
@@ -150,7 +117,7 @@ Public Class QSTIME10StartTests
 
     <Test>
     Public Sub Hauptauswahl_oeffnet_jede_Maske_nach_der_Zugriffspruefung()
-        Dim f As frm10200_Auswahl = Anmelden("admin", "Geheim")
+        Dim f As frm10200_Auswahl = QSTIME10Anmelden("admin", "Geheim")
         ' AUFTRÄGE (BUT45, tsAUFTRAG) und AUFTRAGSZEITEN (BUT76) sind im Designer abgeschaltet
         Dim lstFEHLER As New List(Of String) From {
             Oeffnet(f, GetType(frm20140_Abteilungen), f.BUT11, f.BUT22, f.BUT32),
@@ -204,7 +171,7 @@ Public Class QSTIME10StartTests
         Directory.CreateDirectory(Path.GetDirectoryName(strNEU))
         File.WriteAllText(strNEU, "neu")
         Try
-            Dim frm As frm10200_Auswahl = Anmelden("admin", "Geheim")
+            Dim frm As frm10200_Auswahl = QSTIME10Anmelden("admin", "Geheim")
             Antworten.Enqueue(DialogResult.No)
             frm.BUTH05.PerformClick()
             Antworten.Enqueue(DialogResult.No)
@@ -216,8 +183,8 @@ Public Class QSTIME10StartTests
             Assert.That(frm.IsDisposed And Meldungen.Count = 3, String.Join(" | ", Meldungen))
             ' die neue Fassung des Starters aus UPDATE ersetzt ihn
             Assert.That(File.ReadAllText(strSTR), [Is].EqualTo("neu"))
-            NeuerProzess()
-            frm = Anmelden("admin", "Geheim")
+            QSTIME10NeuerProzess()
+            frm = QSTIME10Anmelden("admin", "Geheim")
             Meldungen.Clear()
             Antworten.Enqueue(DialogResult.Yes)
             frm.Close()
@@ -240,7 +207,7 @@ Public Class QSTIME10StartTests
                                          f.Close()
                                      Next
                                  End Sub
-            Anmelden("admin", "Geheim")
+            QSTIME10Anmelden("admin", "Geheim")
             Assert.That(Warten(Function() bolPOPUP, 10), "kein Hinweis auf Urlaubsanträge")
         End Using
     End Sub

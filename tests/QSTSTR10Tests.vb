@@ -7,7 +7,6 @@ Public Class QSTSTR10Tests
     <SetUp>
     Public Sub Vorbereiten()
         strDIR = NeueInstallation("1")
-        SetzeTageSeitErsterNutzung(0)
     End Sub
 
     <TearDown>
@@ -33,12 +32,6 @@ Public Class QSTSTR10Tests
         Dim strDAT As String = Path.Combine(Application.StartupPath, "PROTOKOLL_UPDATE.TXT")
         Return If(File.Exists(strDAT), File.ReadAllText(strDAT), "")
     End Function
-
-    Private Sub SetzeTageSeitErsterNutzung(intTAGE As Integer)
-        Dim strDAT As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "sevLock", "FirstUse.txt")
-        Directory.CreateDirectory(Path.GetDirectoryName(strDAT))
-        File.WriteAllText(strDAT, Today.AddDays(-intTAGE).ToString("yyyy-MM-dd"))
-    End Sub
 
     <Test>
     Public Sub Erststart_spielt_Updates_ein_und_startet_den_Assistenten()

@@ -42,9 +42,55 @@ Public Module TestHelper
         regKEY.SetValue("wizzard", strWIZZARD)
         regKEY.Close()
         Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run").Close()
+        SetzeTageSeitErsterNutzung(0)
         Meldungen.Clear()
         Fehler.Clear()
         Return strDIR
+    End Function
+
+    ''' <summary>Erster Nutzungstag, den der sevLock-Platzhalter für DaysUsed zählt.</summary>
+    Public Sub SetzeTageSeitErsterNutzung(intTAGE As Integer)
+        Dim strDAT As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "sevLock", "FirstUse.txt")
+        Directory.CreateDirectory(Path.GetDirectoryName(strDAT))
+        File.WriteAllText(strDAT, Today.AddDays(-intTAGE).ToString("yyyy-MM-dd"))
+    End Sub
+
+    ''' <summary>
+    ''' QSTIME10 wie in einem neuen Prozess, hinter der Lizenzprüfung: Datenobjekte neu, die Prüfung läuft erneut,
+    ''' frische Datenbanken (LOC, MES und TMP öffnet es im Programmordner) und das Datenbankkennwort, das die zweite
+    ''' Schlüsseldatei liefert (ab dem 15. Zeichen, hier leer). Gibt den Datenbankordner zurück.
+    ''' </summary>
+    Public Function QSTIME10Neu() As String
+        QSTIME10NeuerProzess()
+        Dim strDIR As String = NeueInstallation()
+        For Each strDB In {"QTMLOC10", "QTMMES10", "QTMTMP10"}
+            File.Copy(Path.Combine(strDIR, strDB & ".accdb"), Path.Combine(Application.StartupPath, strDB & ".accdb"), True)
+        Next
+        QSTIME10.modDECLARATIVES.strLCKEY211 = New String("x"c, 14)
+        MeldungenBeantworten()
+        Return strDIR
+    End Function
+
+    Public Sub QSTIME10NeuerProzess()
+        Application.DoEvents() ' holt die Quit-Nachricht eines Application.Exit ab (Mono), sonst endet der nächste Dialog sofort
+        QSTIME10.cDB.DB_CLOSE()
+        QSTIME10.cDB.conMES.Close()
+        QSTIME10.cDB = New QSTIME10.clsDB
+        QSTIME10.cMES = New QSTIME10.clsMES
+        QSTIME10.modLockNET.oLCK1 = Nothing
+        QSTIME10.modLockNET.oLCK2 = Nothing
+        QSTIME10.modLockNET.bolPcLIZENZ = True
+    End Sub
+
+    ''' <summary>Meldet sich über die Anmeldemaske von QSTIME10 an; gibt die Hauptauswahl zurück (Nothing, wenn sie nicht kommt).</summary>
+    Public Function QSTIME10Anmelden(strUSR As String, strPWD As String) As QSTIME10.frm10200_Auswahl
+        Dim frmKW As New QSTIME10.frm10000_Kennwort
+        frmKW.Show()
+        frmKW.txtUSR.Text = strUSR
+        frmKW.txtPWD.Text = strPWD
+        frmKW.butOK.PerformClick()
+        Warten(Function() Application.OpenForms.OfType(Of QSTIME10.frm10200_Auswahl).Any(), 20)
+        Return Application.OpenForms.OfType(Of QSTIME10.frm10200_Auswahl).FirstOrDefault()
     End Function
 
     ''' <summary>Wurzel des SFTP-Servers der Tests (tests/run.sh: sshd, Benutzer qsftp, chroot).</summary>
