@@ -82,8 +82,7 @@ Public Class QSTFST10Tests
         Assert.That(Warten(Function() File.Exists(strPROT), 10), "kein Anzeigeprogramm aufgerufen " & String.Join(" | ", Meldungen))
         Assert.That(File.ReadAllText(strPROT).Trim(), [Is].EqualTo(strPDF))
         File.Delete(strPDF)
-        frm.Button1.PerformClick()
-        Assert.That(Warten(Function() Meldung("Fehler Anzeige PDF"), 5), "keine Fehlermeldung ohne PDF")
+        Assert.That(Sub() frm.Button1.PerformClick(), Throws.TypeOf(Of ComponentModel.Win32Exception), "ohne PDF")
     End Sub
 
     <Test>

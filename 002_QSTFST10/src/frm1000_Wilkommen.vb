@@ -193,13 +193,7 @@ Public Class frm1000_Wilkommen
 
         ' Process.Start opens the PDF with the program Windows has registered for that file type.
         strDATCONV = strPcINSTPATH & "QT_FIRST_STEPS.PDF"
-        Try
-            subSHELLOPEN(strDATCONV)
-        Catch ex As Exception
-            ' Unter Mono beendet eine nicht abgefangene Ausnahme den Assistenten
-            strPcERRMES = "Fehler Anzeige PDF: " & ex.Message & vbLf & "Reason: " & Strings.Right(ex.StackTrace, 50) & vbLf & "Source: " & ex.Source
-            MessageBox.Show(strPcERRMES, "QUISY Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
+        subSHELLOPEN(strDATCONV)
 
     End Sub
 
