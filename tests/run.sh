@@ -36,10 +36,10 @@ export HOME=$(mktemp -d) TMPDIR=$(mktemp -d)
 cp -r "$runner"/. "$HOME/QUISYTIME"/
 rc=0
 MONO_IOMAP=all LANG=de_DE.UTF-8 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$HOME/QUISYTIME/nunit3-console.exe" --inprocess \
-  tests/bin/Debug/net48/QSYTIME.Tests.exe "$@" --result=/tmp/qst_TestResult.xml --labels=Before || rc=$?
+  tests/bin/Debug/net48/QSYTIME.Tests.exe "$@" --result=$TMPDIR/TestResult.xml --labels=Before || rc=$?
 python3 - <<PY
 import xml.etree.ElementTree as E
-r=E.parse('/tmp/qst_TestResult.xml').getroot()
+r=E.parse('$TMPDIR/TestResult.xml').getroot()
 print(f"{r.get('passed')} passed, {r.get('failed')} failed, {r.get('skipped')} skipped")
 PY
 exit $rc

@@ -1,4 +1,4 @@
-Imports System.Data
+﻿Imports System.Data
 Imports System.Data.OleDb
 Imports System.Data.Odbc
 Imports Microsoft.VisualBasic.Strings
@@ -262,8 +262,10 @@ Partial Public Class clsDB
                                         conZMT.Open()
                                         ' CInt turns the scalar sum into a whole number before it
                                         ' is stored in dblZEIT, so the decimal part of the
-                                        ' formatted value below is "00".
-                                        dblZEIT = CInt(conXSQL.ExecuteScalar)
+                                        ' formatted value below is "00"; a model without days (or no
+                                        ' model) sums to NULL, that is 0 hours.
+                                        Dim objSUMME As Object = conXSQL.ExecuteScalar
+                                        dblZEIT = If(IsDBNull(objSUMME), 0, CInt(objSUMME))
                                         conXSQL.Dispose()
                                         conZMT.Close()
                                         conZMT.Dispose()

@@ -459,9 +459,9 @@ Partial Public Class frm20170_Personal
     End Sub
 
     Private Sub butHINW2_Click(sender As Object, e As EventArgs) Handles butHINW2.Click
-        ' Process.Start with a web address hands it to the shell, which opens the help page in the
+        ' subSHELLOPEN hands the web address to the shell, which opens the help page in the
         ' default browser.
-        Process.Start("https://timeapp.example/haeufig-gestellte-fragen/berechnung-der-urlaubstage-im-minijob-und-bei-teilzeitkraeften")
+        subSHELLOPEN("https://timeapp.example/haeufig-gestellte-fragen/berechnung-der-urlaubstage-im-minijob-und-bei-teilzeitkraeften")
     End Sub
 
 

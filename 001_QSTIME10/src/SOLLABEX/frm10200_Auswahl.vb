@@ -159,13 +159,13 @@ Partial Public Class frm10200_Auswahl
     '---------------------------------------------------------------
     Private Sub BUTH06_Click(sender As Object, e As EventArgs) Handles BUTH06.Click
         '---------------------------------------------------------------
-        Process.Start("https://zeiterfassung.example/haeufig-gestellte-fragen")
+        subSHELLOPEN("https://zeiterfassung.example/haeufig-gestellte-fragen")
 
     End Sub
     '---------------------------------------------------------------
     Private Sub BUTH07_Click(sender As Object, e As EventArgs) Handles BUTH07.Click
         '---------------------------------------------------------------
-        Process.Start("https://zeiterfassung.example/grundschulung")
+        subSHELLOPEN("https://zeiterfassung.example/grundschulung")
     End Sub
 
     Private Sub ContextMenuStrip2_Opening(sender As Object, e As CancelEventArgs) Handles ContextMenuStrip2.Opening
