@@ -10,7 +10,6 @@ Imports QSTIME10
 Public Class QSTIME10DialogTests
     Private strDIR As String
     Private strFIL As String
-    Private lstTIMER As New List(Of Timer)
 
     <SetUp>
     Public Sub Vorbereiten()
@@ -28,7 +27,7 @@ Public Class QSTIME10DialogTests
 
     <TearDown>
     Public Sub Aufraeumen()
-        lstTIMER.ForEach(Sub(t) t.Dispose())
+        FensterAktionenBeenden()
         For Each frm In Application.OpenForms.Cast(Of Form).ToList()
             frm.Dispose()
         Next
@@ -38,45 +37,9 @@ Public Class QSTIME10DialogTests
         Next
     End Sub
 
-    ''' <summary>Meldet admin über die Anmeldemaske an; Zeilen, wie sie der Start-Assistent (QSTFST10) schreibt.</summary>
-    Private Sub Anmelden()
-        Lesen(strFIL, "INSERT INTO tblMandant (MANR, MABEZ) VALUES ('1', 'Krone GmbH'), ('2', 'Linde AG')")
-        Lesen(strFIL, "INSERT INTO tblStandort (SONR, SOBEZ, SOBULA) VALUES ('1', 'Berlin', 'BE')")
-        Lesen(strFIL, "INSERT INTO tblKennwort (KWNAME, KWKENN, KWMANR, KWSTORT) VALUES ('admin', 'Start12', '1', '1')")
-        Lesen(strFIL, "INSERT INTO tblParameter (PFMANR, PFSTORT, PFPENR, PFSTDKAL, PFBUNR, PFINTVAL, PFFREISA, PFFREISO, PFFREIFT, " &
-              "PFSMTP, PFEMUSR, PFEMPWD, PFEMPORT, PFEMEIG, PFEMSSL) VALUES ('1', '1', 1, 1, 1, 5, 1, 1, 1, '127.0.0.1', 'zeit@krone.example', 'Mail-Kennwort', '25', '', 1)")
-        QSTIME10Anmelden("admin", "Start12")
-        Assert.That(strPcUSER, [Is].EqualTo("admin"), String.Join(" / ", Meldungen))
-    End Sub
-
-    Private Function Menue() As frm10200_Auswahl
-        Return Application.OpenForms.OfType(Of frm10200_Auswahl).Single()
-    End Function
-
-    ''' <summary>Handelt im nächsten Fenster vom Typ T (auch modal), sobald aktion True gibt.</summary>
-    Private Sub ImFenster(Of T As Form)(aktion As Func(Of T, Boolean))
-        Dim tim As New Timer With {.Interval = 100}
-        lstTIMER.Add(tim)
-        AddHandler tim.Tick, Sub()
-                                 Dim frm As T = Application.OpenForms.OfType(Of T).FirstOrDefault()
-                                 If frm Is Nothing OrElse Not frm.Visible Then Return
-                                 tim.Stop()
-                                 If aktion(frm) Then tim.Dispose() Else tim.Start()
-                             End Sub
-        tim.Start()
-    End Sub
-
-    ''' <summary>Doppelklick (oder Klick) auf die Zeile des Rasters, deren erste Spalte strWERT hat.</summary>
-    Private Sub Klicken(dgv As DataGridView, strWERT As String, Optional strEREIGNIS As String = "OnCellDoubleClick")
-        Dim intZEILE As Integer = dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = strWERT).Index
-        dgv.CurrentCell = dgv(0, intZEILE)
-        GetType(DataGridView).GetMethod(strEREIGNIS, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-            Invoke(dgv, {New DataGridViewCellEventArgs(0, intZEILE)})
-    End Sub
-
     <Test>
     Public Sub Suchdialog_filtert_und_gibt_die_Wahl_zurueck()
-        Anmelden()
+        AdminAnmelden(strFIL)
         Lesen(strFIL, "INSERT INTO tblAbteilung (ABMANR, ABSTORT, ABNR, ABBEZ) VALUES ('1', '1', '10', 'Lager'), ('2', '1', '20', 'Fremd')")
         Lesen(strFIL, "INSERT INTO tblKostenstelle (KSMANR, KSSTORT, KSNR, KSBEZ) VALUES ('1', '1', '100', 'Verwaltung')")
         Lesen(strFIL, "INSERT INTO tblZeitmodell (ZMMANR, ZMSTORT, ZMNR, ZMBEZ) VALUES ('1', '1', '1', 'Vollzeit')")
@@ -116,7 +79,7 @@ Public Class QSTIME10DialogTests
         Dim intPORT As Integer = CType(lis.LocalEndpoint, IPEndPoint).Port
         lis.Stop()
         Using smtp As New SmtpSink(intPORT)
-            Anmelden()
+            AdminAnmelden(strFIL)
             Lesen(strFIL, "UPDATE tblParameter SET PFEMPORT = ?, PFEMAUTH = 1", CStr(intPORT))
             Lesen(strFIL, "INSERT INTO tblKennwort (KWNAME, KWKENN, KWMANR, KWSTORT) VALUES ('meier', 'Sommer24', '1', '1')")
             Lesen(Path.Combine(Application.StartupPath, "QTMMES10.accdb"), "INSERT INTO tblMessage (MESOBJ, MESNR, MESTYP, MESHED, MESTX, " &
@@ -153,7 +116,7 @@ Public Class QSTIME10DialogTests
 
     <Test>
     Public Sub Druckvorschau_zeigt_Zeilen_und_Variablen_des_Berichts()
-        Anmelden()
+        AdminAnmelden(strFIL)
         ' FIL: Mandantenliste über DRUCKEN in frm20110
         Menue().tsMANDANT.PerformClick()
         Application.OpenForms.OfType(Of frm20110_Mandanten).Single().BUTH04.PerformClick()
@@ -182,7 +145,7 @@ Public Class QSTIME10DialogTests
 
     <Test>
     Public Sub Hilfe_zeigt_Datenbank_startet_Handbuch_Fernwartung_und_Mail_und_merkt_sich_die_Lage()
-        Anmelden()
+        AdminAnmelden(strFIL)
         Dim frm As New frm90100_Hilfe
         frm.Show()
         Assert.That(frm.lblBASEPATH.Text, [Is].EqualTo(strFIL))
@@ -214,7 +177,7 @@ Public Class QSTIME10DialogTests
 
     <Test>
     Public Sub Benutzerkonten_anlegen_aendern_loeschen_admin_bleibt()
-        Anmelden()
+        AdminAnmelden(strFIL)
         Menue().tsKENNWORT.PerformClick()
         Dim frm As frm20107_Kennwörter = Application.OpenForms.OfType(Of frm20107_Kennwörter).Single()
         frm.txtKWNAME.Text = "meier"

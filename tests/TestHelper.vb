@@ -93,6 +93,50 @@ Public Module TestHelper
         Return Application.OpenForms.OfType(Of QSTIME10.frm10200_Auswahl).FirstOrDefault()
     End Function
 
+    ''' <summary>Meldet admin (Start12) über die Anmeldemaske an; Mandanten 1/2, Standort 1 und Parameter, wie sie der Start-Assistent (QSTFST10) schreibt.</summary>
+    Public Sub AdminAnmelden(strFIL As String)
+        Lesen(strFIL, "INSERT INTO tblMandant (MANR, MABEZ) VALUES ('1', 'Krone GmbH'), ('2', 'Linde AG')")
+        Lesen(strFIL, "INSERT INTO tblStandort (SONR, SOBEZ, SOBULA) VALUES ('1', 'Berlin', 'BE')")
+        Lesen(strFIL, "INSERT INTO tblKennwort (KWNAME, KWKENN, KWMANR, KWSTORT) VALUES ('admin', 'Start12', '1', '1')")
+        Lesen(strFIL, "INSERT INTO tblParameter (PFMANR, PFSTORT, PFPENR, PFSTDKAL, PFBUNR, PFINTVAL, PFFREISA, PFFREISO, PFFREIFT, " &
+              "PFSMTP, PFEMUSR, PFEMPWD, PFEMPORT, PFEMEIG, PFEMSSL) VALUES ('1', '1', 1, 1, 1, 5, 1, 1, 1, '127.0.0.1', 'zeit@krone.example', 'Mail-Kennwort', '25', '', 1)")
+        QSTIME10Anmelden("admin", "Start12")
+        Assert.That(QSTIME10.strPcUSER, [Is].EqualTo("admin"), String.Join(" / ", Meldungen))
+    End Sub
+
+    Public Function Menue() As QSTIME10.frm10200_Auswahl
+        Return Application.OpenForms.OfType(Of QSTIME10.frm10200_Auswahl).Single()
+    End Function
+
+    Private lstTIMER As New List(Of Timer)
+
+    ''' <summary>Handelt im nächsten Fenster vom Typ T (auch modal), sobald aktion True gibt.</summary>
+    Public Sub ImFenster(Of T As Form)(aktion As Func(Of T, Boolean))
+        Dim tim As New Timer With {.Interval = 100}
+        lstTIMER.Add(tim)
+        AddHandler tim.Tick, Sub()
+                                 Dim frm As T = Application.OpenForms.OfType(Of T).FirstOrDefault()
+                                 If frm Is Nothing OrElse Not frm.Visible Then Return
+                                 tim.Stop()
+                                 If aktion(frm) Then tim.Dispose() Else tim.Start()
+                             End Sub
+        tim.Start()
+    End Sub
+
+    ''' <summary>Beendet die Fensteraktionen, die noch warten (TearDown).</summary>
+    Public Sub FensterAktionenBeenden()
+        lstTIMER.ForEach(Sub(t) t.Dispose())
+        lstTIMER.Clear()
+    End Sub
+
+    ''' <summary>Doppelklick (oder Klick) auf die Zeile des Rasters, deren erste Spalte strWERT hat.</summary>
+    Public Sub Klicken(dgv As DataGridView, strWERT As String, Optional strEREIGNIS As String = "OnCellDoubleClick")
+        Dim intZEILE As Integer = dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = strWERT).Index
+        dgv.CurrentCell = dgv(0, intZEILE)
+        GetType(DataGridView).GetMethod(strEREIGNIS, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(dgv, {New DataGridViewCellEventArgs(0, intZEILE)})
+    End Sub
+
     ''' <summary>Wurzel des SFTP-Servers der Tests (tests/run.sh: sshd, Benutzer qsftp, chroot).</summary>
     Public Const SftpWurzel As String = "/srv/qsftp"
 
