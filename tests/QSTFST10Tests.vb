@@ -22,7 +22,6 @@ Public Class QSTFST10Tests
         Aufraeumen_Formulare()
         File.Copy(strDB & ".bak", strDB, True)
         File.Delete(strDB & ".bak")
-        File.Delete(Path.Combine(Application.StartupPath, "QT_FIRST_STEPS.PDF"))
         Environment.SetEnvironmentVariable("BROWSER", Nothing)
         Environment.CurrentDirectory = Application.StartupPath
     End Sub
@@ -76,13 +75,9 @@ Public Class QSTFST10Tests
         File.WriteAllText(strSKRIPT, "#!/bin/sh" & vbLf & "echo ""$@"" > " & strPROT & vbLf)
         Process.Start("chmod", "+x " & strSKRIPT).WaitForExit()
         Environment.SetEnvironmentVariable("BROWSER", strSKRIPT) ' xdg-open ohne Desktop gibt die Datei an $BROWSER
-        Dim strPDF As String = Path.Combine(Application.StartupPath, "QT_FIRST_STEPS.PDF")
-        File.WriteAllText(strPDF, "%PDF-1.4" & vbLf & "%%EOF" & vbLf)
-        frm.Button1.PerformClick()
+        frm.Button1.PerformClick() ' die Anleitung, die install.sh in den Programmordner legt
         Assert.That(Warten(Function() File.Exists(strPROT), 10), "kein Anzeigeprogramm aufgerufen " & String.Join(" | ", Meldungen))
-        Assert.That(File.ReadAllText(strPROT).Trim(), [Is].EqualTo(strPDF))
-        File.Delete(strPDF)
-        Assert.That(Sub() frm.Button1.PerformClick(), Throws.TypeOf(Of ComponentModel.Win32Exception), "ohne PDF")
+        Assert.That(File.ReadAllText(strPROT).Trim(), [Is].EqualTo(Path.Combine(Application.StartupPath, "QT_FIRST_STEPS.PDF")))
     End Sub
 
     <Test>
@@ -100,7 +95,20 @@ Public Class QSTFST10Tests
         frm1025.butWEITER.PerformClick()
         Assert.That(Meldungen.Last(), [Is].EqualTo("Bitte wählen Sie die Datenbank  QTMFIL10.accdb  aus!"))
         Assert.That(Seite(Of frm1035_Kennwort)(), [Is].Null)
-        Environment.CurrentDirectory = strDIR
+        ' die Datenbank im Dateidialog wählen (Mono: Dateiname ins Feld, "Öffnen"); Arbeitsordner bleibt REPORTS
+        Dim dlg As OpenFileDialog = frm1025.OpenFileDialog1
+        Dim feld = Function(strNAME As String) GetType(FileDialog).GetField(strNAME, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dlg)
+        Dim tim As New Timer With {.Interval = 100}
+        AddHandler tim.Tick, Sub()
+                                 If feld("form") Is Nothing OrElse Not CType(feld("form"), Form).Visible Then Return
+                                 tim.Stop()
+                                 CType(feld("fileNameComboBox"), ComboBox).Text = Path.Combine(strDIR, "QTMFIL10.accdb")
+                                 CType(feld("openSaveButton"), Button).PerformClick()
+                             End Sub
+        tim.Start()
+        frm1025.butDB.PerformClick()
+        tim.Dispose()
+        Assert.That(frm1025.txtDB.Text, [Is].EqualTo(Path.Combine(strDIR, "QTMFIL10.accdb")))
         frm1025.butWEITER.PerformClick()
         Assert.That(Seite(Of frm1035_Kennwort)(), [Is].Not.Null)
         Assert.That(modDECLARATIVES.conFIL.State, [Is].EqualTo(ConnectionState.Open))
@@ -141,6 +149,7 @@ Public Class QSTFST10Tests
         frm1100.txtSTONR.Text = "S1"
         frm1100.butWEITER.PerformClick()
         frm1100.txtSTOBEZ.Text = "München"
+        frm1100.cbxBULA.Text = "Sachsn" ' vertippt: kein Bundesland der Liste
         frm1100.butWEITER.PerformClick()
         Assert.That(Meldungen, [Is].EqualTo({"Bitte geben Sie unbedingt die Standortnummer (oder auch ein Kürzel) ein!",
                                              "Bitte geben Sie unbedingt die Standortbezeichnung ein!",

@@ -38,7 +38,9 @@ Public Class QSTIME10StartTests
     Public Sub Anmeldung_aktualisiert_die_Datenbank_und_oeffnet_die_Hauptauswahl()
         Lesen(strFIL, "INSERT INTO tblZeitmodell (ZMMANR, ZMSTORT, ZMNR, ZMBEZ) VALUES ('1', '1', 'VZ', 'Vollzeit')")
         Lesen(strFIL, "INSERT INTO tblZeitmodellTag (ZTZMLFD, ZTTAG, ZTAZ) VALUES (1, 1, 8), (1, 2, 8), (1, 3, 8), (1, 4, 8), (1, 5, 8)")
-        Lesen(strFIL, "INSERT INTO tblPersonal (PNMANR, PNSTORT, PNNR, PNAKTIV, PNNACH, PNZMNR) VALUES ('1', '1', '100', -1, 'Muster', 'VZ')")
+        Lesen(strFIL, "INSERT INTO tblZeitmodell (ZMMANR, ZMSTORT, ZMNR, ZMBEZ) VALUES ('1', '1', 'TZ', 'ohne Tage')")
+        Lesen(strFIL, "INSERT INTO tblPersonal (PNMANR, PNSTORT, PNNR, PNAKTIV, PNNACH, PNZMNR) VALUES ('1', '1', '100', -1, 'Muster', 'VZ'), " &
+              "('1', '1', '101', -1, 'Modell ohne Tage', 'TZ'), ('1', '1', '102', -1, 'ohne Modell', NULL)")
         Dim frm As frm10200_Auswahl = QSTIME10Anmelden("admin", "Geheim")
         Assert.That(frm, [Is].Not.Null, String.Join(" | ", Meldungen))
         Assert.That(frm.lbl02.Text, [Is].EqualTo("Krone GmbH in " & vbCrLf & "Hamburg"))
@@ -46,7 +48,7 @@ Public Class QSTIME10StartTests
         Assert.That(Meldungen, [Is].Empty)
         ' DB_OPEN: neue Tabellen und Felder, Sollzeit einmalig in Minuten
         Assert.That(Lesen(strFIL, "SELECT name FROM sqlite_master WHERE name = 'tblProtokollDSGVO'").Rows.Count, [Is].EqualTo(1))
-        Assert.That(Lesen(strFIL, "SELECT PNWOAZ, PNUEAUS12 FROM tblPersonal").Rows(0)(0), [Is].EqualTo(2400))
+        Assert.That(Lesen(strFIL, "SELECT PNWOAZ FROM tblPersonal ORDER BY PNNR").Rows.Cast(Of DataRow).Select(Function(r) r(0)), [Is].EqualTo({2400, 0, 0}))
         Assert.That(Lesen(Path.Combine(Application.StartupPath, "QTMTMP10.accdb"), "SELECT ATDATUM FROM ttmpAnwesendTag").Columns.Count, [Is].EqualTo(1))
     End Sub
 

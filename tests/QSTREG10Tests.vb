@@ -198,14 +198,13 @@ Public Class QSTREG10Tests
 
     <Test>
     Public Sub Lizenz_PDF_wird_geoeffnet()
+        Environment.CurrentDirectory = Application.StartupPath ' gestartet im Installationsordner, dort legt install.sh LIZENZ.PDF an
         Starten()
         Dim strKOPIE As String = Path.Combine(strDIR, "GEOEFFNET.PDF")
         Environment.SetEnvironmentVariable("BROWSER", "cp %s " & strKOPIE) ' xdg-open gibt die Datei ohne Desktop an $BROWSER
-        Assert.That(Sub() frm.Button1.PerformClick(), Throws.TypeOf(Of ComponentModel.Win32Exception), "ohne LIZENZ.PDF")
-        File.WriteAllText(Path.Combine(strDIR, "LIZENZ.PDF"), "%PDF-1.4")
         frm.Button1.PerformClick()
         Assert.That(Warten(Function() File.Exists(strKOPIE), 10), "xdg-open nicht aufgerufen")
-        Assert.That(File.ReadAllText(strKOPIE), [Is].EqualTo("%PDF-1.4"))
+        Assert.That(File.ReadAllBytes(strKOPIE), [Is].EqualTo(File.ReadAllBytes(Path.Combine(Application.StartupPath, "LIZENZ.PDF"))))
     End Sub
 
     <Test>

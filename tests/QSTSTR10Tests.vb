@@ -67,8 +67,10 @@ Public Class QSTSTR10Tests
         File.WriteAllText(Path.Combine(strUPD, "QST_TEST_NEU2.TXT"), "neu2")
         File.WriteAllText(Path.Combine(SftpWurzel, strKDNR, "OK.TXT"), "v2")
         File.WriteAllText(Path.Combine(SftpWurzel, strKDNR, QSTSTR10.modLockNET.strPcFTPCHK), "")
-        Directory.CreateDirectory(Path.Combine(Application.StartupPath, "UPDATE"))
-        Directory.CreateDirectory(Path.Combine(strDIR, "UPDATE"))
+        ' die Datenbank der Installation: UPDATE\ daneben, im Programmordner, legt install.sh an
+        strDIR = Application.StartupPath
+        Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\BRIVIVEL\QSYTIME", True).SetValue("basepath", Path.Combine(strDIR, "QTMFIL10.accdb"))
+        Lesen(Path.Combine(strDIR, "QTMFIL10.accdb"), "DELETE FROM tblLizenz")
         Lesen(Path.Combine(strDIR, "QTMFIL10.accdb"), "INSERT INTO tblLizenz (LIZENZ, LZDAT) VALUES ('X', '2020-01-01 00:00:00')")
         QSTSTR10.modDECLARATIVES.strLCKEY101 = strKDNR
         QSTSTR10.modDECLARATIVES.strLCKEY210 = SftpZugang()

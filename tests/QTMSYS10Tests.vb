@@ -49,22 +49,19 @@ Public Class QTMSYS10Tests
     Public Sub Pfade_werden_mit_Funktionskennwort_gespeichert()
         Dim strZIEL As String = Path.Combine(strDIR, "NEU")
         Directory.CreateDirectory(strZIEL)
-        Dim strSCHLUESSEL As String = Path.Combine(Application.StartupPath, strPcACCNAME)
-        File.WriteAllText(strSCHLUESSEL, "kein Schlüssel")
-        Try
-            frm.PathsOption.Checked = True
-            frm.DatabasePathBox.Text = Path.Combine(strZIEL, "QTMFIL10.accdb")
-            frm.tbx12.Text = "falsch"
-            frm.ExecuteButton.PerformClick()
-            Assert.That(Meldungen.Last(), [Is].EqualTo("Das Kennwort ist falsch!"))
-            frm.tbx12.Text = Format(Now, "yyyyMMdd")
-            frm.ExecuteButton.PerformClick()
-            Assert.That(Meldungen.Last(), [Is].EqualTo("Die Pfadnamen wurden gespeichert."))
-            Assert.That(File.Exists(Path.Combine(strZIEL, strPcACCNAME)), "Schlüsseldatei nicht kopiert")
-            Assert.That(RegWert("basepath"), [Is].EqualTo(Path.Combine(strZIEL, "QTMFIL10.accdb")))
-        Finally
-            File.Delete(strSCHLUESSEL)
-        End Try
+        frm.PathsOption.Checked = True
+        frm.DatabasePathBox.Text = Path.Combine(strZIEL, "QTMFIL10.accdb")
+        frm.tbx12.Text = "falsch"
+        frm.ExecuteButton.PerformClick()
+        Assert.That(Meldungen.Last(), [Is].EqualTo("Das Kennwort ist falsch!"))
+        frm.tbx12.Text = Format(Now, "yyyyMMdd")
+        frm.ExecuteButton.PerformClick() ' kopiert die Schlüsseldatei, die install.sh in den Programmordner legt
+        Assert.That(Meldungen.Last(), [Is].EqualTo("Die Pfadnamen wurden gespeichert."))
+        Assert.That(File.Exists(Path.Combine(strZIEL, strPcACCNAME)), "Schlüsseldatei nicht kopiert")
+        Assert.That(RegWert("basepath"), [Is].EqualTo(Path.Combine(strZIEL, "QTMFIL10.accdb")))
+        frm.DatabasePathBox.Text = Path.Combine(Application.StartupPath, "QTMFIL10.accdb") ' die installierten Pfade noch einmal
+        frm.ExecuteButton.PerformClick()
+        Assert.That(Meldungen.Last(), [Is].EqualTo("Die Pfadnamen wurden gespeichert."))
     End Sub
 
     <Test>

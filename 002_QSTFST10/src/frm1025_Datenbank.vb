@@ -17,11 +17,13 @@ Public Class frm1025_Datenbank
     End Sub
 
     ''' <summary>
-    ''' Only an OK result copies the chosen path into txtDB; cancelling leaves the box unchanged.
+    ''' Only an OK result copies the chosen path into txtDB and, as Windows' dialog does, makes its folder the
+    ''' working folder that [weiter] searches; cancelling leaves the box unchanged.
     ''' </summary>
     Private Sub butDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butDB.Click
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             txtDB.Text = OpenFileDialog1.FileName
+            Directory.SetCurrentDirectory(Path.GetDirectoryName(OpenFileDialog1.FileName))
         End If
     End Sub
 

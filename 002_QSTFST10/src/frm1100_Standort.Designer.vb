@@ -152,6 +152,7 @@ Partial Class frm1100_Standort
         '
         'cbxBULA
         '
+        Me.cbxBULA.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbxBULA.DropDownWidth = 200
         Me.cbxBULA.FormattingEnabled = True
         Me.cbxBULA.Location = New System.Drawing.Point(219, 318)

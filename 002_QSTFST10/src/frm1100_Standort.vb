@@ -86,8 +86,8 @@ Public Class frm1100_Standort
     End Sub
 
     ''' <summary>
-    ''' Maps the shown name to its code, so selecting "Bremen" sets strBULA to "HB". Text that
-    ''' matches none of the names leaves the previous code in place.
+    ''' Maps the shown name to its code, so selecting "Bremen" sets strBULA to "HB". The list takes no
+    ''' typed text (DropDownList), so the code always follows the chosen name.
     ''' </summary>
     Private Sub cbxBULA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxBULA.SelectedIndexChanged
         If cbxBULA.Text = "Baden-Württemberg" Then strBULA = "BW"
