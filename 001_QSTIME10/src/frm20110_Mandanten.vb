@@ -262,9 +262,11 @@ Public Class frm20110_Mandanten
 
         Try
             cDB.tMANR = txtMNNR.Text
-            ' If tMA_FIND returns True with drMA Nothing, which the save path treats as an unknown
-            ' number, Delete raises and the catch shows message 6.
-            If cDB.tMA_FIND = True Then cDB.drMA.Delete()
+            ' tMA_FIND returns True with drMA Nothing for an unknown number: nothing to delete.
+            If cDB.tMA_FIND = True Then
+                If cDB.drMA Is Nothing Then Exit Sub
+                cDB.drMA.Delete()
+            End If
             strPcERRTXT = "Der Mandant  " & txtMNNR.Text & "  wurde gelöscht!"
             If cDB.tMA_UPDATE = True Then
                 ' The deletion is logged only after tMA_UPDATE succeeds, and LBL98 is shown only
