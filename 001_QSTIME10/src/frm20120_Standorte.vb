@@ -172,8 +172,8 @@ Public Class frm20120_Standorte
                     cDB.dtSO.Rows.Add(cDB.drSO)
                     '
                     If cMES.showMesForm(lngPcOBJNR, 7, "DE") = False Then
-                        strPcERRTXT = "Bitte unbedingt die Einstellungen eingeben!" & strPcERRMES
-                        MessageBox.Show(strPcERRMES, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        strPcERRTXT = "Bitte unbedingt die Einstellungen eingeben!"
+                        MessageBox.Show(strPcERRTXT, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 Else
                     'Eintrag bearbeiten
@@ -250,8 +250,9 @@ Public Class frm20120_Standorte
         Try
             cDB.tSONR = txtSONR.Text
             ' Delete only marks the found row. tSO_UPDATE then writes the change. If no row
-            ' matches, nothing is marked, but the update is still called.
+            ' matches, there is nothing to delete.
             If cDB.tSO_FIND Then
+                If cDB.drSO Is Nothing Then Exit Sub
                 cDB.drSO.Delete()
             End If
             ' The log text is built before the update. The deleted label appears only if both the
