@@ -77,6 +77,8 @@ Public Class frm20130_Feiertage
         ' whole number, or CLng throws.
         lngPcANFDAT = CLng(txtJAHR.Text) * 10000
         lngPcENDDAT = lngPcANFDAT + 9999
+        ' Unbound while refilled: under Mono the date-sorted grid does not show the new rows otherwise.
+        dgvFT.DataSource = Nothing
         ' Empties the grid's data table first, so rows from the year shown before do not stay in
         ' the grid.
         cDB.dtFTF.Clear()
@@ -221,8 +223,8 @@ Public Class frm20130_Feiertage
                 If cDB.tFT_FIND() = True Then
                     If Not cDB.drFT Is Nothing Then
                         If cDB.tACLOE = False Then
-                            If cMES.showMesForm(100, 4, "DE") = False Then
-                                strPcERRTXT = "Keine Berechtigung zum Anlegen!"
+                            If cMES.showMesForm(100, 3, "DE") = False Then
+                                strPcERRTXT = "Keine Berechtigung zum Löschen!"
                                 MessageBox.Show(strPcERRTXT)
                             End If
                             Exit Sub
