@@ -251,7 +251,7 @@ Public Class frm20140_Abteilungen
         ' company and site. Any match blocks the delete, and nothing is changed.
         cDB.dt0.Clear()
         strPcSQL = "SELECT ABMANR, ABSTORT, ABNR, PNNR" _
-        & " FROM tblAbteilung INNER JOIN tblPersonal ON tblAbteilung.ABNR = tblPersonal.PNABTL" _
+        & " FROM tblAbteilung INNER JOIN tblPersonal ON tblAbteilung.ABNR = tblPersonal.PNABTL AND tblAbteilung.ABMANR = tblPersonal.PNMANR AND tblAbteilung.ABSTORT = tblPersonal.PNSTORT" _
         & " WHERE ((ABMANR LIKE ?) AND (ABSTORT LIKE ?) AND (ABNR LIKE ?));"
         cDB.cm0 = cDB.CRECOMM(strPcSQL, {strPcMANR, strPcSTORT, txtABNR.Text})
         If cDB.t0_OPEN_SQL() Then
@@ -281,6 +281,7 @@ Public Class frm20140_Abteilungen
                 If cDB.tAB_FIND() = True Then
                     ' Delete only marks the row. The record is removed from the database when
                     ' tAB_UPDATE succeeds.
+                    If cDB.drAB Is Nothing Then Exit Sub
                     cDB.drAB.Delete()
                 End If
                 strPcERRTXT = "Die Abteilung " & " " & txtABNR.Text & " " & " wurde gelöscht!"

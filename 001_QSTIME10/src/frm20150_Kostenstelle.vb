@@ -219,10 +219,11 @@ Public Class frm20150_Kostenstelle
 		'------------------------------------------------------------------------------------------------------------------
 		'Datensätze in Verknüpfung suchen
 		'------------------------------------------------------------------------------------------------------------------
-		strPcSQL = "SELECT KSMANR, KSSTORT, KSNR, PNNR FROM tblKostenstelle INNER JOIN tblPersonal ON tblKostenstelle.KSNR = tblPersonal.PNKST WHERE ((KSMANR LIKE ?) AND (KSSTORT LIKE ?) AND (KSNR LIKE ?));"
+		strPcSQL = "SELECT KSMANR, KSSTORT, KSNR, PNNR FROM tblKostenstelle INNER JOIN tblPersonal ON tblKostenstelle.KSNR = tblPersonal.PNKST AND tblKostenstelle.KSMANR = tblPersonal.PNMANR AND tblKostenstelle.KSSTORT = tblPersonal.PNSTORT WHERE ((KSMANR LIKE ?) AND (KSSTORT LIKE ?) AND (KSNR LIKE ?));"
 		' The parameters are passed in the order company, site, number, matching the three LIKE
-		' placeholders. The join returns one row per staff record whose PNKST equals this cost
+		' placeholders. The join returns one row per staff record of this client and site whose PNKST equals this cost
 		' centre.
+		cDB.dt0.Clear()
 		cDB.cm0 = cDB.CRECOMM(strPcSQL, strPcMANR, strPcSTORT, txtKSNR.Text)
 		' If this lookup fails to open, the usage check is skipped and deletion continues to the
 		' confirmation.
@@ -253,8 +254,8 @@ Public Class frm20150_Kostenstelle
 			cDB.tKSNR = txtKSNR.Text
 			If cDB.tKS_OPEN Then
 				If cDB.tKS_FIND Then
-					' If the find fails nothing is deleted, yet the message text is still built
-					' and tKS_UPDATE still runs.
+					' An unknown number finds no row: nothing to delete.
+					If cDB.drKS Is Nothing Then Exit Sub
 					cDB.drKS.Delete()
 				End If
 				strPcERRTXT = "Die Kostenstelle  " & txtKSNR.Text & "  wurde gelöscht!"
