@@ -909,7 +909,6 @@ Partial Class frm10200_Auswahl
         '
         'tsAUFTRAG
         '
-        Me.tsAUFTRAG.Enabled = False
         Me.tsAUFTRAG.ForeColor = System.Drawing.Color.White
         Me.tsAUFTRAG.Name = "tsAUFTRAG"
         Me.tsAUFTRAG.Size = New System.Drawing.Size(223, 26)
@@ -1271,7 +1270,6 @@ Partial Class frm10200_Auswahl
         'BUT45
         '
         Me.BUT45.BackColor = System.Drawing.Color.Transparent
-        Me.BUT45.Enabled = False
         Me.BUT45.FlatAppearance.BorderSize = 0
         Me.BUT45.FlatAppearance.MouseDownBackColor = System.Drawing.Color.LightSteelBlue
         Me.BUT45.FlatAppearance.MouseOverBackColor = System.Drawing.Color.LightSteelBlue

@@ -304,6 +304,7 @@ Public Class frm20200_Aufträge
                 If cDB.tAU_FIND Then
                     ' DataRow.Delete only marks the row as deleted in its table. tAU_UPDATE is
                     ' called afterwards.
+                    If cDB.drAU Is Nothing Then Exit Sub
                     cDB.drAU.Delete()
                 End If
                 ' The message is built before the update, so it can be written by funPROTOKOLL as
@@ -316,7 +317,8 @@ Public Class frm20200_Aufträge
                         Timer1.Enabled = True
                     End If
                 End If
-
+                cDB.tAU_CLOSE()
+                cDB.tAU_OPEN_SQL()
             End If
 
             txtAUNR.Text = ""
