@@ -344,6 +344,7 @@ Public Class frm20210_Stempeluhren
                     ' The row is only marked deleted when tSU_FIND succeeds. tSU_UPDATE then
                     ' writes the removal.
                     If .tSU_FIND Then
+                        If .drSU Is Nothing Then Exit Sub
                         .drSU.Delete()
                     End If
                     strPcERRTXT = "Der Stempeluhr  " & txtSUNR.Text & "  wurde gelöscht!"
