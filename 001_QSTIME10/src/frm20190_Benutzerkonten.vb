@@ -309,6 +309,8 @@ Public Class frm20190_Benutzerkonten
 
             strPcUSER = strALTUSER
             lngPcOBJNR = lngALTOBJNR
+            ' tAC_FIND has set the rights flags to the edited user's entry; back to the own ones.
+            cDB.tAC_READ()
 
             ' Rebuilding the grid clears the inputs, and the lines after it clear them again and
             ' move focus to txtFUNK, ready for the next function.
@@ -374,7 +376,7 @@ Public Class frm20190_Benutzerkonten
             lngPcOBJNR = cDB.tACOBJ
 
             If cDB.tAC_OPEN() = True Then
-                If cDB.tAC_FIND() = True Then
+                If cDB.tAC_FIND() = True And Not cDB.drAC Is Nothing Then
                     ' Delete only marks the row as deleted. tAC_UPDATE then writes that removal,
                     ' and the status label is shown only when tAC_FIND found a row.
                     cDB.drAC.Delete()
@@ -387,6 +389,8 @@ Public Class frm20190_Benutzerkonten
 
             strPcUSER = strALTUSER
             lngPcOBJNR = lngALTOBJNR
+            ' tAC_FIND has set the rights flags to the edited user's entry; back to the own ones.
+            cDB.tAC_READ()
 
             subANZEIGEN()
 
