@@ -2,8 +2,10 @@
 ''' Einstellungen (20105) des angemeldeten Mandanten/Standorts in tblParameter (QTMFIL10): arbeitsfreie
 ''' Wochentage und Feiertage (PFFREIMO…PFFREIFT, gelesen von Urlaubsantrag, Anwesenheit Monat und
 ''' Monatsabschluss), Arbeitstage je Woche (PFSTDARBTAG), nächste Personalnummer (PFPENR, vergeben
-''' vom Personalstamm) und Hintergrundbild des Hauptmenüs (PFBILD). Fehlt die Zeile, legt
-''' SPEICHERN sie an.
+''' vom Personalstamm), nächste Buchungsnummer (PFBUNR, Buchungskorrektur und Übernahme der
+''' Stempeluhr), Hintergrundbild des Hauptmenüs (PFBILD), E-Mail-Versand (PFSMTP…PFEMSSL, clsMES),
+''' FTP der Stempeluhren (PFSFTP, PFFTPADR…PFFTPFPT) und Exportordner (PFEXPATH). Fehlt die Zeile,
+''' legt SPEICHERN sie an.
 ''' </summary>
 Public Class frm20105_Einstellungen
 
@@ -27,6 +29,7 @@ Public Class frm20105_Einstellungen
                     ' Noch keine Einstellungen: Vorgaben wie beim Anlegen des Benutzers (Kennwörter)
                     txtSTDARBTAG.Text = "5"
                     txtPENR.Text = "1"
+                    txtBUNR.Text = "1"
                     txtBILD.Text = ""
                 Else
                     chkFREIMO.Checked = cDB.tPFFREIMO
@@ -40,6 +43,21 @@ Public Class frm20105_Einstellungen
                     txtSTDARBTAG.Text = cDB.tPFSTDARBTAG.ToString
                     txtPENR.Text = cDB.tPFPENR.ToString
                     txtBILD.Text = cDB.tPFBILD
+                    txtBUNR.Text = cDB.tPFBUNR.ToString
+                    txtSMTP.Text = cDB.tPFSMTP
+                    txtEMPORT.Text = cDB.tPFEMPORT
+                    txtEMUSR.Text = cDB.tPFEMUSR
+                    txtEMPWD.Text = cDB.tPFEMPWD
+                    txtEMEIG.Text = cDB.tPFEMEIG
+                    chkEMAUTH.Checked = cDB.tPFEMAUTH
+                    chkEMSSL.Checked = cDB.tPFEMSSL
+                    chkSFTP.Checked = cDB.tPFSFTP
+                    txtFTPADR.Text = cDB.tPFFTPADR
+                    txtFTPUSR.Text = cDB.tPFFTPUSR
+                    txtFTPPWD.Text = cDB.tPFFTPPWD
+                    txtFTPSTO.Text = cDB.tPFFTPSTO
+                    txtFTPFPT.Text = cDB.tPFFTPFPT
+                    txtEXPATH.Text = cDB.tPFEXPATH
                 End If
             End If
         Catch ex As Exception
@@ -77,6 +95,14 @@ Public Class frm20105_Einstellungen
             txtPENR.Focus()
             Exit Sub
         End If
+        If Not IsNumeric(txtBUNR.Text) Then
+            If cMES.showMesForm(lngPcOBJNR, 5, "DE") = False Then
+                strPcERRTXT = "Bitte geben Sie die nächste Buchungsnummer ein!"
+                MessageBox.Show(strPcERRTXT)
+            End If
+            txtBUNR.Focus()
+            Exit Sub
+        End If
         Try
             With cDB
                 If .tPF_OPEN() And .tPF_FIND() Then
@@ -92,17 +118,6 @@ Public Class frm20105_Einstellungen
                         .drPF("PFMANR") = strPcMANR
                         .drPF("PFSTORT") = strPcSTORT
                         .drPF("PFLIZENZ") = ""
-                        .drPF("PFSMTP") = ""
-                        .drPF("PFEMUSR") = ""
-                        .drPF("PFEMPWD") = ""
-                        .drPF("PFEMPORT") = ""
-                        .drPF("PFEMAUTH") = False
-                        .drPF("PFEMSSL") = False
-                        .drPF("PFSFTP") = False
-                        .drPF("PFFTPADR") = ""
-                        .drPF("PFFTPPWD") = ""
-                        .drPF("PFFTPSTO") = ""
-                        .drPF("PFEXPATH") = ""
                     Else
                         If .tACAEN = False Then
                             If cMES.showMesForm(100, 2, "DE") = False Then
@@ -123,6 +138,21 @@ Public Class frm20105_Einstellungen
                     .drPF("PFSTDARBTAG") = CInt(txtSTDARBTAG.Text)
                     .drPF("PFPENR") = CLng(txtPENR.Text)
                     .drPF("PFBILD") = txtBILD.Text
+                    .drPF("PFBUNR") = CLng(txtBUNR.Text)
+                    .drPF("PFSMTP") = txtSMTP.Text
+                    .drPF("PFEMPORT") = txtEMPORT.Text
+                    .drPF("PFEMUSR") = txtEMUSR.Text
+                    .drPF("PFEMPWD") = txtEMPWD.Text
+                    .drPF("PFEMEIG") = txtEMEIG.Text
+                    .drPF("PFEMAUTH") = chkEMAUTH.Checked
+                    .drPF("PFEMSSL") = chkEMSSL.Checked
+                    .drPF("PFSFTP") = chkSFTP.Checked
+                    .drPF("PFFTPADR") = txtFTPADR.Text
+                    .drPF("PFFTPUSR") = txtFTPUSR.Text
+                    .drPF("PFFTPPWD") = txtFTPPWD.Text
+                    .drPF("PFFTPSTO") = txtFTPSTO.Text
+                    .drPF("PFFTPFPT") = txtFTPFPT.Text
+                    .drPF("PFEXPATH") = txtEXPATH.Text
                     ' Eine neue Zeile wird erst mit allen Ja/Nein-Feldern aufgenommen (sie erlauben kein NULL).
                     If .drPF.RowState = DataRowState.Detached Then .dtPF.Rows.Add(.drPF)
                     If .tPF_UPDATE() Then
