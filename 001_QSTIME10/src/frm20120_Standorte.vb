@@ -223,7 +223,7 @@ Public Class frm20120_Standorte
         '------------------
         If txtSONR.Text = "" Then
             If cMES.showMesForm(lngPcOBJNR, 1, "DE") = False Then
-                strPcERRTXT = "Bitte geben Sie zunächst eine Mandantennummer ein!"
+                strPcERRTXT = "Bitte geben Sie zunächst eine Standortnummer ein!"
                 MessageBox.Show(strPcERRTXT)
             End If
             Exit Sub

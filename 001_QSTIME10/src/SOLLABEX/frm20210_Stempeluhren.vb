@@ -304,7 +304,7 @@ Public Class frm20210_Stempeluhren
     Private Sub BUTH03_Click(sender As Object, e As EventArgs) Handles BUTH03.Click
         If txtSUNR.Text = "" Then
             If cMES.showMesForm(lngPcOBJNR, 2, "DE") = False Then
-                strPcERRTXT = "Bitte wählen Sie zunächst den zu löschenden Auftrag aus!"
+                strPcERRTXT = "Bitte wählen Sie zunächst die zu löschende Stempeluhr aus!"
                 MessageBox.Show(strPcERRTXT)
             End If
             Exit Sub
