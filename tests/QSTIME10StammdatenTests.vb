@@ -184,6 +184,7 @@ Public Class QSTIME10StammdatenTests
         frm.txtDATUM.Text = "24.12.2026"
         frm.BUTH03.PerformClick()
         Assert.That(Werte("SELECT FTBEZ FROM tblFeiertage WHERE FTDATLNG = 20261224"), [Is].Empty)
+        Assert.That(frm.lbl98.Visible And Warten(Function() Not frm.lbl98.Visible, 5), "gelöscht-Anzeige")
         Assert.That(Spalte0(frm.dgvFT).Length, [Is].EqualTo(14))
         Assert.That(Meldungen, [Is].Empty, Berichtet())
         ' NEU baut das Jahr wieder aus den festen Tagen auf: Silvester fällt weg

@@ -103,8 +103,9 @@ Public Class frm20130_Feiertage
         Me.Close()
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' One-shot: hides the success label and stops itself, so the label shows for one 2000 ms
+        ' One-shot: hides the success and deleted labels and stops itself, so the label shows for one 2000 ms
         ' interval per enable.
+        lbl98.Visible = False
         lbl99.Visible = False
         Timer1.Enabled = False
     End Sub

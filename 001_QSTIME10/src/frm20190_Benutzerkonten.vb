@@ -26,10 +26,11 @@ Public Class frm20190_Benutzerkonten
     End Sub
 
     ''' <summary>
-    ''' Makes the confirmation one-shot: the designer sets a 2000 ms interval, so lbl99 disappears
+    ''' Makes the confirmation one-shot: the designer sets a 2000 ms interval, so lbl98 or lbl99 disappears
     ''' about two seconds after a save enables the timer, and the timer then stops itself.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        lbl98.Visible = False
         lbl99.Visible = False
         Timer1.Enabled = False
     End Sub
