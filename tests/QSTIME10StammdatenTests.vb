@@ -150,6 +150,7 @@ Public Class QSTIME10StammdatenTests
     Public Sub Feiertage_des_Jahres_neu_anlegen_blaettern_speichern_loeschen_drucken()
         ' Standort in Bayern: beim Anmelden gelesen
         Lesen(strFIL, "UPDATE tblStandort SET SOBULA = 'BY'")
+        Lesen(strFIL, "INSERT INTO tblFeiertage (FTMANR, FTSTORT, FTDATLNG, FTDATUM, FTBEZ) VALUES ('2', '1', 20260615, '2026-06-15 00:00:00', 'Firmenjubiläum Linde')")
         For Each frmX In Application.OpenForms.Cast(Of Form).ToList()
             frmX.Dispose()
         Next
@@ -187,13 +188,13 @@ Public Class QSTIME10StammdatenTests
         Assert.That(frm.lbl98.Visible And Warten(Function() Not frm.lbl98.Visible, 5), "gelöscht-Anzeige")
         Assert.That(Spalte0(frm.dgvFT).Length, [Is].EqualTo(14))
         Assert.That(Meldungen, [Is].Empty, Berichtet())
-        ' NEU baut das Jahr wieder aus den festen Tagen auf: Silvester fällt weg
+        ' NEU baut das Jahr wieder aus den festen Tagen auf: Silvester fällt weg, der Tag des anderen Mandanten bleibt
         frm.txtDATUM.Text = "31.12.2026"
         frm.txtBEZ.Text = "Silvester"
         frm.BUTH02.PerformClick()
         JaImMeldungsfenster()
         frm.BUTH05.PerformClick()
-        Assert.That(Werte("SELECT count(*), sum(FTBEZ = 'Silvester') FROM tblFeiertage"), [Is].EqualTo({"14|0"}), Berichtet())
+        Assert.That(Werte("SELECT count(*), sum(FTBEZ = 'Silvester') FROM tblFeiertage"), [Is].EqualTo({"15|0"}), Berichtet())
         ' ohne Datum: die Meldung des Speicherfehlers
         frm.txtDATUM.Text = ""
         frm.txtBEZ.Text = "Ohne Datum"
