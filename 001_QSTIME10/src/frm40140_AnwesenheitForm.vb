@@ -777,6 +777,7 @@ Public Class frm40140_AnwesenheitForm
         Cursor.Current = Cursors.Default
 
         strPcSQL = "SELECT ttmpAnwesendTag.*, ttmpAnwesendTag.ATPNNR FROM(ttmpAnwesendTag) ORDER BY ttmpAnwesendTag.ATPNNR;"
+        Call cDB.tAT_OPEN_SQL()
 
         ' Shows the rebuilt table, so every caller of subSQL also refreshes the grid.
         Call subANZEIGE()
