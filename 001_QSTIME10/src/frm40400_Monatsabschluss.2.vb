@@ -14,7 +14,7 @@ Partial Public Class frm40400_Monatsabschluss
     ''' stamping employee-wide totals onto all of that employee's rows. A final pass fills empty
     ''' AMGESARB values before the report is marked ready.
     ''' </summary>
-    Private Sub BUTH02_Click(sender As Object, e As EventArgs)
+    Private Sub BUTH02_Click(sender As Object, e As EventArgs) Handles BUTH02.Click
         ' intBUCNTDSAM holds the number of punch rows of the current employee and becomes the
         ' maximum of prb02. intBUCNTCDSAM counts the rows processed so far and drives prb02.Value.
         Dim intBUCNTDSAM As Integer         'AnzahlDatensätze - Buchungen

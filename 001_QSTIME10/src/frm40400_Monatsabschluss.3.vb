@@ -74,13 +74,13 @@ Partial Public Class frm40400_Monatsabschluss
     ''' employee, and finally builds the print query and opens the preview.
     ''' </summary>
     Private Sub BUTH03_Click(ByVal sender As System.Object,
-                                ByVal e As System.EventArgs)
+                                ByVal e As System.EventArgs) Handles BUTH03.Click
 
         ' Only the month is checked. The year text goes straight to CInt.
         If cbxMONAT.Text = "" Then
             If Not cMES.showMesForm(lngPcOBJNR, 5, "DE") Then
                 strPcERRTXT = "Eingabe <Monat> fehlt!"
-                MessageBox.Show(strPcERRMES, "QUISY Time Error",
+                MessageBox.Show(strPcERRTXT, "QUISY Time Error",
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             ' The run stops here, before anything is deleted.

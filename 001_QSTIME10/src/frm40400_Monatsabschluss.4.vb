@@ -14,7 +14,7 @@ Partial Public Class frm40400_Monatsabschluss
     ''' exports, then recalculates the time-account balance and the remaining vacation days for
     ''' every employee of the last processed client and location.
     ''' </summary>
-    Private Sub BUTH04_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BUTH04_Click(sender As System.Object, e As System.EventArgs) Handles BUTH04.Click
 
         Dim dblURLSOLL As Double
         Dim strAUSGABE As String
@@ -44,7 +44,7 @@ Partial Public Class frm40400_Monatsabschluss
                 If .dtAMF.Rows.Count = 0 Then
                     If cMES.showMesForm(lngPcOBJNR, 3, "DE") = False Then
                         strPcERRTXT = "Bitte zunächst eine Druckausgabe erstellen! "
-                        MessageBox.Show(strPcERRMES, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show(strPcERRTXT, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                     .tAM_CLOSE_SQL()
                     Exit Sub
@@ -54,7 +54,7 @@ Partial Public Class frm40400_Monatsabschluss
                 ' the answer is taken from intRESP.
                 If cMES.showMesForm(lngPcOBJNR, 4, "DE") = False Then
                     strPcERRTXT = "Soll jetzt der Monatsabschluss erstellt werden?"
-                    intPcRSLT = MessageBox.Show(strPcERRMES, "NORDEVIK Time Error", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
+                    intPcRSLT = MessageBox.Show(strPcERRTXT, "NORDEVIK Time Error", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
                 Else
                     intPcRSLT = intRESP
                 End If
@@ -160,7 +160,7 @@ Partial Public Class frm40400_Monatsabschluss
 
                         If bolZK_GLEICH = True Then
 
-                            If Not .drPNF("PNZKSALDO") Is DBNull.Value Then
+                            If Not .drPNF("PNZKANF") Is DBNull.Value Then
                                 dblZKSALDO = CInt(.drPNF("PNZKANF"))
                             Else
                                 dblZKSALDO = 0
@@ -314,7 +314,7 @@ Partial Public Class frm40400_Monatsabschluss
 
                 If cMES.showMesForm(lngPcOBJNR, 5, "DE") = False Then
                     strPcERRTXT = "Der Monatsabschluss für " & intMONAT & "/" & intJAHR & " wurde erstellt."
-                    MessageBox.Show(strPcERRMES, "NORDEVIK Time Error", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
+                    MessageBox.Show(strPcERRTXT, "NORDEVIK Time Error", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
                     cMES.funPROTOKOLL(strPcERRTXT)
                 End If
 

@@ -25,7 +25,7 @@ Partial Public Class frm40400_Monatsabschluss
     ''' days and, if the employee has a working-time account, the carried-forward balance. All rows
     ''' are written back to the database in one update at the end.
     ''' </summary>
-    Private Sub BUTH05_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BUTH05_Click(sender As System.Object, e As System.EventArgs) Handles BUTH05.Click
 
         ' lngPcOBJNR is set before the permission check so that cDB and cMES know which form is
         ' asking. On denial it is set back to 10100 before leaving.
@@ -86,12 +86,14 @@ Partial Public Class frm40400_Monatsabschluss
 
         With cDB
 
-            ' The table is closed before cmPN is swapped and then reopened, so dtPN holds the rows
-            ' of this query. .drPN is then used as the loop variable, so every cDB member that
-            ' reads drPN sees the current employee.
+            ' The table is closed before cmPN is swapped and then filled from it, so dtPN holds the
+            ' rows of this query (this client and site only; tPN_OPEN would read the whole table).
+            ' .drPN is then used as the loop variable, so every cDB member that reads drPN sees the
+            ' current employee.
             .tPN_CLOSE()
             .cmPN = .CRECOMM(strPcSQL, New Object() {strPcMANR, strPcSTORT})
-            .tPN_OPEN()
+            .daPN.SelectCommand = .cmPN
+            .daPN.Fill(.dtPN)
 
             'Beachte Urlaub einfügen
             If .dtPN.Rows.Count > 0 Then
@@ -365,9 +367,9 @@ Partial Public Class frm40400_Monatsabschluss
                             System.IO.File.Delete(strFNAME)
                         End If
 
-                        ' Encoding.Default writes in the system's ANSI code page, so umlauts in
+                        ' LODAS reads the file in the Windows code page 1252, so umlauts in
                         ' names are stored as single bytes.
-                        Dim sw As New System.IO.StreamWriter(strFNAME, True, System.Text.Encoding.Default)
+                        Dim sw As New System.IO.StreamWriter(strFNAME, True, System.Text.Encoding.GetEncoding(1252))
 
                         ' PARAMETER
                         strWRITE = "[Allgemein]"
@@ -691,7 +693,7 @@ Partial Public Class frm40400_Monatsabschluss
     ''' Hides the status label and disables the timer, so each time the timer is started it fires
     ''' only once.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         lblSTATUS.Visible = False
         Timer1.Enabled = False
     End Sub

@@ -22,7 +22,7 @@ Partial Public Class frm40400_Monatsabschluss
 	''' index 7. A zero entry falls back to intPNWOAZ / dblPNARBTAG, and for time-account employees
 	''' without flex it marks the day free.
 	''' </summary>
-	Private intZMSOLLAZ() As Integer
+	Private intZMSOLLAZ(8) As Integer
 
 	''' <summary>
 	''' Adjusts an hours-and-minutes value held as HHMM digits, for example 0800, by iMINUTE minutes

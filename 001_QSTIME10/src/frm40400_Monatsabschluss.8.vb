@@ -54,7 +54,7 @@ Partial Public Class frm40400_Monatsabschluss
     ''' Both arrays are indexed by weekday position 1 to 7 (index 0 unused), and subZEITMODELL
     ''' clears 8 elements, so they must be allocated with at least 8 elements before it runs.
     ''' </summary>
-    Private intZMPAUSE() As Integer     ' 7-Tage-Feld mit gesetzlichen Pausen aus Zeitmodell pro Wochentag
+    Private intZMPAUSE(8) As Integer     ' 7-Tage-Feld mit gesetzlichen Pausen aus Zeitmodell pro Wochentag
 #End Region
 
 #Region "Programm-Subroutinen"

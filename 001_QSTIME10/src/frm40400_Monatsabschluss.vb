@@ -50,7 +50,7 @@ Partial Public Class frm40400_Monatsabschluss
     Friend WithEvents cbxVONABTL As System.Windows.Forms.ComboBox
     Friend WithEvents lblMOAB As System.Windows.Forms.Label
 
-    Private Sub frm40400_Monatsabschluss_Load(sender As Object, e As EventArgs)
+    Private Sub frm40400_Monatsabschluss_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' Point.IsEmpty is True only at (0,0). In that case, such as on the first run before
             ' FormClosing has saved anything, the designer's size and location stay in effect.
@@ -209,7 +209,7 @@ Partial Public Class frm40400_Monatsabschluss
             End If
         End Try
     End Sub
-    Private Sub frm40400_Monatsabschluss_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub frm40400_Monatsabschluss_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' Stores the size and location that Load restores the next time the form opens, unless
             ' the location is (0,0).
@@ -226,31 +226,31 @@ Partial Public Class frm40400_Monatsabschluss
     ''' Each of the three handlers clears the other two buttons, so at most one of rbt1 to rbt3
     ''' stays checked.
     ''' </summary>
-    Private Sub rbt2_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbt2_CheckedChanged(sender As Object, e As EventArgs) Handles rbt2.CheckedChanged
         If rbt2.Checked Then
             rbt1.Checked = False
             rbt3.Checked = False
         End If
     End Sub
 
-    Private Sub rbt1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbt1_CheckedChanged(sender As Object, e As EventArgs) Handles rbt1.CheckedChanged
         If rbt1.Checked Then
             rbt2.Checked = False
             rbt3.Checked = False
         End If
     End Sub
 
-    Private Sub rbt3_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbt3_CheckedChanged(sender As Object, e As EventArgs) Handles rbt3.CheckedChanged
         If rbt3.Checked Then
             rbt1.Checked = False
             rbt2.Checked = False
         End If
     End Sub
-    Private Sub BUTH01_Click(sender As Object, e As EventArgs)
+    Private Sub BUTH01_Click(sender As Object, e As EventArgs) Handles BUTH01.Click
         'Verlassen
         Me.Close()
     End Sub
-    Private Sub frm40400_Monatsabschluss_Resize(sender As Object, e As EventArgs)
+    Private Sub frm40400_Monatsabschluss_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' Half the form height and width, rounded through Format to whole pixels.
         Dim intTOP As Integer = Format(Me.Height / 2, "0")
         Dim intLEFT As Integer = Format(Me.Width / 2, "0")
