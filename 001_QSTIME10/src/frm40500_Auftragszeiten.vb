@@ -133,8 +133,7 @@ Public Class frm40500_Auftragszeiten
         ' Time slots in "HH:mm" text. strBUKEY(2) holds the start of order work, strBUKEY(3) the
         ' start of a break, and strBUKEY(1) the shift start. strZTO(2) holds the end of order work
         ' and strZTO(3) the end of a break. A new String array starts as Nothing, and VB's =
-        ' treats Nothing as equal to "". These slots are never reset between groups, so a value
-        ' can carry into the next employee or day.
+        ' treats Nothing as equal to "". The slots are cleared again at each new employee or day.
         Dim strBUKEY(50) As String
         Array.Clear(strBUKEY, 0, 50)
 
@@ -252,8 +251,8 @@ Public Class frm40500_Auftragszeiten
                                 .tAZ_UPDATE()
 
                             End If
-                            ' A new group starts here. The minute counters and order number are
-                            ' reset, but the strBUKEY and strZTO slots are not.
+                            ' A new group starts here. The minute counters, the order number and
+                            ' the strBUKEY and strZTO slots are reset.
                             strAUFNR = ""
                             strPntemp = .drBUKF.Item("PNNR").ToString
                             intBuchdat = .drBUKF.Item("BKDATUM")
@@ -261,6 +260,8 @@ Public Class frm40500_Auftragszeiten
                             intZEITVO = 0
                             intZEITBIS = 0
                             intZEITPa = 0
+                            Array.Clear(strBUKEY, 0, 50)
+                            Array.Clear(strZTO, 0, 50)
                         End If
                         Select Case CInt(.drBUKF.Item("BPBSKEY"))
                             Case 1000
