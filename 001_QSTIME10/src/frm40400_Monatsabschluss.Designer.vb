@@ -576,7 +576,7 @@ Partial Class frm40400_Monatsabschluss
         Me.Controls.Add(Me.Panel1)
         Me.Font = New System.Drawing.Font("Verdana", 8.25!)
         Me.Name = "frm40400_Monatsabschluss"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "QUISY Time - Monatsabschluss"
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
