@@ -1514,8 +1514,8 @@ Public Class frm40200_AnwesenheitMonat
 
                     intAMARBTAG = 0
 
-                    ' Year totals: 'U' counts one day and 'H' half a day of leave; 'K', 'C' and
-                    ' 'S' count one day each in their own totals. 'B', 'Z', 'L' and unknown codes
+                    ' Year totals: 'U' counts one day and 'H' half a day of leave; 'K', 'C', 'S'
+                    ' and 'B' count one day each in their own totals. 'Z', 'L' and unknown codes
                     ' count nothing. The codes are upper-cased first, so lower-case entries count
                     ' the same.
                     Select Case UCase(drKAL("PKTYP").ToString)         '  Anzahl Tage für Fehlgrund ermitteln (Jahr)
@@ -1529,6 +1529,8 @@ Public Class frm40200_AnwesenheitMonat
                             dblGESKIK += 1
                         Case "S"
                             dblGESSON += 1
+                        Case "B"
+                            dblGESBIL += 1
                     End Select
 
                     strBEMERK = ""
@@ -1565,6 +1567,7 @@ Public Class frm40200_AnwesenheitMonat
                                 intTAGTYP = 21 '                                                               HINTERGRUND für Anwesenheit Monat
 
                             Case "B"      '                                                         FORTBILDUNG
+                                dblMONBIL += 1
 
                                 If intZMARBZEIT > 0 Then
                                     intAMARBTAG = intZMSOLLAZ(intWOTAG)
@@ -2021,7 +2024,7 @@ Public Class frm40200_AnwesenheitMonat
                 Using conUp As New OleDbConnection(strPcCONTMP)                                                         '                                  letzter Tag
                     Dim intAMZEITKTO As Integer
                     Dim intAMAZSOLL As Integer
-                    If bolPNFLEX Then
+                    If bolPNFLEX And Not bolPNZKTO Then
                         intAMZEITKTO = 0
                     Else
                         intAMZEITKTO = intGESMIN - intGESPAUSE - intZMSOLLAZ(intVERWT)

@@ -52,7 +52,7 @@ Partial Public Class frm40400_Monatsabschluss
                 While xReadTMP.Read
                     ' Reset for each row, so a type with no case below leaves zero minutes.
                     intAZ = 0
-                    ' "H" adds 0.5, so two half days count as one vacation day; "B", "Z", "L" and
+                    ' "H" adds 0.5, so two half days count as one vacation day; "Z", "L" and
                     ' unknown types add to no total.
                     Select Case UCase(xReadTMP.Item("PKTYP").ToString)
                         Case "U"
@@ -65,6 +65,8 @@ Partial Public Class frm40400_Monatsabschluss
                             dblGESKIK += 1
                         Case "S"
                             dblGESSON += 1
+                        Case "B"
+                            dblGESBIL += 1
                     End Select
                     Dim strANWEMERK As String = ""
                     ' Characters 5 and 6 of the yyyymmdd text are the month; for example, "…0315"
@@ -95,6 +97,7 @@ Partial Public Class frm40400_Monatsabschluss
                                 strANWEMERK = "Urlaub"
                                 intAMTAGTYP = 21
                             Case "B"
+                                dblMONBIL += 1
                                 If (intZMARBZEIT > 0) Then
                                     intAZ = intZMSOLLAZ(intWOTAG)
                                 Else
