@@ -575,16 +575,16 @@ Public Class frm40140_AnwesenheitForm
                                             conUPD.Open()
                                             Using cmdUPD As New OleDb.OleDbCommand(strSQLTMP, conUPD)
                                                 With cmdUPD
-                                                    ' Each booking update resets the hint to a single
-                                                    ' space. This clears the "+++ nicht anwesend +++"
-                                                    ' text set in pass 1.
-                                                    strBKHIN = " "
+                                                    ' The person's first booking update resets the hint
+                                                    ' to a single space. This clears the "+++ nicht
+                                                    ' anwesend +++" text set in pass 1; later slots keep
+                                                    ' the hint the first one wrote.
+                                                    strBKHIN = If(intPcZCHECK = 1, " ", readTMP.Item("ATHINWEIS").ToString)
                                                     strBSHIN = " "
                                                     ' On the person's first slot, if pass 2 stored an
                                                     ' absence type, the hint becomes "+++ Buchungen
                                                     ' trotz <absence text> +++". That flags someone who
-                                                    ' booked on a day they were marked absent. Later
-                                                    ' slots leave the hint as a plain space.
+                                                    ' booked on a day they were marked absent.
                                                     If intPcZCHECK = 1 Then
                                                         If Not readTMP.Item("ATTYP") Is DBNull.Value Then
                                                             If readTMP.Item("ATTYP").ToString <> "" Then
