@@ -22,7 +22,7 @@ Partial Public Class frm40400_Monatsabschluss
 	''' index 7. A zero entry falls back to intPNWOAZ / dblPNARBTAG, and for time-account employees
 	''' without flex it marks the day free.
 	''' </summary>
-	Private intZMSOLLAZ() As Integer
+	Private intZMSOLLAZ(8) As Integer
 
 	''' <summary>
 	''' Adjusts an hours-and-minutes value held as HHMM digits, for example 0800, by iMINUTE minutes
@@ -62,6 +62,7 @@ Partial Public Class frm40400_Monatsabschluss
 
 				While iMINUTE <> 0
 					iANFZEIT = iANFZEIT - 1
+					If Strings.Right(Format(iANFZEIT, "0000"), 2) > "60" Then iANFZEIT = iANFZEIT - 40
 					If Strings.Left(Format(iANFZEIT, "0000"), 2) = "60" Then
 						iANFZEIT = iANFZEIT - 100
 						iANFZEIT = iANFZEIT - 60
