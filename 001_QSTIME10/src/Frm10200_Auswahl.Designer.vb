@@ -820,7 +820,6 @@ Partial Class frm10200_Auswahl
         'BUT76
         '
         Me.BUT76.BackColor = System.Drawing.Color.Transparent
-        Me.BUT76.Enabled = False
         Me.BUT76.FlatAppearance.BorderSize = 0
         Me.BUT76.FlatAppearance.MouseDownBackColor = System.Drawing.Color.LightSteelBlue
         Me.BUT76.FlatAppearance.MouseOverBackColor = System.Drawing.Color.LightSteelBlue
