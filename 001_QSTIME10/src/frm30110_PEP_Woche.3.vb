@@ -72,17 +72,16 @@ Partial Public Class frm30110_PEP_Woche
             strBUG = "103"
             ReDim datTAG(7)
             Array.Clear(datTAG, 0, 6)
-            ' Casting DayOfWeek to Integer gives Sunday = 0, which the date formulas below depend
-            ' on.
-            intTAG = datAKT.DayOfWeek
+            ' Weekday with Monday = 1 and Sunday = 7, which the date formulas below depend on.
+            intTAG = Weekday(datAKT, FirstDayOfWeek.Monday)
 
             If cDB.tFT_OPEN Then
                 strBUG = "104"
                 For i = 0 To 6
                     strBUG = "105"
                     ' Adds i + 1 - intTAG days to datAKT; for a Wednesday (intTAG 3), i = 0 gives
-                    ' datAKT minus 2 days, the Monday. For a Sunday, intTAG is 0, so index 0 falls
-                    ' on the following Monday.
+                    ' datAKT minus 2 days, the Monday. For a Sunday, intTAG is 7, so index 0 falls
+                    ' on the Monday before.
                     datTAG(i) = DateAdd(DateInterval.Day, (intTAG - i - 1) * -1, datAKT)
                     If i = 0 Then
                         lngPcWOANF = Format(datTAG(i), "yyyyMMdd")
@@ -391,7 +390,7 @@ Partial Public Class frm30110_PEP_Woche
             ' From here lngPcANFDAT holds the Monday of the shown week as yyyyMMdd; it starts the
             ' calendar range and is the base for the day offsets.
             lngPcANFDAT = CInt(Format(datTAG(0), "yyyyMMdd"))
-            lngPcENDDAT = CInt(Format(DateAdd(DateInterval.Day, 80, datPcDATUM), "yyyyMMdd"))
+            lngPcENDDAT = CInt(Format(DateAdd(DateInterval.Day, 80, datTAG(0)), "yyyyMMdd"))
 
             strANFDAT = lngPcANFDAT.ToString
             intPKTAGNR = 0

@@ -234,6 +234,8 @@ Partial Public Class frm30110_PEP_Woche
         If strPcSUAUS1 <> "" Then
             txtABNR.Text = strPcSUAUS1
             txtABTL.Text = strPcSUAUS2
+            strPcABTL = strPcSUAUS1
+            Call subANZEIGEN(1)
         End If
     End Sub
 

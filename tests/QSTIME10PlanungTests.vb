@@ -1,0 +1,106 @@
+Imports QSTIME10
+
+''' <summary>
+''' QSTIME10 hinter der Lizenzprüfung, Planung und Urlaub: Wochenplan (30110) mit Schichten (30115) und Liste (30120),
+''' Übernahme in die Stempeluhr (30200), Urlaubsanträge (30300), Urlaubsplanung (30400), Hinweis auf Anträge (80100).
+''' </summary>
+<TestFixture>
+Public Class QSTIME10PlanungTests
+    Private strDIR As String
+    Private strFIL As String
+    Private datMO As Date
+
+    <SetUp>
+    Public Sub Vorbereiten()
+        strDIR = QSTIME10Neu()
+        intRESP = 0
+        strFIL = Path.Combine(strDIR, "QTMFIL10.accdb")
+        datMO = Today.AddDays(-((Today.DayOfWeek + 6) Mod 7))
+        ' Abteilungen, Zeitmodell (Mo-Fr 8:00-16:30, Pause 12:00 30 Min.) und Personal, wie sie 20140/20160/20170 schreiben
+        Lesen(strFIL, "INSERT INTO tblAbteilung (ABMANR, ABSTORT, ABNR, ABBEZ) VALUES ('1', '1', '10', 'Lager'), ('1', '1', '20', 'Versand')")
+        Lesen(strFIL, "INSERT INTO tblZeitmodell (ZMMANR, ZMSTORT, ZMNR, ZMBEZ) VALUES ('1', '1', 'VZ', 'Vollzeit')")
+        For intTAG As Integer = 1 To 5
+            Lesen(strFIL, "INSERT INTO tblZeitmodellTag (ZTZMLFD, ZTTAG, ZTAZ, ZTAANF, ZTAEND, ZTANF, ZTEND, ZTKARANF, ZTKAREND, " &
+                  "ZTP1TYP, ZTP1ANF, ZTP1END, ZTP1GES, ZTP2TYP, ZTP2GES, ZTP3TYP, ZTP3GES) VALUES (1, ?, 8, 800, 1630, 800, 1630, 0, 0, 1, 1200, 1230, 30, 0, 0, 0, 0)", intTAG)
+        Next
+        Lesen(strFIL, "INSERT INTO tblPersonal (PNMANR, PNSTORT, PNNR, PNAKTIV, PNNACH, PNVOR, PNABTL, PNKST, PNZMNR, PNFARBE, PNFONT) VALUES " &
+              "('1', '1', '1001', -1, 'Bergmann', 'Anna', '10', 'K1', 'VZ', -16776961, -1), ('1', '1', '1002', -1, 'Weber', 'Max', '10', 'K1', 'VZ', -65536, -1), " &
+              "('1', '1', '1003', -1, 'Berger', 'Eva', '20', 'K2', 'VZ', -16744448, -1)")
+    End Sub
+
+    <TearDown>
+    Public Sub Aufraeumen()
+        FensterAktionenBeenden()
+        For Each frm In Application.OpenForms.Cast(Of Form).ToList()
+            frm.Dispose()
+        Next
+        cDB.DB_CLOSE()
+    End Sub
+
+    Private Function L(dat As Date) As Long
+        Return CLng(Format(dat, "yyyyMMdd"))
+    End Function
+
+    ''' <summary>Eine Schicht, wie sie 30115 schreibt.</summary>
+    Private Sub Schicht(strPNNR As String, dat As Date, intVON As Integer, intBIS As Integer)
+        Lesen(strFIL, "INSERT INTO tblEinsatzplan (EPMANR, EPSTORT, EPPNNR, EPDATUM, EPDATANZ, EPVON, EPBIS, EPBEMERK) VALUES ('1', '1', ?, ?, ?, ?, ?, '')",
+              strPNNR, L(dat), dat, intVON, intBIS)
+    End Sub
+
+    Private Function Wochenplan() As frm30110_PEP_Woche
+        Menue().BUT12.PerformClick()
+        Menue().BUT64.PerformClick()
+        Dim frm As frm30110_PEP_Woche = Application.OpenForms.OfType(Of frm30110_PEP_Woche).Single()
+        Assert.That(Warten(Function() Not frm.TimerStart.Enabled), String.Join(" / ", Meldungen))
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    Private Function Schichten(frm As Form) As List(Of String)
+        Return frm.Controls.OfType(Of Label).Where(Function(x) x.Name.StartsWith("lblT")).
+            Select(Function(x) x.Text & "@" & x.Left & "/" & x.Top & "/" & x.Height).OrderBy(Function(x) x).ToList()
+    End Function
+
+    <Test>
+    Public Sub Wochenplan_zeigt_die_Abteilung_blaettert_und_merkt_sie_sich()
+        AdminAnmelden(strFIL)
+        Schicht("1001", datMO, 800, 1600)
+        Schicht("1002", datMO.AddDays(1), 1000, 1400)
+        Schicht("1003", datMO.AddDays(1), 1000, 1400)
+        Schicht("1001", datMO.AddDays(7), 900, 1000)
+        Lesen(strFIL, "INSERT INTO tblFeiertage (FTMANR, FTSTORT, FTDATLNG, FTBEZ) VALUES ('1', '1', ?, 'Betriebsfest')", L(datMO.AddDays(2)))
+        Dim frm As frm30110_PEP_Woche = Wochenplan()
+        Assert.That(frm.lblMO1.Text, [Is].EqualTo(Format(datMO, "dddd, dd.MM.yyyy")))
+        Assert.That(frm.lblMI2.Text, [Is].EqualTo("Betriebsfest"))
+        frm.BUTH03.PerformClick()
+        Assert.That(Meldungen, [Is].EqualTo({"Bitte wählen Sie zunächst eine Abteilung aus!"}))
+        ' die Wahl im Suchdialog gilt sofort
+        ImFenster(Of frmSUCHE)(Function(f)
+                                   Klicken(f.dgv01, "10")
+                                   Return True
+                               End Function)
+        frm.butABTL.PerformClick()
+        Assert.That(frm.txtABTL.Text, [Is].EqualTo("Lager"))
+        Assert.That(Schichten(frm), [Is].EqualTo({"Bergmann,  Anna@65/193/480", "Weber,  Max@291/313/240"}))
+        Dim lbl As Label = frm.Controls.OfType(Of Label).First(Function(x) x.Text = "Bergmann,  Anna")
+        Assert.That(lbl.BackColor.ToArgb(), [Is].EqualTo(-16776961))
+        frm.BUTH03.PerformClick()
+        Assert.That(frm.lblMO1.Text, [Is].EqualTo(Format(datMO.AddDays(7), "dddd, dd.MM.yyyy")))
+        Assert.That(Schichten(frm), [Is].EqualTo({"Bergmann,  Anna@65/253/60"}))
+        frm.BUTH04.PerformClick()
+        frm.BUTH04.PerformClick()
+        Assert.That(frm.lblMO1.Text, [Is].EqualTo(Format(datMO.AddDays(-7), "dddd, dd.MM.yyyy")))
+        Assert.That(Schichten(frm), [Is].Empty)
+        ' von einem Sonntag aus gilt dessen Woche
+        SetzeFeld(frm, "datAKT", datMO.AddDays(6))
+        frm.BUTH03.PerformClick()
+        Assert.That(frm.lblMO1.Text, [Is].EqualTo(Format(datMO.AddDays(7), "dddd, dd.MM.yyyy")))
+        ' die zuletzt gezeigte Abteilung gilt beim nächsten Öffnen
+        frm.BUTH01.PerformClick()
+        Assert.That(Lesen(Path.Combine(Application.StartupPath, "QTMLOC10.accdb"), "SELECT LEF01 FROM tblEinstellungen WHERE LEOBJNR = 30110").Rows(0)(0), [Is].EqualTo("10"))
+        frm = Wochenplan()
+        Assert.That({frm.txtABNR.Text, frm.txtABTL.Text}, [Is].EqualTo({"10", "Lager"}))
+        Assert.That(Schichten(frm).Count, [Is].EqualTo(2))
+        Assert.That(Fehler, [Is].Empty)
+    End Sub
+End Class
