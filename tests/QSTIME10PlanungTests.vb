@@ -14,6 +14,7 @@ Public Class QSTIME10PlanungTests
     Public Sub Vorbereiten()
         strDIR = QSTIME10Neu()
         intRESP = 0
+        strPcABTL = "" ' wie in einem neuen Prozess
         strFIL = Path.Combine(strDIR, "QTMFIL10.accdb")
         datMO = Today.AddDays(-((Today.DayOfWeek + 6) Mod 7))
         ' Abteilungen, Zeitmodell (Mo-Fr 8:00-16:30, Pause 12:00 30 Min.) und Personal, wie sie 20140/20160/20170 schreiben
@@ -101,6 +102,54 @@ Public Class QSTIME10PlanungTests
         frm = Wochenplan()
         Assert.That({frm.txtABNR.Text, frm.txtABTL.Text}, [Is].EqualTo({"10", "Lager"}))
         Assert.That(Schichten(frm).Count, [Is].EqualTo(2))
+        Assert.That(Fehler, [Is].Empty)
+    End Sub
+    Private Function Plan(datVON As Date, datBIS As Date) As List(Of String)
+        Return Lesen(strFIL, "SELECT EPPNNR, EPDATUM, EPVON, EPBIS FROM tblEinsatzplan WHERE EPDATUM BETWEEN ? AND ? ORDER BY EPDATUM, EPPNNR", L(datVON), L(datBIS)).
+            Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)) & " " & (CLng(r(1)) - L(datMO)) & " " & CStr(r(2)) & "-" & CStr(r(3))).ToList()
+    End Function
+
+    ''' <summary>Woche duplizieren: das Menü unter dem Knopf, dann ein Klick auf den Eintrag (Monos PerformClick meldet ihn dem Menü nicht).</summary>
+    Private Sub Kopieren(frm As frm30110_PEP_Woche, mnu As ToolStripMenuItem)
+        frm.BUTH05.PerformClick()
+        GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(frm.ContextMenuStrip1, {New ToolStripItemClickedEventArgs(mnu)})
+        frm.ContextMenuStrip1.Close()
+    End Sub
+
+    <Test>
+    Public Sub Wochenplan_kopiert_die_Woche_ohne_Feiertage_und_Kalendertage()
+        AdminAnmelden(strFIL)
+        Schicht("1001", datMO, 800, 1600)
+        Schicht("1002", datMO.AddDays(1), 1000, 1400)
+        Schicht("1001", datMO.AddDays(3), 800, 1200)
+        Schicht("1003", datMO, 800, 1600)
+        Schicht("1001", datMO.AddDays(9), 700, 900)
+        Schicht("1001", datMO.AddDays(16), 700, 900)
+        Lesen(strFIL, "INSERT INTO tblFeiertage (FTMANR, FTSTORT, FTDATLNG, FTBEZ) VALUES ('1', '1', ?, 'Betriebsfest')", L(datMO.AddDays(15)))
+        Lesen(strFIL, "INSERT INTO tblPersonalKalender (PKMANR, PKSTORT, PKPNNR, PKDATUM, PKTYP) VALUES ('1', '1', '1001', ?, 'U')", L(datMO.AddDays(17)))
+        Dim frm As frm30110_PEP_Woche = Wochenplan()
+        Kopieren(frm, frm.XÜbernächsteWocheToolStripMenuItem)
+        Assert.That(Meldungen, [Is].EqualTo({"Bitte wählen Sie zunächst eine Abteilung aus!"}))
+        ImFenster(Of frmSUCHE)(Function(f)
+                                   Klicken(f.dgv01, "10")
+                                   Return True
+                               End Function)
+        frm.butABTL.PerformClick()
+        ' übernächste Woche: die Woche dazwischen bleibt, in der Zielwoche weicht die alte Schicht
+        Antworten.Enqueue(DialogResult.Yes)
+        Kopieren(frm, frm.XÜbernächsteWocheToolStripMenuItem)
+        Assert.That(Meldung("Soll die angezeigte Woche in die Folgewoche(n) kopiert werden?"))
+        Assert.That(Plan(datMO.AddDays(7), datMO.AddDays(27)), [Is].EqualTo({"1001 9 700-900", "1001 14 800-1600"}))
+        ' eine Woche: ersetzt die Schicht der Folgewoche; ohne Ja geschieht nichts
+        Antworten.Enqueue(DialogResult.No)
+        Kopieren(frm, frm.ToolStripMenuItem2)
+        Assert.That(Plan(datMO.AddDays(7), datMO.AddDays(13)), [Is].EqualTo({"1001 9 700-900"}))
+        Antworten.Enqueue(DialogResult.Yes)
+        Kopieren(frm, frm.ToolStripMenuItem2)
+        Assert.That(Plan(datMO.AddDays(7), datMO.AddDays(13)), [Is].EqualTo({"1001 7 800-1600", "1002 8 1000-1400", "1001 10 800-1200"}))
+        Assert.That(Plan(datMO, datMO.AddDays(6)).Count, [Is].EqualTo(4))
+        Assert.That(frm.lbl99.Visible)
         Assert.That(Fehler, [Is].Empty)
     End Sub
 End Class

@@ -386,17 +386,6 @@ Partial Public Class frm30110_PEP_Woche
         strPcSQL = strPcSQL & "WHERE (((tblEinsatzplan.EPMANR)=?) AND ((tblEinsatzplan.EPSTORT)=?) AND ((tblEinsatzplan.EPDATUM) Between ? And ?) AND "
         strPcSQL = strPcSQL & "((tblPersonal.PNABTL) Like ?));"
 
-        '1. Tag nach Zieldatum ermitteln und prüfen ob Überlauf in den nächsten Monat geht
-        datDIFF1 = DateAdd(DateInterval.Day, 1, datPcWOEND)
-
-        '2. Zieldatum ermitteln und prüfen ob Überlauf in die Folgemonate geht
-        datDIFF2 = DateAdd(DateInterval.Day, intANZWO * 7, datPcWOEND)
-        'Datum in Handelsformat umwandeln
-        lngDIFF1 = CType(Format(datDIFF1, "yyyyMMdd"), Long)
-        ' Both limits become yyyyMMdd Longs so they match the numeric EPDATUM comparisons in the
-        ' delete.
-        lngDIFF2 = CType(Format(datDIFF2, "yyyyMMdd"), Long)
-
         'Verarbeitung personelle Tabellen
         With cDB
             ' Selects each distinct employee of the department that has plan entries in the shown
@@ -412,10 +401,23 @@ Partial Public Class frm30110_PEP_Woche
                     strPcSQL = strPcSQL & "WHERE (((tblEinsatzplan.EPMANR)=?) AND ((tblEinsatzplan.EPSTORT)=?) AND "
                     strPcSQL = strPcSQL & "((tblEinsatzplan.EPDATUM) Between ? And ?) And ((tblEinsatzplan.EPPNNR)=?));"
 
-                    .cm0 = cDB.CRECOMM(strPcSQL, strPcMANR, strPcSTORT, lngDIFF1, lngDIFF2, .drEPF.Item("EPPNNR").ToString)
-                    'strPcSQL ausführen
-                    If .tFIL_EXECUTE = True Then
-                    End If
+                    ' Week by week; "übernächste Woche" replaces only the weeks it copies into (2, 4, ...),
+                    ' the weeks between stay as they were.
+                    For intWO As Integer = 1 To intANZWO
+                        If bolÜNÄCHST And intWO Mod 2 = 1 Then Continue For
+                        '1. Tag nach Zieldatum ermitteln und prüfen ob Überlauf in den nächsten Monat geht
+                        datDIFF1 = DateAdd(DateInterval.Day, intWO * 7 - 6, datPcWOEND)
+                        '2. Zieldatum ermitteln und prüfen ob Überlauf in die Folgemonate geht
+                        datDIFF2 = DateAdd(DateInterval.Day, intWO * 7, datPcWOEND)
+                        ' Both limits become yyyyMMdd Longs so they match the numeric EPDATUM comparisons in the
+                        ' delete.
+                        lngDIFF1 = CType(Format(datDIFF1, "yyyyMMdd"), Long)
+                        lngDIFF2 = CType(Format(datDIFF2, "yyyyMMdd"), Long)
+                        .cm0 = cDB.CRECOMM(strPcSQL, strPcMANR, strPcSTORT, lngDIFF1, lngDIFF2, .drEPF.Item("EPPNNR").ToString)
+                        'strPcSQL ausführen
+                        If .tFIL_EXECUTE = True Then
+                        End If
+                    Next
                 Next .drEPF
             End If
         End With
