@@ -152,4 +152,72 @@ Public Class QSTIME10PlanungTests
         Assert.That(frm.lbl99.Visible)
         Assert.That(Fehler, [Is].Empty)
     End Sub
+    ''' <summary>Die Personalsuche gibt die Nummer zurück wie nach einer Wahl (cDB.tPNNR).</summary>
+    Private Sub PersonWaehlen(strPNNR As String)
+        ImFenster(Of frm20175_PersonalSuch)(Function(f)
+                                                cDB.tPNNR = strPNNR
+                                                f.Close()
+                                                Return True
+                                            End Function)
+    End Sub
+
+    Private Sub Verlassen(ctl As Control)
+        GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
+    End Sub
+
+    <Test>
+    Public Sub Schichten_speichern_loeschen_und_aus_dem_Zeitmodell_fuellen()
+        AdminAnmelden(strFIL)
+        Dim frm As frm30110_PEP_Woche = Wochenplan()
+        Dim lstERG As New List(Of String)
+        PersonWaehlen("1001")
+        ImFenster(Of frm30115_PEP_Woche_Verwalten)(
+            Function(f)
+                If Application.OpenForms.OfType(Of frm20175_PersonalSuch).Any() Then Return False
+                lstERG.Add(f.txtNAME.Text)
+                lstERG.Add(f.txtMAXAZ.Text)
+                f.MonthCalendar1.SetDate(New Date(2027, 3, 17))
+                f.cbxVONUHR.Text = "25:00"
+                Verlassen(f.cbxVONUHR)
+                ' eine Schicht anlegen, dann ändern
+                f.cbxVONUHR.Text = "09:00"
+                f.cbxBISUHR.Text = "13:00"
+                f.txtBEMERK.Text = "Inventur"
+                f.BUTH02.PerformClick()
+                f.cbxBISUHR.Text = "14:00"
+                f.BUTH02.PerformClick()
+                ' die Woche aus dem Zeitmodell (Mo-Fr), dann der Monat
+                f.cbxVONUHR.Text = "08:00"
+                f.cbxBISUHR.Text = "16:30"
+                f.txtBEMERK.Text = ""
+                Antworten.Enqueue(DialogResult.Yes)
+                f.BUTH05.PerformClick()
+                lstERG.Add(f.TXTPLAN.Text)
+                Antworten.Enqueue(DialogResult.Yes)
+                f.BUTH06.PerformClick()
+                lstERG.Add(f.TXTPLAN.Text)
+                lstERG.Add(f.dgvEP.Rows.Count.ToString)
+                ' die erste Schicht eines Mittwochs löschen
+                Klicken(f.dgvEP, "Mi", "OnCellContentClick")
+                Antworten.Enqueue(DialogResult.Yes)
+                f.BUTH03.PerformClick()
+                f.BUTH01.PerformClick()
+                Return True
+            End Function)
+        frm.BUTH02.PerformClick()
+        Assert.That(Meldungen.First(), [Is].EqualTo("Falsches Zeitformat <Beginn Arbeitszeit>: 25:00"))
+        Assert.That(Meldung("Sollen folgende Daten eingetragen werden: Pers.-Nr. 1001, vom 01.03.2027 bis 31.03.2027, jeweils 08:00 bis 16:30"))
+        Assert.That(Meldung("Soll das Einsatzdatum wirklich gelöscht werden?"))
+        Assert.That(lstERG(0), Does.StartWith("1001     Anna Bergmann"))
+        Assert.That(lstERG(1), [Is].EqualTo("173:19")) ' 40 Std. die Woche mal 4,333
+        Dim dt As DataTable = Lesen(strFIL, "SELECT EPDATUM, EPVON, EPBIS, EPBEMERK FROM tblEinsatzplan WHERE EPPNNR = '1001' AND EPDATUM = 20270317 ORDER BY EPVON")
+        Assert.That(dt.Rows.Cast(Of DataRow).Select(Function(r) r(1) & "-" & r(2) & " " & r(3)), [Is].EqualTo({"800-1630 ", "900-1400 Inventur"}))
+        ' Woche: 5 x 8:30 + 5:00, je Schicht 30 Min. Pause weniger; Monat: 23 Werktage
+        Assert.That(lstERG(2), [Is].EqualTo("44:30"))
+        Assert.That(lstERG(3), [Is].EqualTo("188:30"))
+        Assert.That(lstERG(4), [Is].EqualTo("24"))
+        Assert.That(Lesen(strFIL, "SELECT COUNT(*) FROM tblEinsatzplan WHERE EPPNNR = '1001' AND EPVON = 800 AND EPDATUM BETWEEN 20270301 AND 20270331").Rows(0)(0), [Is].EqualTo(22))
+        Assert.That(Lesen(strFIL, "SELECT COUNT(*) FROM tblEinsatzplan WHERE EPDATUM = 20270303").Rows(0)(0), [Is].EqualTo(0))
+        Assert.That(Fehler, [Is].Empty)
+    End Sub
 End Class

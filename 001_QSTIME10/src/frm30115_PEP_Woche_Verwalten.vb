@@ -236,6 +236,7 @@ Public Class frm30115_PEP_Woche_Verwalten
                             .Columns(4).Name = "Bemerkung"
                             .Columns(4).Width = 240
                             .Columns(5).Name = "ID"
+                            .Columns(5).MinimumWidth = 2 ' Mono refuses a width below MinimumWidth (.NET raises it to the minimum)
                             .Columns(5).Width = 2
                         End With
                         '
@@ -365,7 +366,7 @@ Public Class frm30115_PEP_Woche_Verwalten
             strPcERRMES = cbxVONUHR.Text
             If Not cMES.showMesForm(lngPcOBJNR, 5, "DE") Then
                 strPcERRTXT = "Falsches Zeitformat <Beginn Arbeitszeit>: " & strPcERRMES
-                MessageBox.Show(strPcERRMES, "QUISY Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(strPcERRTXT, "QUISY Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             cbxVONUHR.Focus()
         End If
@@ -379,8 +380,8 @@ Public Class frm30115_PEP_Woche_Verwalten
         If intST > 23 Or intMI > 59 Then
             strPcERRMES = cbxBISUHR.Text
             If Not cMES.showMesForm(lngPcOBJNR, 5, "DE") Then
-                strPcERRTXT = "Falsches Zeitformat <Beginn Arbeitszeit>: " & strPcERRMES
-                MessageBox.Show(strPcERRMES, "QUISY Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                strPcERRTXT = "Falsches Zeitformat <Ende Arbeitszeit>: " & strPcERRMES
+                MessageBox.Show(strPcERRTXT, "QUISY Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             cbxBISUHR.Focus()
         End If
@@ -408,8 +409,9 @@ Public Class frm30115_PEP_Woche_Verwalten
                 If .tEP_OPEN() And .tZM_OPEN() And .tZT_OPEN() Then
                     ' Status-Parameter vorbereiten
                     .tZMNR = .tPNZMNR
+                    ' The start time of the new shifts is part of the key tEP_FIND looks up.
+                    intPcVONUHR = CInt(Microsoft.VisualBasic.Left(cbxVONUHR.Text, 2) & Microsoft.VisualBasic.Right(cbxVONUHR.Text, 2))
                     If .tZM_FIND() Then
-                        .tZTZMLFD = .tZMLFDNR
                         lngDATUMZ = lngPcANFDAT
                         ' yyyyMMdd numbers sort like dates, so this numeric test also works across
                         ' month and year ends.
@@ -423,6 +425,8 @@ Public Class frm30115_PEP_Woche_Verwalten
                             intWTAG = Weekday(dtmDayAufbereit, FirstDayOfWeek.Monday)
                             ' Looks up the model's day by weekday, 1 for Monday to 7 for Sunday. A
                             ' day with tZTAZ 0 gets no entry.
+                            ' tZT_FIND clears tZTZMLFD on a day without times, so the model is set for every day.
+                            .tZTZMLFD = .tZMLFDNR
                             .tZTTAG = intWTAG
                             If .tZT_FIND() And .tZTAZ > 0 Then   ' Zeitmodell hat für den Tag Zeiten gespeichert und Arbeitszeit ist größer null
                                 If .tEP_FIND() Then
