@@ -220,4 +220,42 @@ Public Class QSTIME10PlanungTests
         Assert.That(Lesen(strFIL, "SELECT COUNT(*) FROM tblEinsatzplan WHERE EPDATUM = 20270303").Rows(0)(0), [Is].EqualTo(0))
         Assert.That(Fehler, [Is].Empty)
     End Sub
+    <Test>
+    Public Sub Liste_Einsatzplan_zeigt_die_Schichten_der_Bereiche()
+        AdminAnmelden(strFIL)
+        Schicht("1001", datMO, 800, 1630)
+        Schicht("1002", datMO.AddDays(4), 1000, 1400)
+        Schicht("1003", datMO.AddDays(1), 700, 1500)
+        Schicht("1001", datMO.AddDays(7), 800, 1630)
+        Dim strLST As String = Path.Combine(Application.StartupPath, "REPORTS", "30120B.txt")
+        File.Delete(strLST)
+        Dim frm As frm30110_PEP_Woche = Wochenplan()
+        Dim ptPOS As New Drawing.Point(40, 50)
+        ImFenster(Of frm30120_PEP_Woche_Druck)(Function(f)
+                                                   f.txtVONABTL.Text = "10"
+                                                   f.txtBISABTL.Text = "10"
+                                                   f.txtVONPN.Text = "1001"
+                                                   f.txtBISPN.Text = "1003"
+                                                   f.BUTH02.PerformClick()
+                                                   f.Location = ptPOS
+                                                   f.BUTH01.PerformClick()
+                                                   Return True
+                                               End Function)
+        frm.BUTH07.PerformClick()
+        Assert.That(Warten(Function() File.Exists(strLST)), String.Join(" / ", Meldungen))
+        Dim strTEXT As String = File.ReadAllText(strLST)
+        Assert.That(strTEXT, Does.Contain("Tabelle QSYPRINT: 2 Zeilen"))
+        Dim strKW As String = Format(DatePart(DateInterval.WeekOfYear, datMO, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays), "00")
+        Assert.That(strTEXT, Does.Match("10 +\| Lager +\| 1001 +\| Bergmann +\| Anna +\| " & Format(datMO, "dd.MM.yyyy") & "[^|]*\| 08:00 +\| 16:30 +\| +\| Mo +\| " & strKW))
+        Assert.That(strTEXT, Does.Contain("| 1002 | Weber"))
+        ' die Maske steht wieder, wo sie geschlossen wurde
+        ImFenster(Of frm30120_PEP_Woche_Druck)(Function(f)
+                                                   ptPOS = f.Location
+                                                   f.Close()
+                                                   Return True
+                                               End Function)
+        frm.BUTH07.PerformClick()
+        Assert.That(ptPOS, [Is].EqualTo(New Drawing.Point(40, 50)))
+        Assert.That(Fehler, [Is].Empty)
+    End Sub
 End Class
