@@ -258,4 +258,47 @@ Public Class QSTIME10PlanungTests
         Assert.That(ptPOS, [Is].EqualTo(New Drawing.Point(40, 50)))
         Assert.That(Fehler, [Is].Empty)
     End Sub
+    <Test>
+    Public Sub Einsatzplan_wird_in_die_Stempeluhr_uebernommen()
+        AdminAnmelden(strFIL)
+        Lesen(strFIL, "UPDATE tblParameter SET PFFREISA = -1, PFFREISO = -1, PFFREIFT = -1, PFEMSSL = -1") ' Ja wie Access (-1), sonst passt die Zeile beim Zurückschreiben nicht
+        Dim datANF As New Date(2027, 3, 1) ' ein Montag
+        Schicht("1001", datANF, 800, 1630)
+        Schicht("1001", datANF.AddDays(1), 800, 1630) ' Feiertag
+        Schicht("1002", datANF.AddDays(2), 800, 1200) ' Urlaub
+        Schicht("1003", datANF.AddDays(3), 700, 1500)
+        Lesen(strFIL, "INSERT INTO tblFeiertage (FTMANR, FTSTORT, FTDATLNG, FTDATUM, FTBEZ) VALUES ('1', '1', 20270302, '2027-03-02', 'Betriebsfest')")
+        Lesen(strFIL, "INSERT INTO tblPersonalKalender (PKMANR, PKSTORT, PKPNNR, PKDATUM, PKTYP) VALUES ('1', '1', '1002', 20270303, 'U')")
+        ' Buchungen im Zeitraum (weichen samt Positionen) und danach (bleiben)
+        Lesen(strFIL, "INSERT INTO tblBuchungenKopfdaten (BKMANR, BKSTORT, BKDATUM, BKPNNR, BKLFDNR, BKABTL) VALUES ('1', '1', 20270305, '1001', 77, '10'), ('1', '1', 20270406, '1001', 78, '10')")
+        Lesen(strFIL, "INSERT INTO tblBuchungenPositionen (BPBULFD, BPZEIT, BPBSKEY) VALUES (77, 900, 1000), (78, 900, 1000)")
+        Menue().BUT12.PerformClick()
+        Menue().BUT65.PerformClick()
+        Dim frm As frm30200_PEP_Stempeluhr = Application.OpenForms.OfType(Of frm30200_PEP_Stempeluhr).Single()
+        Assert.That({frm.txtVONABTL.Text, frm.txtBISABTL.Text, frm.txtVONPN.Text, frm.txtBISPN.Text}, [Is].EqualTo({"!*", "zzz*", "!*", "zzz*"}))
+        frm.txtVONDAT.Text = "01.03.2027"
+        frm.txtBISDAT.Text = "31.03.2027"
+        frm.txtPWD.Text = "12345678"
+        frm.BUTH02.PerformClick()
+        Assert.That(Meldungen, [Is].EqualTo({"Bitte erfassen Sie das gültige Funktionskennwort!"}))
+        frm.txtPWD.Text = Format(Now, "yyyyMMdd")
+        Antworten.Enqueue(DialogResult.Yes)
+        frm.BUTH02.PerformClick()
+        Assert.That(Meldungen.Last(), [Is].EqualTo("Es wurden 2 Buchungssätze erstellt."), String.Join(" / ", Meldungen))
+        Dim dt As DataTable = Lesen(strFIL, "SELECT BKDATUM, BKPNNR, BKLFDNR, BKKST, BKABTL, BKZTAG, BKTAZ, BKKERNANF, BKSEND, BKP1ANF, BKP1GES FROM tblBuchungenKopfdaten ORDER BY BKDATUM")
+        Assert.That(dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)),
+                    [Is].EqualTo({"20270301 1001 1 K1 10 1 8 800 1630 1200 30", "20270304 1003 2 K2 20 4 8 800 1630 1200 30", "20270406 1001 78  10      "}))
+        Assert.That(Lesen(strFIL, "SELECT PFBUNR FROM tblParameter").Rows(0)(0), [Is].EqualTo(3))
+        dt = Lesen(strFIL, "SELECT BPBULFD, BPZEIT, BPBSKEY FROM tblBuchungenPositionen ORDER BY BPBULFD, BPLFDNR")
+        Assert.That(dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)),
+                    [Is].EqualTo({"1 800 1000", "1 1200 2050", "1 1230 1050", "1 1630 2000", "2 700 1000", "2 1200 2050", "2 1230 1050", "2 1500 2000", "78 900 1000"}))
+        ' die Maske steht wieder, wo sie geschlossen wurde
+        frm.Location = New Drawing.Point(40, 50)
+        frm.BUTH01.PerformClick()
+        Menue().BUT65.PerformClick()
+        frm = Application.OpenForms.OfType(Of frm30200_PEP_Stempeluhr).Single()
+        Application.DoEvents()
+        Assert.That(frm.Location, [Is].EqualTo(New Drawing.Point(40, 50)))
+        Assert.That(Fehler, [Is].Empty)
+    End Sub
 End Class

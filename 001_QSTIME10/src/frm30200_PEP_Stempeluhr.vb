@@ -93,25 +93,30 @@ Public Class frm30200_PEP_Stempeluhr
             strPcSQL = "DELETE tblBuchungenKopfdaten.*, tblBuchungenKopfdaten.BKMANR, tblBuchungenKopfdaten.BKSTORT, tblBuchungenKopfdaten.BKDATUM, "
             strPcSQL += "tblBuchungenKopfdaten.BKPNNR, tblBuchungenKopfdaten.BKABTL "
             strPcSQL += "FROM(tblBuchungenKopfdaten) "
-            strPcSQL += "WHERE (((tblBuchungenKopfdaten.BKMANR) Like ?) AND "
-            strPcSQL += "((tblBuchungenKopfdaten.BKSTORT) Like ?) AND "
-            strPcSQL += "((tblBuchungenKopfdaten.BKDATUM) Between ? And ?) AND "
-            strPcSQL += "((tblBuchungenKopfdaten.BKPNNR) Between ? And ?) AND "
-            strPcSQL += "((tblBuchungenKopfdaten.BKABTL) Between ? And ?));"
+            Dim strWHERE As String = "WHERE (((tblBuchungenKopfdaten.BKMANR) Like ?) AND "
+            strWHERE += "((tblBuchungenKopfdaten.BKSTORT) Like ?) AND "
+            strWHERE += "((tblBuchungenKopfdaten.BKDATUM) Between ? And ?) AND "
+            strWHERE += "((tblBuchungenKopfdaten.BKPNNR) Between ? And ?) AND "
+            strWHERE += "((tblBuchungenKopfdaten.BKABTL) Between ? And ?))"
+            strPcSQL += strWHERE & ";"
 
             Using olecmdPcTMP As New OleDb.OleDbCommand
                 olecmdPcTMP.Connection = cDB.conFIL
                 olecmdPcTMP.Connection.Open()
-                olecmdPcTMP.CommandText = strPcSQL
-                olecmdPcTMP.Parameters.AddWithValue("?", strPcMANR)
-                olecmdPcTMP.Parameters.AddWithValue("?", strPcSTORT)
-                olecmdPcTMP.Parameters.AddWithValue("?", CLng(strVONDAT))
-                olecmdPcTMP.Parameters.AddWithValue("?", CLng(strBISDAT))
-                olecmdPcTMP.Parameters.AddWithValue("?", txtVONPN.Text)
-                olecmdPcTMP.Parameters.AddWithValue("?", txtBISPN.Text)
-                olecmdPcTMP.Parameters.AddWithValue("?", txtVONABTL.Text)
-                olecmdPcTMP.Parameters.AddWithValue("?", txtBISABTL.Text)
+                ' the positions of these headers first, with the same parameters
+                olecmdPcTMP.CommandText = "DELETE tblBuchungenPositionen.* FROM tblBuchungenPositionen WHERE tblBuchungenPositionen.BPBULFD In (SELECT tblBuchungenKopfdaten.BKLFDNR FROM tblBuchungenKopfdaten " & strWHERE & ");"
+                ' one name per value: OleDb binds by position, the SQLite stand-in keeps one value per name
+                olecmdPcTMP.Parameters.AddWithValue("?1", strPcMANR)
+                olecmdPcTMP.Parameters.AddWithValue("?2", strPcSTORT)
+                olecmdPcTMP.Parameters.AddWithValue("?3", CLng(strVONDAT))
+                olecmdPcTMP.Parameters.AddWithValue("?4", CLng(strBISDAT))
+                olecmdPcTMP.Parameters.AddWithValue("?5", txtVONPN.Text)
+                olecmdPcTMP.Parameters.AddWithValue("?6", txtBISPN.Text)
+                olecmdPcTMP.Parameters.AddWithValue("?7", txtVONABTL.Text)
+                olecmdPcTMP.Parameters.AddWithValue("?8", txtBISABTL.Text)
                 Try
+                    olecmdPcTMP.ExecuteNonQuery()
+                    olecmdPcTMP.CommandText = strPcSQL
                     olecmdPcTMP.ExecuteNonQuery()
                     olecmdPcTMP.Connection.Close()
                 Catch ex As Exception
@@ -224,7 +229,7 @@ Public Class frm30200_PEP_Stempeluhr
                                                 ' Suche Zeittabelle zur ZeitmodellLFDNR  und des Wochentages
                                                 ' Zeitmodell und Zeittabellen MÜSSEN übereinstimmen,
                                                 ' d.h. manchmal geht es nur um die Existenz des Wochentagssatzes
-                                                .tZMLFDNR = .drEPF("ZMLFDNR")
+                                                .tZTZMLFD = .drEPF("ZMLFDNR")
                                                 .tZTTAG = Weekday(.drEPF("EPDATANZ"), FirstDayOfWeek.Monday)
                                                 If .tZT_FIND() Then
                                                     .drBUK("BKTAZ") = .tZTAZ
