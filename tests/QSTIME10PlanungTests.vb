@@ -301,4 +301,74 @@ Public Class QSTIME10PlanungTests
         Assert.That(frm.Location, [Is].EqualTo(New Drawing.Point(40, 50)))
         Assert.That(Fehler, [Is].Empty)
     End Sub
+    Private Function Kalender() As List(Of String)
+        Return Lesen(strFIL, "SELECT PKDATUM, PKTYP, PKBEMERK FROM tblPersonalKalender WHERE PKPNNR = '1001' ORDER BY PKDATUM").
+            Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)).ToList()
+    End Function
+
+    <Test>
+    Public Sub Urlaubsantrag_anlegen_genehmigen_ablehnen_loeschen()
+        AdminAnmelden(strFIL)
+        Lesen(strFIL, "UPDATE tblParameter SET PFFREISA = -1, PFFREISO = -1, PFFREIFT = -1, PFEMSSL = -1")
+        Lesen(strFIL, "INSERT INTO tblFeiertage (FTMANR, FTSTORT, FTDATLNG, FTDATUM, FTBEZ) VALUES ('1', '1', 20270308, '2027-03-08', 'Betriebsfest')")
+        Lesen(strFIL, "INSERT INTO tblPersonalKalender (PKMANR, PKSTORT, PKPNNR, PKDATUM, PKTYP) VALUES ('1', '1', '1001', 20270305, 'K')")
+        Menue().BUT12.PerformClick()
+        Menue().BUT63.PerformClick()
+        Application.OpenForms.OfType(Of frm30400_Urlaubsverwaltung).Single().BUTH03.PerformClick()
+        Dim frm As frm30300_Urlaubsantrag = Application.OpenForms.OfType(Of frm30300_Urlaubsantrag).Single()
+        Assert.That(frm.dgv01.Rows.Count, [Is].EqualTo(0))
+        ' neuer Antrag Do 04.03. bis Di 09.03.2027, letzter Tag halb; zuerst ohne Datum
+        PersonWaehlen("1001")
+        frm.BUTH04.PerformClick()
+        Assert.That({frm.txtPERSNR.Text, frm.cbxSTATUS.Text, frm.txtVONTYP.Text, frm.cbxURLTYP.Text}, [Is].EqualTo({"1001", "1", "1", "1"}))
+        frm.BUTH02.PerformClick()
+        Assert.That(Meldungen.Last(), Does.StartWith("Conversion from string """" to type 'Date' is not valid."))
+        PersonWaehlen("1001")
+        frm.BUTH04.PerformClick()
+        frm.txtVONDAT.Text = "04.03.2027"
+        frm.txtBISDAT.Text = "09.03.2027"
+        frm.txtBISTYP.Text = "2"
+        frm.txtBEMERK.Text = "Ostsee|Reise"
+        frm.BUTH02.PerformClick()
+        frm.BUTH02.PerformClick() ' ein zweites Speichern legt ihn nicht noch einmal an
+        Dim dt As DataTable = Lesen(strFIL, "SELECT UALFDNR, UAPNNR, UAVONDAT, UABISDAT, UAVONTYP, UABISTYP, UAURLTYP, UASTATUS, UAERFDAT, UABEMERK FROM tblUrlaubsantrag")
+        Assert.That(dt.Rows.Count, [Is].EqualTo(1))
+        Assert.That(String.Join(" ", dt.Rows(0).ItemArray), [Is].EqualTo("1 1001 04.03.2027 00:00:00 09.03.2027 00:00:00 1 2 1 1 " & Today.ToString() & " Ostsee Reise"))
+        frm.butNEUE.PerformClick()
+        Assert.That(frm.dgv01.Rows.Count, [Is].EqualTo(1))
+        ' genehmigen als Sonderurlaub: je Arbeitstag eine Zeile, nicht am Wochenende, am Feiertag und am Krankentag
+        Klicken(frm.dgv01, "1", "OnCellClick")
+        Assert.That(frm.txtNAME.Text, [Is].EqualTo("Bergmann, Anna"))
+        frm.cbxSTATUS.Text = "3"
+        frm.cbxURLTYP.Text = "2"
+        Antworten.Enqueue(DialogResult.Yes)
+        frm.BUTH02.PerformClick()
+        Assert.That(Meldung("Möchten Sie den Urlaubsantrag  genehmigen?"))
+        Assert.That(Kalender(), [Is].EqualTo({"20270304 S Url.-Antrag 1", "20270305 K ", "20270309 H Url.-Antrag 1"}))
+        Assert.That(String.Join(" ", Lesen(strFIL, "SELECT UASTATUS, UAURLTYP, UAGENDAT FROM tblUrlaubsantrag").Rows(0).ItemArray), [Is].EqualTo("3 2 " & Today.ToString()))
+        ' Urlaubsliste ab dem Antrag und zurück
+        frm.BUTH03.PerformClick()
+        Assert.That(frm.dgv01.Columns(5).HeaderText, [Is].EqualTo("04.03"))
+        Assert.That(String.Join(" ", frm.dgv01(2, 0).Value, frm.dgv01(5, 0).Value, frm.dgv01(6, 0).Value, frm.dgv01(10, 0).Value), [Is].EqualTo("1001 S K H"))
+        frm.BUTH03.PerformClick()
+        Assert.That(frm.dgv01.Columns(13).HeaderText, [Is].EqualTo("Bemerkung"))
+        ' ablehnen: der Kalender der Person im Zeitraum wird geleert; dann löschen
+        Klicken(frm.dgv01, "3", "OnCellClick")
+        frm.cbxSTATUS.Text = "4"
+        Antworten.Enqueue(DialogResult.Yes)
+        frm.BUTH02.PerformClick()
+        Assert.That(Meldung("Der Personalkalender wurde gelöscht!"))
+        Assert.That(Kalender(), [Is].Empty)
+        Klicken(frm.dgv01, "4", "OnCellClick")
+        frm.cbxSTATUS.Text = "9"
+        Antworten.Enqueue(DialogResult.Yes)
+        frm.BUTH02.PerformClick()
+        Assert.That(String.Join(" ", Lesen(strFIL, "SELECT UASTATUS, UAABGELDAT, UALOESCH FROM tblUrlaubsantrag").Rows(0).ItemArray), [Is].EqualTo("9 " & Today.ToString() & " " & Today.ToString()))
+        frm.butALLE.PerformClick()
+        Assert.That(frm.dgv01.Rows.Count, [Is].EqualTo(1))
+        ' jede Speicherung steht im DSGVO-Protokoll
+        Assert.That(Lesen(strFIL, "SELECT PDPNNR, PDFELD, PDALT, PDNEU FROM tblProtokollDSGVO ORDER BY rowid").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)),
+                    [Is].EqualTo({"1001 Status/Url.Typ 0/0 1/1", "1001 Status/Url.Typ 1/1 3/2", "1001 Status/Url.Typ 3/2 4/2", "1001 Status/Url.Typ 4/2 9/2"}))
+        Assert.That(Fehler, [Is].Empty)
+    End Sub
 End Class

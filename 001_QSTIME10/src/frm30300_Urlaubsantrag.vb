@@ -585,9 +585,9 @@ Public Class frm30300_Urlaubsantrag
                                                                 .drPK("PKDATUM") = lngPcDATUM
                                                                 ' Maps the request type to a calendar letter: 1
                                                                 ' gives U, 2 gives S, 3 gives Z. It uses the type
-                                                                ' stored in the row, because the combo value is
-                                                                ' written to UAURLTYP only after this loop.
-                                                                Select Case CInt(.drUA("UAURLTYP"))
+                                                                ' in the combo, which is written to UAURLTYP only
+                                                                ' after this loop.
+                                                                Select Case CInt(cbxURLTYP.Text)
                                                                     Case 1
                                                                         .drPK("PKTYP") = "U"
                                                                     Case 2
@@ -711,12 +711,12 @@ Public Class frm30300_Urlaubsantrag
                         .tUA_CLOSE()
 
 
-                        dgv01.DataSource = vbNull
+                        dgv01.DataSource = Nothing
                         ' Reloads every request for this company and location using = instead of
-                        ' LIKE. This list leaves out UALOECHEF.
+                        ' LIKE.
                         strPcSQL = "SELECT tblUrlaubsantrag.UASTATUS, tblUrlaubsantrag.UAPNNR, tblUrlaubsantrag.UALFDNR, tblUrlaubsantrag.UAVONDAT, "
                         strPcSQL += "tblUrlaubsantrag.UABISDAT, tblUrlaubsantrag.UAURLTYP, tblUrlaubsantrag.UAERFDAT, tblUrlaubsantrag.UABEARBDAT, tblUrlaubsantrag.UAGENDAT, "
-                        strPcSQL += "tblUrlaubsantrag.UAABGELDAT, tblUrlaubsantrag.UABESCHDAT, tblUrlaubsantrag.UALOESCH, tblUrlaubsantrag.UABEMERK "
+                        strPcSQL += "tblUrlaubsantrag.UAABGELDAT, tblUrlaubsantrag.UABESCHDAT, tblUrlaubsantrag.UALOESCH, tblUrlaubsantrag.UALOECHEF, tblUrlaubsantrag.UABEMERK "
                         strPcSQL += "FROM tblUrlaubsantrag "
                         strPcSQL += "WHERE (((tblUrlaubsantrag.UAMANR)=?) AND ((tblUrlaubsantrag.UASTORT)=?)) "
                         strPcSQL += "ORDER BY tblUrlaubsantrag.UASTATUS, tblUrlaubsantrag.UAPNNR, tblUrlaubsantrag.UALFDNR;"
@@ -813,10 +813,10 @@ Public Class frm30300_Urlaubsantrag
     Private Sub butALLE_Click(sender As Object, e As EventArgs) Handles butALLE.Click
         cDB.tUA_CLOSE()
 
-        dgv01.DataSource = vbNull
+        dgv01.DataSource = Nothing
         strPcSQL = "SELECT tblUrlaubsantrag.UASTATUS, tblUrlaubsantrag.UAPNNR, tblUrlaubsantrag.UALFDNR, tblUrlaubsantrag.UAVONDAT, "
         strPcSQL += "tblUrlaubsantrag.UABISDAT, tblUrlaubsantrag.UAURLTYP, tblUrlaubsantrag.UAERFDAT, tblUrlaubsantrag.UABEARBDAT, tblUrlaubsantrag.UAGENDAT, "
-        strPcSQL += "tblUrlaubsantrag.UAABGELDAT, tblUrlaubsantrag.UABESCHDAT, tblUrlaubsantrag.UALOESCH, tblUrlaubsantrag.UABEMERK "
+        strPcSQL += "tblUrlaubsantrag.UAABGELDAT, tblUrlaubsantrag.UABESCHDAT, tblUrlaubsantrag.UALOESCH, tblUrlaubsantrag.UALOECHEF, tblUrlaubsantrag.UABEMERK "
         strPcSQL += "FROM tblUrlaubsantrag "
         strPcSQL += "WHERE (((tblUrlaubsantrag.UAMANR)=?) AND ((tblUrlaubsantrag.UASTORT)=?)) "
         strPcSQL += "ORDER BY tblUrlaubsantrag.UASTATUS, tblUrlaubsantrag.UAPNNR, tblUrlaubsantrag.UALFDNR;"
@@ -874,15 +874,11 @@ Public Class frm30300_Urlaubsantrag
         Try
             If bolURLI = False Then
                 bolURLI = True
-                dgv01.DataSource = vbNull
+                dgv01.DataSource = Nothing
                 ' With no request selected, the window runs from today to today plus 80 days.
                 If intVONDAT = 0 Then
                     intVONDAT = Format(Today, "yyyyMMdd")
                     intBISDAT = Format(DateAdd(DateInterval.Day, 80, Today), "yyyyMMdd")
-                Else
-                    ' The end is 80 days after datVONDAT as it stands when this line runs.
-                    ' datVONDAT is set from intVONDAT only on the next lines.
-                    intBISDAT = Format(DateAdd(DateInterval.Day, 80, datVONDAT), "yyyyMMdd")
                 End If
 
 
@@ -890,6 +886,8 @@ Public Class frm30300_Urlaubsantrag
                 ' Splits yyyyMMdd into dd.MM.yyyy: the right 2 characters for the day, positions 5
                 ' to 6 for the month, the left 4 for the year.
                 datVONDAT = CDate(Microsoft.VisualBasic.Right(strDATUM, 2) & "." & Mid(strDATUM, 5, 2) & "." & Microsoft.VisualBasic.Left(strDATUM, 4))
+                ' The end is 80 days after the selected request's from-date.
+                intBISDAT = Format(DateAdd(DateInterval.Day, 80, datVONDAT), "yyyyMMdd")
 
                 ' tTMP_EXECUTE runs whatever strPcSQL holds, so the statement has to be assigned
                 ' first. Here it empties the planning table before it is refilled.
@@ -982,7 +980,7 @@ Public Class frm30300_Urlaubsantrag
                     End If
 
                     If .tUP_OPEN() Then
-                        dgv01.DataSource = vbNull
+                        dgv01.DataSource = Nothing
                         With dgv01
                             .DataSource = cDB.dtUP
                             .Columns(0).HeaderText = "Abteilung"
@@ -1016,10 +1014,10 @@ Public Class frm30300_Urlaubsantrag
                 cDB.tUA_CLOSE_SQL()
                 cDB.tUP_CLOSE()
 
-                dgv01.DataSource = vbNull
+                dgv01.DataSource = Nothing
                 strPcSQL = "SELECT tblUrlaubsantrag.UASTATUS, tblUrlaubsantrag.UAPNNR, tblUrlaubsantrag.UALFDNR, tblUrlaubsantrag.UAVONDAT, "
                 strPcSQL += "tblUrlaubsantrag.UABISDAT, tblUrlaubsantrag.UAURLTYP, tblUrlaubsantrag.UAERFDAT, tblUrlaubsantrag.UABEARBDAT, tblUrlaubsantrag.UAGENDAT, "
-                strPcSQL += "tblUrlaubsantrag.UAABGELDAT, tblUrlaubsantrag.UABESCHDAT, tblUrlaubsantrag.UALOESCH, tblUrlaubsantrag.UABEMERK "
+                strPcSQL += "tblUrlaubsantrag.UAABGELDAT, tblUrlaubsantrag.UABESCHDAT, tblUrlaubsantrag.UALOESCH, tblUrlaubsantrag.UALOECHEF, tblUrlaubsantrag.UABEMERK "
                 strPcSQL += "FROM tblUrlaubsantrag "
                 strPcSQL += "WHERE (((tblUrlaubsantrag.UAMANR)=?) AND ((tblUrlaubsantrag.UASTORT)=?)) "
                 strPcSQL += "ORDER BY tblUrlaubsantrag.UASTATUS, tblUrlaubsantrag.UAPNNR, tblUrlaubsantrag.UALFDNR;"
