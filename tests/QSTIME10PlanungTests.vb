@@ -371,4 +371,31 @@ Public Class QSTIME10PlanungTests
                     [Is].EqualTo({"1001 Status/Url.Typ 0/0 1/1", "1001 Status/Url.Typ 1/1 3/2", "1001 Status/Url.Typ 3/2 4/2", "1001 Status/Url.Typ 4/2 9/2"}))
         Assert.That(Fehler, [Is].Empty)
     End Sub
+    <Test>
+    Public Sub Urlaubsplanung_zeigt_sechs_Monate_der_Abteilung()
+        AdminAnmelden(strFIL)
+        For Each v In {({"1001", "20270503", "20270505"}), ({"1002", "20270528", "20270531"}), ({"1001", "20270830", "20270831"}), ({"1003", "20270503", "20270503"})}
+            For lngTAG As Long = CLng(v(1)) To CLng(v(2))
+                Lesen(strFIL, "INSERT INTO tblPersonalKalender (PKMANR, PKSTORT, PKPNNR, PKDATUM, PKTYP) VALUES ('1', '1', ?, ?, 'U')", v(0), lngTAG)
+            Next
+        Next
+        Menue().BUT12.PerformClick()
+        Menue().BUT63.PerformClick()
+        Dim frm As frm30400_Urlaubsverwaltung = Application.OpenForms.OfType(Of frm30400_Urlaubsverwaltung).Single()
+        Assert.That(Warten(Function() Not frm.TimerStart.Enabled))
+        ' sechs Monate ab Mai 2027: Mai beginnt an einem Samstag, August an einem Sonntag (Zelle 37 für den 31.)
+        SetzeFeld(frm, "intANFMO", 5)
+        SetzeFeld(frm, "intANFJA", 2027)
+        ImFenster(Of frmSUCHE)(Function(f)
+                                   Klicken(f.dgv01, "10")
+                                   Return True
+                               End Function)
+        frm.butABTL.PerformClick()
+        Assert.That({frm.txtABNR.Text, frm.txtABTL.Text}, [Is].EqualTo({"10", "Lager"}))
+        Assert.That({frm.lblPERS1.Text, frm.lblPERS2.Text, frm.lblPERS3.Visible.ToString}, [Is].EqualTo({"1001   Bergmann, Anna", "1002   Weber, Max", "False"}))
+        Dim lstBALKEN = frm.Controls.OfType(Of Label).Where(Function(x) x.Name.StartsWith("lblT")).
+            Select(Function(x) x.Left & "/" & x.Top & "/" & x.Height & "/" & x.BackColor.ToArgb()).OrderBy(Function(x) x).ToList()
+        Assert.That(lstBALKEN, [Is].EqualTo({"152/332/60/-16776961", "170/832/80/-65536", "859/892/40/-16776961"}), String.Join(" ", lstBALKEN))
+        Assert.That(Fehler.Concat(Meldungen), [Is].Empty)
+    End Sub
 End Class

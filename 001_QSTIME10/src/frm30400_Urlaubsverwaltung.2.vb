@@ -437,9 +437,10 @@ Partial Public Class frm30400_Urlaubsverwaltung
                     ' Scans the day cells and merges each run of consecutive marked days into one
                     ' label. The run starts at 152 + (cell + 1) * 20 and is 20 pixels per day.
                     ' Example: cells 10-12 marked gives top 372 and height 60. The label is added
-                    ' when the first unmarked cell after the run is reached.
-                    For intZ3 As Integer = 0 To 36
-                        If arrLBL(intZ2 * 10 + intZ1, intZ3) = 1 Then
+                    ' when the first unmarked cell after the run is reached; the pass runs one step past
+                    ' cell 37, so a run that reaches the last cell is added too.
+                    For intZ3 As Integer = 0 To 38
+                        If intZ3 < 38 AndAlso arrLBL(intZ2 * 10 + intZ1, intZ3) = 1 Then
                             If intTOP = 0 Then
                                 intTOP = 152 + (intZ3 + 1) * 20
                             End If
