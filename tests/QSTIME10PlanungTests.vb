@@ -398,4 +398,41 @@ Public Class QSTIME10PlanungTests
         Assert.That(lstBALKEN, [Is].EqualTo({"152/332/60/-16776961", "170/832/80/-65536", "859/892/40/-16776961"}), String.Join(" ", lstBALKEN))
         Assert.That(Fehler.Concat(Meldungen), [Is].Empty)
     End Sub
+    <Test>
+    Public Sub Hinweis_auf_offene_Urlaubsantraege()
+        ' genehmigt, abgelehnt und gelöscht, wie 30300 sie schreibt: kein Hinweis
+        Lesen(strFIL, "INSERT INTO tblUrlaubsantrag (UAMANR, UASTORT, UAPNNR, UAVONDAT, UABISDAT, UAVONTYP, UABISTYP, UAURLTYP, UASTATUS, UAERFDAT, UAGENDAT, UAABGELDAT, UALOESCH) VALUES " &
+              "('1', '1', '1001', '2027-03-01', '2027-03-02', 1, 1, 1, 3, '2027-01-04', '2027-01-05', NULL, NULL), " &
+              "('1', '1', '1002', '2027-03-01', '2027-03-02', 1, 1, 1, 4, '2027-01-04', NULL, '2027-01-05', NULL), " &
+              "('1', '1', '1003', '2027-03-01', '2027-03-02', 1, 1, 1, 9, '2027-01-04', NULL, NULL, '2027-01-05')")
+        Dim intPOPUP As Integer = 0
+        Using tim As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler tim.Tick, Sub()
+                                     For Each f In Application.OpenForms.OfType(Of frm80100_POPUP_URLAUB).ToList()
+                                         intPOPUP += 1
+                                         f.Button1.PerformClick()
+                                     Next
+                                 End Sub
+            AdminAnmelden(strFIL)
+            Assert.That(Warten(Function() Not Menue().timURLAUB.Enabled Or Menue().timURLAUB.Interval > 1000, 5))
+            Application.DoEvents()
+            Assert.That(intPOPUP, [Is].EqualTo(0))
+            ' ein neuer Antrag aus 30300: die nächste Prüfung meldet ihn
+            Menue().BUT12.PerformClick()
+            Menue().BUT63.PerformClick()
+            Application.OpenForms.OfType(Of frm30400_Urlaubsverwaltung).Single().BUTH03.PerformClick()
+            Dim frm As frm30300_Urlaubsantrag = Application.OpenForms.OfType(Of frm30300_Urlaubsantrag).Single()
+            PersonWaehlen("1002")
+            frm.BUTH04.PerformClick()
+            frm.txtVONDAT.Text = "10.05.2027"
+            frm.txtBISDAT.Text = "12.05.2027"
+            frm.BUTH02.PerformClick()
+            frm.BUTH01.PerformClick()
+            Assert.That(Lesen(strFIL, "SELECT COUNT(*) FROM tblUrlaubsantrag WHERE UASTATUS = 1").Rows(0)(0), [Is].EqualTo(1))
+            Menue().timURLAUB.Interval = 100 ' statt der fünf Minuten bis zur nächsten Prüfung
+            Menue().timURLAUB.Enabled = True
+            Assert.That(Warten(Function() intPOPUP = 1, 10), "kein Hinweis auf den neuen Antrag")
+        End Using
+        Assert.That(Fehler.Concat(Meldungen), [Is].Empty)
+    End Sub
 End Class
