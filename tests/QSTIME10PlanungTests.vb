@@ -396,6 +396,9 @@ Public Class QSTIME10PlanungTests
         Dim lstBALKEN = frm.Controls.OfType(Of Label).Where(Function(x) x.Name.StartsWith("lblT")).
             Select(Function(x) x.Left & "/" & x.Top & "/" & x.Height & "/" & x.BackColor.ToArgb()).OrderBy(Function(x) x).ToList()
         Assert.That(lstBALKEN, [Is].EqualTo({"152/332/60/-16776961", "170/832/80/-65536", "859/892/40/-16776961"}), String.Join(" ", lstBALKEN))
+        ' eine Seite im Querformat
+        Assert.That(Drucken(frm.BUTH02, frm.PrintDocument1).Take(1), [Is].EqualTo({False}))
+        Assert.That(frm.PrintDocument1.DefaultPageSettings.Landscape)
         Assert.That(Fehler.Concat(Meldungen), [Is].Empty)
     End Sub
     <Test>
@@ -433,6 +436,40 @@ Public Class QSTIME10PlanungTests
             Menue().timURLAUB.Enabled = True
             Assert.That(Warten(Function() intPOPUP = 1, 10), "kein Hinweis auf den neuen Antrag")
         End Using
+        Assert.That(Fehler.Concat(Meldungen), [Is].Empty)
+    End Sub
+    ''' <summary>
+    ''' Druckt wie der Benutzer: im Druckdialog den Drucker bestätigen (der Testlauf richtet den CUPS-Drucker QST ein), die
+    ''' Vorschau schließen, sobald sie ihre Seiten erzeugt hat. Gibt je erzeugter Seite HasMorePages zurück.
+    ''' </summary>
+    Private Function Drucken(btn As Button, doc As Drawing.Printing.PrintDocument) As List(Of Boolean)
+        Dim lstSEITEN As New List(Of Boolean)
+        AddHandler doc.PrintPage, Sub(sender As Object, e As Drawing.Printing.PrintPageEventArgs) lstSEITEN.Add(e.HasMorePages)
+        Using tim As New Timer With {.Interval = 200, .Enabled = True}
+            AddHandler tim.Tick, Sub()
+                                     For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible).ToList()
+                                         If f.Text = "Print" AndAlso f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick()
+                                         If TypeOf f Is PrintPreviewDialog AndAlso lstSEITEN.Count > 0 AndAlso Not lstSEITEN.Last() Then f.Close()
+                                     Next
+                                 End Sub
+            btn.PerformClick()
+        End Using
+        Return lstSEITEN
+    End Function
+
+    <Test>
+    Public Sub Wochenplan_druckt_zwei_Seiten()
+        AdminAnmelden(strFIL)
+        Schicht("1001", datMO, 800, 1600)
+        Schicht("1002", datMO.AddDays(5), 800, 1200)
+        Dim frm As frm30110_PEP_Woche = Wochenplan()
+        ImFenster(Of frmSUCHE)(Function(f)
+                                   Klicken(f.dgv01, "10")
+                                   Return True
+                               End Function)
+        frm.butABTL.PerformClick()
+        ' Mo-Fr auf der ersten, Sa/So auf der zweiten Seite
+        Assert.That(Drucken(frm.BUTH06, frm.PrintDocument1).Take(2), [Is].EqualTo({True, False}))
         Assert.That(Fehler.Concat(Meldungen), [Is].Empty)
     End Sub
 End Class

@@ -23,6 +23,11 @@ Match User qsftp
   ForceCommand internal-sftp -d /
 CFG
 kill -0 "$(cat /tmp/qst_sshd/pid 2>/dev/null)" 2>/dev/null || /usr/sbin/sshd -f /tmp/qst_sshd/config
+# Drucker: Monos Druckdialog und Druckvorschau brauchen einen installierten Drucker; CUPS mit einem Drucker QST in eine Datei
+grep -q '^FileDevice Yes' /etc/cups/cups-files.conf || echo 'FileDevice Yes' >> /etc/cups/cups-files.conf
+lpstat -r 2>/dev/null | grep -q 'is running' || { mkdir -p /run/cups; /usr/sbin/cupsd; sleep 1; }
+lpstat -p QST >/dev/null 2>&1 || lpadmin -p QST -E -v file:///dev/null
+lpstat -d 2>/dev/null | grep -q QST || lpadmin -d QST
 export QST_SFTP_FPT="ssh-ed25519 255 $(ssh-keygen -l -E sha256 -f /tmp/qst_sshd/host.pub | awk '{print $2}')"
 # SMTP: die Tests haben ihren eigenen Empfänger (SmtpSink.vb); hier nur sein Zertifikat für STARTTLS
 export QST_SMTP_PFX=/tmp/qst_sshd/smtp.pfx

@@ -430,7 +430,7 @@ Partial Public Class frm30110_PEP_Woche
                                 Case 1195 : intPrintPosi = -80
                                 Case 1217 : intPrintPosi = -101
                                 Case 1239 : intPrintPosi = -122
-                                Case 1264 : intPrintPosi = -143
+                                Case 1261 : intPrintPosi = -143
                                 Case 1283 : intPrintPosi = -164
                                 Case 1305 : intPrintPosi = -185
                                 Case 1327 : intPrintPosi = -206
