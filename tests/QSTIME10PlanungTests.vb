@@ -173,7 +173,7 @@ Public Class QSTIME10PlanungTests
         PersonWaehlen("1001")
         ImFenster(Of frm30115_PEP_Woche_Verwalten)(
             Function(f)
-                If Application.OpenForms.OfType(Of frm20175_PersonalSuch).Any() Then Return False
+                If f.cbxBISUHR.Items.Count = 0 Then Return False ' Laden (mit der Personalsuche) noch nicht fertig
                 lstERG.Add(f.txtNAME.Text)
                 lstERG.Add(f.txtMAXAZ.Text)
                 f.MonthCalendar1.SetDate(New Date(2027, 3, 17))
@@ -218,6 +218,8 @@ Public Class QSTIME10PlanungTests
         Assert.That(lstERG(4), [Is].EqualTo("24"))
         Assert.That(Lesen(strFIL, "SELECT COUNT(*) FROM tblEinsatzplan WHERE EPPNNR = '1001' AND EPVON = 800 AND EPDATUM BETWEEN 20270301 AND 20270331").Rows(0)(0), [Is].EqualTo(22))
         Assert.That(Lesen(strFIL, "SELECT COUNT(*) FROM tblEinsatzplan WHERE EPDATUM = 20270303").Rows(0)(0), [Is].EqualTo(0))
+        Warten(Function() False, 2)
+        Assert.That(Meldungen.Count, [Is].EqualTo(4), String.Join(" / ", Meldungen))
         Assert.That(Fehler, [Is].Empty)
     End Sub
     <Test>
