@@ -57,6 +57,15 @@ Public Class QSTIME10PlanungTests
         Return frm
     End Function
 
+    ''' <summary>Wählt im Suchdialog hinter dem Knopf die Abteilung 10.</summary>
+    Private Sub AbteilungWaehlen(btn As Button)
+        ImFenster(Of frmSUCHE)(Function(f)
+                                   Klicken(f.dgv01, "10")
+                                   Return True
+                               End Function)
+        btn.PerformClick()
+    End Sub
+
     Private Function Schichten(frm As Form) As List(Of String)
         Return frm.Controls.OfType(Of Label).Where(Function(x) x.Name.StartsWith("lblT")).
             Select(Function(x) x.Text & "@" & x.Left & "/" & x.Top & "/" & x.Height).OrderBy(Function(x) x).ToList()
@@ -76,11 +85,7 @@ Public Class QSTIME10PlanungTests
         frm.BUTH03.PerformClick()
         Assert.That(Meldungen, [Is].EqualTo({"Bitte wählen Sie zunächst eine Abteilung aus!"}))
         ' die Wahl im Suchdialog gilt sofort
-        ImFenster(Of frmSUCHE)(Function(f)
-                                   Klicken(f.dgv01, "10")
-                                   Return True
-                               End Function)
-        frm.butABTL.PerformClick()
+        AbteilungWaehlen(frm.butABTL)
         Assert.That(frm.txtABTL.Text, [Is].EqualTo("Lager"))
         Assert.That(Schichten(frm), [Is].EqualTo({"Bergmann,  Anna@65/193/480", "Weber,  Max@291/313/240"}))
         Dim lbl As Label = frm.Controls.OfType(Of Label).First(Function(x) x.Text = "Bergmann,  Anna")
@@ -131,11 +136,7 @@ Public Class QSTIME10PlanungTests
         Dim frm As frm30110_PEP_Woche = Wochenplan()
         Kopieren(frm, frm.XÜbernächsteWocheToolStripMenuItem)
         Assert.That(Meldungen, [Is].EqualTo({"Bitte wählen Sie zunächst eine Abteilung aus!"}))
-        ImFenster(Of frmSUCHE)(Function(f)
-                                   Klicken(f.dgv01, "10")
-                                   Return True
-                               End Function)
-        frm.butABTL.PerformClick()
+        AbteilungWaehlen(frm.butABTL)
         ' übernächste Woche: die Woche dazwischen bleibt, in der Zielwoche weicht die alte Schicht
         Antworten.Enqueue(DialogResult.Yes)
         Kopieren(frm, frm.XÜbernächsteWocheToolStripMenuItem)
@@ -222,6 +223,7 @@ Public Class QSTIME10PlanungTests
         Assert.That(Meldungen.Count, [Is].EqualTo(4), String.Join(" / ", Meldungen))
         Assert.That(Fehler, [Is].Empty)
     End Sub
+
     <Test>
     Public Sub Liste_Einsatzplan_zeigt_die_Schichten_der_Bereiche()
         AdminAnmelden(strFIL)
@@ -260,6 +262,7 @@ Public Class QSTIME10PlanungTests
         Assert.That(ptPOS, [Is].EqualTo(New Drawing.Point(40, 50)))
         Assert.That(Fehler, [Is].Empty)
     End Sub
+
     <Test>
     Public Sub Einsatzplan_wird_in_die_Stempeluhr_uebernommen()
         AdminAnmelden(strFIL)
@@ -373,6 +376,7 @@ Public Class QSTIME10PlanungTests
                     [Is].EqualTo({"1001 Status/Url.Typ 0/0 1/1", "1001 Status/Url.Typ 1/1 3/2", "1001 Status/Url.Typ 3/2 4/2", "1001 Status/Url.Typ 4/2 9/2"}))
         Assert.That(Fehler, [Is].Empty)
     End Sub
+
     <Test>
     Public Sub Urlaubsplanung_zeigt_sechs_Monate_der_Abteilung()
         AdminAnmelden(strFIL)
@@ -388,11 +392,7 @@ Public Class QSTIME10PlanungTests
         ' sechs Monate ab Mai 2027: Mai beginnt an einem Samstag, August an einem Sonntag (Zelle 37 für den 31.)
         SetzeFeld(frm, "intANFMO", 5)
         SetzeFeld(frm, "intANFJA", 2027)
-        ImFenster(Of frmSUCHE)(Function(f)
-                                   Klicken(f.dgv01, "10")
-                                   Return True
-                               End Function)
-        frm.butABTL.PerformClick()
+        AbteilungWaehlen(frm.butABTL)
         Assert.That({frm.txtABNR.Text, frm.txtABTL.Text}, [Is].EqualTo({"10", "Lager"}))
         Assert.That({frm.lblPERS1.Text, frm.lblPERS2.Text, frm.lblPERS3.Visible.ToString}, [Is].EqualTo({"1001   Bergmann, Anna", "1002   Weber, Max", "False"}))
         Dim lstBALKEN = frm.Controls.OfType(Of Label).Where(Function(x) x.Name.StartsWith("lblT")).
@@ -403,6 +403,7 @@ Public Class QSTIME10PlanungTests
         Assert.That(frm.PrintDocument1.DefaultPageSettings.Landscape)
         Assert.That(Fehler.Concat(Meldungen), [Is].Empty)
     End Sub
+
     <Test>
     Public Sub Hinweis_auf_offene_Urlaubsantraege()
         ' genehmigt, abgelehnt und gelöscht, wie 30300 sie schreibt: kein Hinweis
@@ -465,11 +466,7 @@ Public Class QSTIME10PlanungTests
         Schicht("1001", datMO, 800, 1600)
         Schicht("1002", datMO.AddDays(5), 800, 1200)
         Dim frm As frm30110_PEP_Woche = Wochenplan()
-        ImFenster(Of frmSUCHE)(Function(f)
-                                   Klicken(f.dgv01, "10")
-                                   Return True
-                               End Function)
-        frm.butABTL.PerformClick()
+        AbteilungWaehlen(frm.butABTL)
         ' Mo-Fr auf der ersten, Sa/So auf der zweiten Seite
         Assert.That(Drucken(frm.BUTH06, frm.PrintDocument1).Take(2), [Is].EqualTo({True, False}))
         Assert.That(Fehler.Concat(Meldungen), [Is].Empty)
