@@ -27,12 +27,13 @@ Partial Public Class clsDB
                 .CommandText = strSQL,
                 .Connection = conFIL
             }
-            ' OleDb binds ? placeholders by the order in which parameters are added, not by name;
-            ' the order must stay MANR, STORT, PNNR, DATUM to line up with the WHERE clause.
+            ' OleDb binds ? placeholders by the order in which parameters are added, not by name,
+            ' so the repeated "@a1" names have no effect, but the order must stay MANR, STORT,
+            ' PNNR, DATUM to line up with the WHERE clause.
             cmPK.Parameters.AddWithValue("@a1", strPcMANR)
             cmPK.Parameters.AddWithValue("@a2", strPcSTORT)
-            cmPK.Parameters.AddWithValue("@a3", tPNNR)
-            cmPK.Parameters.AddWithValue("@a4", lngPcDATUM)
+            cmPK.Parameters.AddWithValue("@a1", tPNNR)
+            cmPK.Parameters.AddWithValue("@a1", lngPcDATUM)
 
             ' The reader comes from the connection opened above and is read only once; the shared
             ' fields filled below carry the result to the caller.

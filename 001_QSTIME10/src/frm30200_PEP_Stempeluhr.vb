@@ -105,15 +105,14 @@ Public Class frm30200_PEP_Stempeluhr
                 olecmdPcTMP.Connection.Open()
                 ' the positions of these headers first, with the same parameters
                 olecmdPcTMP.CommandText = "DELETE tblBuchungenPositionen.* FROM tblBuchungenPositionen WHERE tblBuchungenPositionen.BPBULFD In (SELECT tblBuchungenKopfdaten.BKLFDNR FROM tblBuchungenKopfdaten " & strWHERE & ");"
-                ' one name per value: OleDb binds by position, the SQLite stand-in keeps one value per name
-                olecmdPcTMP.Parameters.AddWithValue("?1", strPcMANR)
-                olecmdPcTMP.Parameters.AddWithValue("?2", strPcSTORT)
-                olecmdPcTMP.Parameters.AddWithValue("?3", CLng(strVONDAT))
-                olecmdPcTMP.Parameters.AddWithValue("?4", CLng(strBISDAT))
-                olecmdPcTMP.Parameters.AddWithValue("?5", txtVONPN.Text)
-                olecmdPcTMP.Parameters.AddWithValue("?6", txtBISPN.Text)
-                olecmdPcTMP.Parameters.AddWithValue("?7", txtVONABTL.Text)
-                olecmdPcTMP.Parameters.AddWithValue("?8", txtBISABTL.Text)
+                olecmdPcTMP.Parameters.AddWithValue("?", strPcMANR)
+                olecmdPcTMP.Parameters.AddWithValue("?", strPcSTORT)
+                olecmdPcTMP.Parameters.AddWithValue("?", CLng(strVONDAT))
+                olecmdPcTMP.Parameters.AddWithValue("?", CLng(strBISDAT))
+                olecmdPcTMP.Parameters.AddWithValue("?", txtVONPN.Text)
+                olecmdPcTMP.Parameters.AddWithValue("?", txtBISPN.Text)
+                olecmdPcTMP.Parameters.AddWithValue("?", txtVONABTL.Text)
+                olecmdPcTMP.Parameters.AddWithValue("?", txtBISABTL.Text)
                 Try
                     olecmdPcTMP.ExecuteNonQuery()
                     olecmdPcTMP.CommandText = strPcSQL

@@ -50,9 +50,9 @@ Namespace Global.System.Data.OleDb
             End Set
         End Property
 
-        Public Shadows ReadOnly Property Parameters As SqliteParameterCollection
+        Public Shadows ReadOnly Property Parameters As OleDbParameterCollection
             Get
-                Return cmdPARAM.Parameters
+                Return New OleDbParameterCollection(cmdPARAM.Parameters)
             End Get
         End Property
 
@@ -117,6 +117,28 @@ Namespace Global.System.Data.OleDb
             End Using
         End Function
 
+    End Class
+
+    ''' <summary>
+    ''' The parameters as OleDb keeps them: in the order added, a name may stand more than once (a
+    ''' SqliteParameterCollection would replace the parameter of the same name, and its value would be lost).
+    ''' </summary>
+    Public Class OleDbParameterCollection
+        Private ReadOnly colPAR As SqliteParameterCollection
+
+        Friend Sub New(colPARAM As SqliteParameterCollection)
+            colPAR = colPARAM
+        End Sub
+
+        Public Function AddWithValue(parameterName As String, value As Object) As SqliteParameter
+            Dim parWERT As New SqliteParameter() With {.Value = value} ' ohne Namen: angehängt, nie ersetzt
+            colPAR.Add(parWERT)
+            Return parWERT
+        End Function
+
+        Public Sub Clear()
+            colPAR.Clear()
+        End Sub
     End Class
 
 End Namespace
