@@ -99,7 +99,7 @@ Public Module TestHelper
         Lesen(strFIL, "INSERT INTO tblStandort (SONR, SOBEZ, SOBULA) VALUES ('1', 'Berlin', 'BE')")
         Lesen(strFIL, "INSERT INTO tblKennwort (KWNAME, KWKENN, KWMANR, KWSTORT) VALUES ('admin', 'Start12', '1', '1')")
         Lesen(strFIL, "INSERT INTO tblParameter (PFMANR, PFSTORT, PFPENR, PFSTDKAL, PFBUNR, PFINTVAL, PFFREISA, PFFREISO, PFFREIFT, " &
-              "PFSMTP, PFEMUSR, PFEMPWD, PFEMPORT, PFEMEIG, PFEMSSL) VALUES ('1', '1', 1, 1, 1, 5, 1, 1, 1, '127.0.0.1', 'zeit@krone.example', 'Mail-Kennwort', '25', '', 1)")
+              "PFSMTP, PFEMUSR, PFEMPWD, PFEMPORT, PFEMEIG, PFEMSSL) VALUES ('1', '1', 1, 1, 1, 5, -1, -1, -1, '127.0.0.1', 'zeit@krone.example', 'Mail-Kennwort', '25', '', -1)") ' Ja wie Access: -1
         QSTIME10Anmelden("admin", "Start12")
         Assert.That(QSTIME10.strPcUSER, [Is].EqualTo("admin"), String.Join(" / ", Meldungen))
     End Sub

@@ -443,6 +443,7 @@ Public Class frm20160_Zeitmodelle
                  & "FROM tblZeitmodell INNER JOIN tblPersonal ON tblZeitmodell.ZMNR = tblPersonal.PNZMNR " _
                  & "WHERE ((ZMMANR LIKE ?) AND (ZMSTORT LIKE ?) AND (ZMNR LIKE ?));"
 
+        cDB.dt0.Clear()
         cDB.cm0 = cDB.CRECOMM(strPcSQL, strPcMANR, strPcSTORT, txtZMNR.Text)
         If cDB.t0_OPEN_SQL() Then
             intPcGES = cDB.dt0.Rows.Count
@@ -549,12 +550,10 @@ Public Class frm20160_Zeitmodelle
         strPcSQLDRU &= "WHERE (((tblZeitmodell.ZMMANR) LIKE '" & Replace(strPcMANR, "'", "''") & "') AND ((tblZeitmodell.ZMSTORT)='" & Replace(strPcSTORT, "'", "''") & "')) "
         strPcSQLDRU &= "ORDER BY tblZeitmodell.ZMNR, tblZeitmodellTag.ZTTAG;"
 
-        ' The preview opens maximised, and only after both open calls succeed.
+        ' The preview opens maximised, and only after the open call succeeds.
         If cDB.tZM_OPEN() Then
-            If cDB.tZM_OPEN_SQL() Then
-                frmPREVIEW.Show()
-                frmPREVIEW.WindowState = FormWindowState.Maximized
-            End If
+            frmPREVIEW.Show()
+            frmPREVIEW.WindowState = FormWindowState.Maximized
         End If
 
     End Sub

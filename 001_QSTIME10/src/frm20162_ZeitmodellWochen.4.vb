@@ -133,11 +133,11 @@ Partial Public Class frm20162_ZeitmodellWochen
                         intPcPAUS = intPcPAUS + 60
                         intPcANFS = intPcANFS + 100
                     Loop
-                    ' Adds the remainder, which can be negative. Continuing the example, 540 +
-                    ' 1615 − 1630 = 525 minutes, the length of 07:30–16:15. For 800 to 1645 it is
-                    ' 480 + 45 = 525. Despite its name, intPcPAUS holds this start-to-end span in
-                    ' minutes.
-                    intPcPAUS = intPcPAUS + intPcENDS - intPcANFS
+                    ' Adds the remainder in minutes, which can be negative. Continuing the example,
+                    ' 540 + 15 − 30 = 525 minutes, the length of 07:30–16:15. For 755 to 1600 the loop
+                    ' stops at 1555 with 480, and 480 + 60 − 55 = 485. Despite its name, intPcPAUS
+                    ' holds this start-to-end span in minutes.
+                    intPcPAUS = intPcPAUS + (intPcENDS \ 100 - intPcANFS \ 100) * 60 + intPcENDS Mod 100 - intPcANFS Mod 100
 
 
                     ' The three break fields are read as plain numbers after removing colons. They
@@ -218,7 +218,7 @@ Partial Public Class frm20162_ZeitmodellWochen
                         intPcPAUS = intPcPAUS + 60
                         intPcANFS = intPcANFS + 100
                     Loop
-                    intPcPAUS = intPcPAUS + intPcENDS - intPcANFS
+                    intPcPAUS = intPcPAUS + (intPcENDS \ 100 - intPcANFS \ 100) * 60 + intPcENDS Mod 100 - intPcANFS Mod 100
 
                     strPcSOLL = Trim(Replace(txt2P1GES.Text, ":", ""))          'Prüfen ob Eingabe gemacht wurde 
                     If strPcSOLL = "" Or Not IsNumeric(strPcSOLL) Then
@@ -285,7 +285,7 @@ Partial Public Class frm20162_ZeitmodellWochen
                         intPcPAUS = intPcPAUS + 60
                         intPcANFS = intPcANFS + 100
                     Loop
-                    intPcPAUS = intPcPAUS + intPcENDS - intPcANFS
+                    intPcPAUS = intPcPAUS + (intPcENDS \ 100 - intPcANFS \ 100) * 60 + intPcENDS Mod 100 - intPcANFS Mod 100
 
                     strPcSOLL = Trim(Replace(txt3P1GES.Text, ":", ""))          'Prüfen ob Eingabe gemacht wurde 
                     If strPcSOLL = "" Or Not IsNumeric(strPcSOLL) Then
@@ -349,7 +349,7 @@ Partial Public Class frm20162_ZeitmodellWochen
                         intPcPAUS = intPcPAUS + 60
                         intPcANFS = intPcANFS + 100
                     Loop
-                    intPcPAUS = intPcPAUS + intPcENDS - intPcANFS
+                    intPcPAUS = intPcPAUS + (intPcENDS \ 100 - intPcANFS \ 100) * 60 + intPcENDS Mod 100 - intPcANFS Mod 100
 
                     strPcSOLL = Trim(Replace(txt4P1GES.Text, ":", ""))          'Prüfen ob Eingabe gemacht wurde 
                     If strPcSOLL = "" Or Not IsNumeric(strPcSOLL) Then
@@ -413,7 +413,7 @@ Partial Public Class frm20162_ZeitmodellWochen
                         intPcPAUS = intPcPAUS + 60
                         intPcANFS = intPcANFS + 100
                     Loop
-                    intPcPAUS = intPcPAUS + intPcENDS - intPcANFS
+                    intPcPAUS = intPcPAUS + (intPcENDS \ 100 - intPcANFS \ 100) * 60 + intPcENDS Mod 100 - intPcANFS Mod 100
 
                     strPcSOLL = Trim(Replace(txt5P1GES.Text, ":", ""))          'Prüfen ob Eingabe gemacht wurde 
                     If strPcSOLL = "" Or Not IsNumeric(strPcSOLL) Then
@@ -478,7 +478,7 @@ Partial Public Class frm20162_ZeitmodellWochen
                         intPcPAUS = intPcPAUS + 60
                         intPcANFS = intPcANFS + 100
                     Loop
-                    intPcPAUS = intPcPAUS + intPcENDS - intPcANFS
+                    intPcPAUS = intPcPAUS + (intPcENDS \ 100 - intPcANFS \ 100) * 60 + intPcENDS Mod 100 - intPcANFS Mod 100
 
                     strPcSOLL = Trim(Replace(txt6P1GES.Text, ":", ""))          'Prüfen ob Eingabe gemacht wurde 
                     If strPcSOLL = "" Or Not IsNumeric(strPcSOLL) Then
@@ -543,7 +543,7 @@ Partial Public Class frm20162_ZeitmodellWochen
                         intPcPAUS = intPcPAUS + 60
                         intPcANFS = intPcANFS + 100
                     Loop
-                    intPcPAUS = intPcPAUS + intPcENDS - intPcANFS
+                    intPcPAUS = intPcPAUS + (intPcENDS \ 100 - intPcANFS \ 100) * 60 + intPcENDS Mod 100 - intPcANFS Mod 100
 
                     strPcSOLL = Trim(Replace(txt7P1GES.Text, ":", ""))          'Prüfen ob Eingabe gemacht wurde 
                     If strPcSOLL = "" Or Not IsNumeric(strPcSOLL) Then

@@ -18,7 +18,7 @@ Partial Public Class frm20162_ZeitmodellWochen
                     ' The MessageBox is shown only when cMES.showMesForm returns False.
                     If Not cMES.showMesForm(lngPcOBJNR, 4, "DE") Then
                         strPcERRTXT = "Das Kopieren einer Zeile ist erst ab Zeile 2 möglich!"
-                        MessageBox.Show(strPcERRMES, "QUISY Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show(strPcERRTXT, "QUISY Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 ' Each case follows the same pattern: row N takes row N−1 field by field in the
                 ' order TAZ, ANF, END, then P1, P2 and P3, each as TYP, ANF, END, GES. A field

@@ -2434,6 +2434,7 @@ Partial Class frm20162_ZeitmodellWochen
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frm20162_ZeitmodellWochen"
+        Me.KeyPreview = True
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "QUISY Time - Zeitmodell verwalten"
         Me.Panel1.ResumeLayout(False)

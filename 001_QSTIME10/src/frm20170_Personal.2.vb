@@ -14,7 +14,7 @@ Partial Public Class frm20170_Personal
         ' in this form.
         If cMES.showMesForm(lngPcOBJNR, 3, "DE") = False Then
             strPcERRTXT = "Feldinhalt fehlt oder ist falsch!: " & strPcERRMES
-            MessageBox.Show(strPcERRMES, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(strPcERRTXT, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         Select Case intFELD
             Case 1
@@ -104,6 +104,7 @@ Partial Public Class frm20170_Personal
         ' two strings differ in their number of leading spaces.
         txtZKANF.Text = "   000"
         txtZKSALDO.Text = "  000"
+        intZKAUSZ = 0
         pbxBILD.Image = Nothing
         ' Refresh repaints the picture box at once, so the old photo disappears immediately rather
         ' than at the next paint.

@@ -282,11 +282,11 @@ Partial Public Class frm20170_Personal
                     ' and log, and once more for storing. All three calls see the same text,
                     ' so they agree.
                     If modDECLARATIVES.cDB.drPN("PNZKSALDO") IsNot DBNull.Value Then
-                        If CInt(modDECLARATIVES.cDB.drPN("PNZKSALDO")) <> modDECLARATIVES.funTimeToMinutes(txtZKSALDO.Text) Then modDECLARATIVES.cDB.funPROT_DSGVO(0, "Saldo Zeitkonto", modDECLARATIVES.cDB.drPN("PNZKSALDO").ToString, modDECLARATIVES.funTimeToMinutes(txtZKSALDO.Text).ToString, "Änderung Stammdaten")
+                        If CInt(modDECLARATIVES.cDB.drPN("PNZKSALDO")) <> modDECLARATIVES.funTimeToMinutes(txtZKSALDO.Text) + intZKAUSZ Then modDECLARATIVES.cDB.funPROT_DSGVO(0, "Saldo Zeitkonto", modDECLARATIVES.cDB.drPN("PNZKSALDO").ToString, (modDECLARATIVES.funTimeToMinutes(txtZKSALDO.Text) + intZKAUSZ).ToString, "Änderung Stammdaten")
                     End If
                     ' An empty entry resets the balance to 0 minutes rather than DBNull.
                     If txtZKSALDO.Text IsNot "" Then
-                        modDECLARATIVES.cDB.drPN("PNZKSALDO") = modDECLARATIVES.funTimeToMinutes(txtZKSALDO.Text)
+                        modDECLARATIVES.cDB.drPN("PNZKSALDO") = modDECLARATIVES.funTimeToMinutes(txtZKSALDO.Text) + intZKAUSZ
                     Else
                         modDECLARATIVES.cDB.drPN("PNZKSALDO") = 0
                     End If

@@ -79,6 +79,7 @@ Partial Public Class frm20170_Personal
                     cDB.funPROT_DSGVO(0, "Anfangswert Zeitkonto", cDB.tPNZKANF.ToString, "0", "Änderung Stammdaten")
                     cDB.tPNZKABDAT = 0
                     cDB.tPNZKSALDO = 0
+                    intZKAUSZ = 0
                     cDB.tPNZKANF = 0
 
                 Else

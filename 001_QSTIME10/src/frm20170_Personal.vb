@@ -1,6 +1,9 @@
 Partial Public Class frm20170_Personal
     Inherits System.Windows.Forms.Form
 
+    'Auszahlungen (Minuten), die der angezeigte Saldo schon abzieht; beim Speichern wieder dazu
+    Private intZKAUSZ As Integer
+
     ''' <summary>
     ''' Carries no Handles clause, so it fires only when attached with AddHandler; it simply closes
     ''' the form.
@@ -231,10 +234,9 @@ Partial Public Class frm20170_Personal
                     ' Zeitkontosaldo berechnen
                     Dim intZKSALDO As Integer = cDB.tPNZKSALDO
                     ' The balance start is read from tPNZKABDAT, with the first four characters as
-                    ' the year and the next two as the month; a value shorter than six characters
-                    ' throws and ends the display in the catch.
-                    Dim intAUSAB As Integer = cDB.tPNZKABDAT.ToString.Substring(0, 4)
-                    Dim intMONAB As Integer = cDB.tPNZKABDAT.ToString.Substring(4, 2)
+                    ' the year and the next two as the month; without a start (0) both are 0.
+                    Dim intAUSAB As Integer = Val(Strings.Left(cDB.tPNZKABDAT.ToString, 4))
+                    Dim intMONAB As Integer = Val(Mid(cDB.tPNZKABDAT.ToString, 5, 2))
                     Dim intAKTMON As Integer = Today.Month
                     Dim intAKTYEA As Integer = Today.Year
 
@@ -264,6 +266,7 @@ Partial Public Class frm20170_Personal
 
                     ' The balance is shown whether or not the time-account flag below is set.
                     txtZKSALDO.Text = funMinutesToTime(intZKSALDO, 3)
+                    intZKAUSZ = cDB.tPNZKSALDO - intZKSALDO
 
                     ' With the account switched off, txtZKABDAT and txtZKANF are not written and
                     ' keep their previous text.

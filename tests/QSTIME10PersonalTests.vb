@@ -1,0 +1,297 @@
+Imports QSTIME10
+
+''' <summary>
+''' QSTIME10 hinter der Lizenzprüfung: Zeitmodelle, Wochentage eines Modells, Personalstamm mit Suche,
+''' Personalkalender, Farbübersicht und Überstundenauszahlung – geöffnet wie aus dem Hauptmenü.
+''' </summary>
+<TestFixture>
+Public Class QSTIME10PersonalTests
+    Private strDIR As String
+    Private strFIL As String
+
+    <SetUp>
+    Public Sub Vorbereiten()
+        strDIR = QSTIME10Neu()
+        intRESP = 0
+        strFIL = Path.Combine(strDIR, "QTMFIL10.accdb")
+        AdminAnmelden(strFIL)
+        cDB.tPNNR = ""
+    End Sub
+
+    <TearDown>
+    Public Sub Aufraeumen()
+        FensterAktionenBeenden()
+        For Each frm In Application.OpenForms.Cast(Of Form).ToList()
+            frm.Dispose()
+        Next
+        cDB.DB_CLOSE()
+    End Sub
+
+    Private Function Alles() As String
+        Return String.Join(" / ", Fehler.Concat(Meldungen))
+    End Function
+
+    Private Function Wert(strSQL As String, ParamArray werte() As Object) As Object
+        Dim dt As DataTable = Lesen(strFIL, strSQL, werte)
+        Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
+    End Function
+
+    Private Sub Stammdaten()
+        Lesen(strFIL, "INSERT INTO tblAbteilung (ABMANR, ABSTORT, ABNR, ABBEZ) VALUES ('1', '1', '10', 'Lager')")
+        Lesen(strFIL, "INSERT INTO tblKostenstelle (KSMANR, KSSTORT, KSNR, KSBEZ) VALUES ('1', '1', '100', 'Verwaltung')")
+        Lesen(strFIL, "INSERT INTO tblZeitmodell (ZMMANR, ZMSTORT, ZMNR, ZMBEZ) VALUES ('1', '1', '1', 'Vollzeit')")
+    End Sub
+
+    Private Sub Mitarbeiter(strNR As String, strNACH As String, strVOR As String, Optional strZUSATZ As String = "")
+        Lesen(strFIL, "INSERT INTO tblPersonal (PNMANR, PNSTORT, PNNR, PNAKTIV, PNANREDE, PNNACH, PNVOR, PNSTRASSE, PNPLZ, PNORT, PNABTL, PNKST, " &
+              "PNGESCHLECHT, PNZMNR, PNURLTAGE, PNGEBURT, PNEIN1, PNWOAZ, PNFARBE, PNFONT) VALUES ('1', '1', ?, -1, 'Frau', ?, ?, 'Hauptstr. 1', " &
+              "'50667', 'Köln', '10', '100', 'W', '1', 30, '1980-02-01 00:00:00', '2020-01-01 00:00:00', 2400, -65536, -1)", strNR, strNACH, strVOR)
+    End Sub
+
+    <Test>
+    Public Sub Zeitmodelle_anlegen_aendern_drucken_und_loeschen()
+        Menue().tsZEITMODELL.PerformClick()
+        Dim frm As frm20160_Zeitmodelle = Application.OpenForms.OfType(Of frm20160_Zeitmodelle).Single()
+        frm.BUTH02.PerformClick()
+        Assert.That(Meldung("Bitte geben Sie zunächst eine Zeitmodell ein!"), Alles())
+        For Each m In {({"10", "Vollzeit", "VZ"}), ({"20", "Teilzeit", "TZ"})}
+            frm.BUTH06.PerformClick()
+            frm.txtZMNR.Text = m(0)
+            frm.txtZMBEZ.Text = m(1)
+            frm.txtZMKURZ.Text = m(2)
+            frm.BUTH02.PerformClick()
+        Next
+        Assert.That(frm.dgv01.Rows.Count, [Is].EqualTo(2), Alles())
+        Klicken(frm.dgv01, "10", "OnCellClick")
+        Assert.That(frm.txtZMBEZ.Text, [Is].EqualTo("Vollzeit"))
+        frm.txtZMBEZ.Text = "Vollzeit 40 Std."
+        frm.BUTH02.PerformClick()
+        Assert.That(Wert("SELECT ZMBEZ FROM tblZeitmodell WHERE ZMNR = '10'"), [Is].EqualTo("Vollzeit 40 Std."))
+        Assert.That(frm.dgv01.Rows.Count, [Is].EqualTo(2))
+
+        ' Modell 10 hat einen Tag, Modell 20 nutzt ein Mitarbeiter
+        Dim lngZM10 As Long = CLng(Wert("SELECT ZMLFDNR FROM tblZeitmodell WHERE ZMNR = '10'"))
+        Lesen(strFIL, "INSERT INTO tblZeitmodellTag (ZTZMLFD, ZTTAG, ZTAZ, ZTAANF, ZTAEND, ZTP1TYP, ZTP1ANF, ZTP1END, ZTP1GES) VALUES (?, 1, 8.3, 730, 1630, 2, 1200, 1230, 30)", lngZM10)
+        Lesen(strFIL, "INSERT INTO tblPersonal (PNMANR, PNSTORT, PNNR, PNNACH, PNZMNR) VALUES ('1', '1', '1001', 'Bergmann', '20')")
+        Klicken(frm.dgv01, "10", "OnCellClick")
+        Assert.That(frm.txtHINWEIS.Text, [Is].EqualTo("bisher 1 Tag in Details erfasst."))
+        frm.BUTH04.PerformClick()
+        Dim frmPR As frmPREVIEW = Application.OpenForms.OfType(Of frmPREVIEW).Single()
+        Dim strTEXT As String = frmPR.LLPreview.Controls(0).Text
+        Assert.That(strTEXT, Does.Contain("Tabelle QSYPRINT: 1 Zeilen").And.Contain("MON").And.Contain("08:30").And.Contain("12:30"), Alles())
+        frmPR.Close()
+        Assert.That(frm.dgv01.Rows.Count, [Is].EqualTo(2), "Liste nach dem Druck")
+
+        ' Modell 20 ist belegt, Modell 10 (mit Tagen, ohne Mitarbeiter) lässt sich löschen
+        Klicken(frm.dgv01, "20", "OnCellClick")
+        frm.BUTH03.PerformClick()
+        Assert.That(Meldung("Mindestens eine Personalnummer enthält noch das zu löschende Zeitmodell"), Alles())
+        Meldungen.Clear()
+        Klicken(frm.dgv01, "10", "OnCellClick")
+        Antworten.Enqueue(DialogResult.Yes)
+        frm.BUTH03.PerformClick()
+        Assert.That(Meldung("Mindestens eine Personalnummer"), [Is].False, Alles())
+        Assert.That(Lesen(strFIL, "SELECT ZMNR FROM tblZeitmodell").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))), [Is].EqualTo({"20"}))
+        Assert.That(frm.dgv01.Rows.Count, [Is].EqualTo(1))
+    End Sub
+
+    <Test>
+    Public Sub Wochentage_pruefen_kopieren_speichern_und_beim_Verlassen_fragen()
+        Lesen(strFIL, "INSERT INTO tblZeitmodell (ZMMANR, ZMSTORT, ZMNR, ZMBEZ) VALUES ('1', '1', '10', 'Vollzeit')")
+        Dim lngZM As Long = CLng(Wert("SELECT ZMLFDNR FROM tblZeitmodell WHERE ZMNR = '10'"))
+        Lesen(strFIL, "INSERT INTO tblZeitmodellTag (ZTZMLFD, ZTTAG, ZTAZ, ZTAANF, ZTAEND, ZTKARANF, ZTKAREND) VALUES (?, 7, 4.15, 800, 1215, 5, 10)", lngZM)
+        Menue().tsZEITMODELL.PerformClick()
+        Dim frm As frm20160_Zeitmodelle = Application.OpenForms.OfType(Of frm20160_Zeitmodelle).Single()
+        Klicken(frm.dgv01, "10", "OnCellClick")
+        Dim lstGELADEN As New List(Of String)
+        ImFenster(Of frm20162_ZeitmodellWochen)(
+            Function(w)
+                lstGELADEN.Add(w.txt7TAZ.Text & " " & w.txt7ANF.Text & "-" & w.txt7END.Text & " " & w.txt7KZA.Text & "/" & w.txt7KZE.Text & "|" & w.txt1TAZ.Text.Trim(" "c, ":"c))
+                ' Montag 07:55-16:00 mit 00:30 Pause: 485 - 30 = 455 Minuten = 07:35 (über die volle Stunde gerechnet)
+                w.txt1TAZ.Text = "07:35"
+                w.txt1ANF.Text = "07:55"
+                w.txt1END.Text = "16:00"
+                w.cbx1P1TYP.Text = "2"
+                w.txt1P1ANF.Text = "12:00"
+                w.txt1P1END.Text = "12:30"
+                w.txt1P1GES.Text = "30"
+                ' Zeile 1 lässt sich nicht kopieren, Zeile 2 übernimmt Zeile 1
+                w.txt1TAZ.Focus()
+                GetType(Control).GetMethod("OnMouseEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(w.BUTH03, {EventArgs.Empty})
+                w.BUTH03.PerformClick()
+                w.txt2TAZ.Focus()
+                GetType(Control).GetMethod("OnMouseEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(w.BUTH03, {EventArgs.Empty})
+                w.BUTH03.PerformClick()
+                w.BUTH02.PerformClick()
+                w.BUTH01.PerformClick()
+                Return True
+            End Function)
+        frm.BUTH05.PerformClick()
+        Assert.That(lstGELADEN, [Is].EqualTo({"04:15 08:00-12:15 5/10|"}), Alles())
+        Assert.That(Meldung("Das Kopieren einer Zeile ist erst ab Zeile 2 möglich!"), Alles())
+        Assert.That(Meldung("Bitte prüfen Sie Ihre Eingabe"), [Is].False, Alles())
+        Dim dt As DataTable = Lesen(strFIL, "SELECT ZTTAG, ZTAZ, ZTAANF, ZTAEND, ZTP1TYP, ZTP1GES, ZTKARANF FROM tblZeitmodellTag WHERE ZTZMLFD = ? ORDER BY ZTTAG", lngZM)
+        Assert.That(dt.Rows.Count, [Is].EqualTo(7))
+        For Each intTAG In {0, 1}
+            Assert.That(dt.Rows(intTAG).ItemArray.Skip(1).Take(5).Select(Function(o) CDbl(o)), [Is].EqualTo({7.35, 755, 1600, 2, 30}), "Tag " & (intTAG + 1))
+        Next
+        Assert.That(CDbl(dt.Rows(6)("ZTAZ")), [Is].EqualTo(4.15))
+        Assert.That(CInt(dt.Rows(6)("ZTKARANF")), [Is].EqualTo(5))
+
+        ' Falsche Eingabe: Soll 09:00 bei 07:55-16:00 ohne Pause
+        Meldungen.Clear()
+        ImFenster(Of frm20162_ZeitmodellWochen)(
+            Function(w)
+                w.txt3TAZ.Text = "04:00"
+                w.txt3ANF.Text = "07:55"
+                w.txt3END.Text = "16:00"
+                w.BUTH02.PerformClick()
+                ' ungespeicherte Änderung: beim Verlassen fragen (J A)
+                w.txt3TAZ.Focus()
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(w, {New KeyEventArgs(Keys.D8)})
+                w.txt3TAZ.Text = "08:05"
+                ImFenster(Of frmMESSAGE)(Function(m)
+                                             If m.Timer1.Enabled Then Return False
+                                             m.BUTH02.PerformClick()
+                                             Return True
+                                         End Function)
+                w.BUTH01.PerformClick()
+                Return True
+            End Function)
+        frm.BUTH05.PerformClick()
+        Assert.That(Meldung("Bitte prüfen Sie Ihre Eingabe für Mittwoch!"), Alles())
+        Assert.That(CDbl(Wert("SELECT ZTAZ FROM tblZeitmodellTag WHERE ZTZMLFD = ? AND ZTTAG = 3", lngZM)), [Is].EqualTo(8.05), Alles())
+    End Sub
+
+    <Test>
+    Public Sub Personal_neu_ueber_Suche_mit_Auswahlen_speichern_protokollieren_und_loeschen()
+        Stammdaten()
+        Mitarbeiter("0815", "Weber", "Eva")
+        ' Hauptmenü ohne gewählte Person: Suche, dort NEU
+        Menue().tsPERSONAL.PerformClick()
+        Dim frmSU As frm20175_PersonalSuch = Application.OpenForms.OfType(Of frm20175_PersonalSuch).Single()
+        Assert.That(frmSU.dgv01.Rows.Count, [Is].EqualTo(1), Alles())
+        Antworten.Enqueue(DialogResult.Yes) ' neue Personalnummer anlegen?
+        frmSU.BUTH02.PerformClick()
+        Dim frm As frm20170_Personal = Application.OpenForms.OfType(Of frm20170_Personal).Single()
+        Assert.That(frm.txtNR.Text, [Is].EqualTo("1"), Alles())
+        Assert.That(CInt(Wert("SELECT PFPENR FROM tblParameter")), [Is].EqualTo(2))
+        frm.BUTH02.PerformClick()
+        Assert.That(Meldung("Feldinhalt fehlt oder ist falsch!"), Alles())
+        frm.butHERR.PerformClick()
+        frm.txtNACH.Text = "Bergmann"
+        frm.txtVOR.Text = "Anna"
+        frm.txtSTRASSE.Text = "Ringstr."
+        frm.txtPLZ.Text = "50667"
+        frm.txtORT.Text = "Köln"
+        frm.butM.PerformClick()
+        For Each f In {({"butABTL", "10"}), ({"butKST", "100"}), ({"Button1", "NL"}), ({"butZMNR", "1"})}
+            Dim strWAHL As String = f(1)
+            ImFenster(Of frmSUCHE)(Function(s)
+                                       Klicken(s.dgv01, strWAHL)
+                                       Return True
+                                   End Function)
+            CType(frm.Controls.Find(f(0), True)(0), Button).PerformClick()
+        Next
+        Assert.That({frm.txtABTL.Text, frm.txtKST.Text, frm.txtNAT.Text, frm.txtZMTEXT.Text}, [Is].EqualTo({"Lager", "Verwaltung", "Niederlande", "Vollzeit"}), Alles())
+        frm.txtURLTAGE.Text = "30"
+        frm.txtWOAZ.Text = "38:30"
+        frm.txtGEBURT.Text = "01.02.1980"
+        frm.txtEIN1.Text = "01.04.2021"
+        frm.BUTH02.PerformClick()
+        Dim dt As DataTable = Lesen(strFIL, "SELECT PNANREDE, PNNACH, PNABTL, PNKST, PNNAT, PNZMNR, PNGESCHLECHT, PNWOAZ, PNURLANF, PNAENDUSR FROM tblPersonal WHERE PNNR = '1'")
+        Assert.That(dt.Rows.Count, [Is].EqualTo(1), Alles())
+        Assert.That(dt.Rows(0).ItemArray.Select(Function(o) o.ToString), [Is].EqualTo({"Herr", "Bergmann", "10", "100", "NL", "1", "M", "2310", "20210401", "admin"}))
+
+        ' Änderung der Urlaubstage wird protokolliert
+        frm.txtURLTAGE.Text = "28"
+        frm.BUTH02.PerformClick()
+        Dim dtPD As DataTable = Lesen(strFIL, "SELECT PDPNNR, PDFELD, PDALT, PDNEU, PDUSER FROM tblProtokollDSGVO WHERE PDFELD = 'Anzahl Urlaubstage'")
+        Assert.That(dtPD.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)), [Is].EqualTo({"1|Anzahl Urlaubstage|30|28|admin"}), Alles())
+
+        ' Suchen (Filter) und Anzeigen der anderen Person, dann Löschen
+        ImFenster(Of frm20175_PersonalSuch)(Function(s)
+                                                s.txtSUCH.Text = "Web"
+                                                If s.dgv01.Rows.Count <> 1 Then Return False
+                                                Klicken(s.dgv01, "0815")
+                                                Return True
+                                            End Function)
+        frm.BUTH05.PerformClick()
+        Assert.That({frm.txtNR.Text, frm.txtNACH.Text, frm.txtZMNR.Text, frm.txtABTL.Text, frm.txtEIN1.Text}, [Is].EqualTo({"0815", "Weber", "1", "Lager", "01.01.2020"}), Alles())
+        Assert.That(Meldung("Fehler"), [Is].False, Alles())
+        Antworten.Enqueue(DialogResult.Yes) ' wirklich löschen?
+        Antworten.Enqueue(DialogResult.Yes) ' wurde gelöscht
+        ImFenster(Of frm20175_PersonalSuch)(Function(s)
+                                                s.BUTH01.PerformClick()
+                                                Return True
+                                            End Function)
+        frm.BUTH03.PerformClick()
+        Assert.That(Lesen(strFIL, "SELECT PNNR FROM tblPersonal").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))), [Is].EqualTo({"1"}), Alles())
+    End Sub
+
+    <Test>
+    Public Sub Personal_mit_und_ohne_Zeitkonto_zweimal_speichern_laesst_den_Saldo()
+        Stammdaten()
+        Mitarbeiter("1001", "Bergmann", "Anna")
+        Mitarbeiter("1002", "Weber", "Max")
+        Lesen(strFIL, "UPDATE tblPersonal SET PNZKTO = -1, PNZKABDAT = ?, PNZKSALDO = 600, PNZKANF = 0, PNUEAUS01 = 1.5 WHERE PNNR = '1001'", Today.Year * 100 + 1)
+        Lesen(strFIL, "UPDATE tblPersonal SET PNZKTO = 0, PNZKABDAT = 0, PNZKSALDO = 0 WHERE PNNR = '1002'")
+        For Each strNR In {"1001", "1001", "1002"}
+            cDB.tPNNR = strNR
+            Menue().tsPERSONAL.PerformClick()
+            Dim frm As frm20170_Personal = Application.OpenForms.OfType(Of frm20170_Personal).Single()
+            Assert.That({frm.txtNACH.Text, frm.txtZMNR.Text, frm.txtEIN1.Text}, [Is].EqualTo({If(strNR = "1001", "Bergmann", "Weber"), "1", "01.01.2020"}), Alles())
+            If strNR = "1001" Then Assert.That(frm.txtZKSALDO.Text, [Is].EqualTo("008:30"), "600 - 90 Minuten Auszahlung Januar")
+            frm.BUTH02.PerformClick()
+            frm.Close()
+        Next
+        Assert.That(Meldung("Fehler"), [Is].False, Alles())
+        Assert.That(CInt(Wert("SELECT PNZKSALDO FROM tblPersonal WHERE PNNR = '1001'")), [Is].EqualTo(600))
+        Assert.That(Lesen(strFIL, "SELECT PNAENDUSR FROM tblPersonal WHERE PNNR = '1002' AND PNAENDUSR = 'admin'").Rows.Count, [Is].EqualTo(1))
+        Assert.That(Lesen(strFIL, "SELECT * FROM tblProtokollDSGVO WHERE PDFELD = 'Saldo Zeitkonto'").Rows.Count, [Is].EqualTo(0))
+    End Sub
+
+    <Test>
+    Public Sub Personalkalender_Farben_und_Ueberstundenauszahlung_aus_dem_Personalstamm()
+        Stammdaten()
+        Mitarbeiter("1001", "Bergmann", "Anna")
+        Mitarbeiter("1002", "Weber", "Max")
+        Lesen(strFIL, "INSERT INTO tblPersonalKalender (PKMANR, PKSTORT, PKPNNR, PKDATUM, PKTYP, PKBEMERK) VALUES ('1', '1', '1001', ?, 'K', 'Grippe')", Today.Year * 10000 + 305)
+        cDB.tPNNR = "1001"
+        Menue().tsPERSONAL.PerformClick()
+        Dim frm As frm20170_Personal = Application.OpenForms.OfType(Of frm20170_Personal).Single()
+
+        ' Personalkalender: Krankheitstag sehen, zwei Urlaubstage eintragen
+        frm.BUTH06.PerformClick()
+        Dim frmKA As frm30100_Urlaubskalender = Application.OpenForms.OfType(Of frm30100_Urlaubskalender).Single()
+        Assert.That(frmKA.lblPERS.Text, Does.Contain("Bergmann, Anna"), Alles())
+        Assert.That(frmKA.dgv01.Rows(2).Cells(5).Value, [Is].EqualTo("K"))
+        frmKA.dgv01.ClearSelection()
+        frmKA.dgv01.Rows(6).Cells(1).Selected = True
+        frmKA.dgv01.Rows(6).Cells(2).Selected = True
+        frmKA.txtBEMERK.Text = "Sommer"
+        frmKA.BUTH04.PerformClick()
+        Assert.That(Lesen(strFIL, "SELECT PKDATUM, PKTYP, PKBEMERK FROM tblPersonalKalender WHERE PKPNNR = '1001' AND PKTYP = 'U' ORDER BY PKDATUM").Rows.Cast(Of DataRow).
+                    Select(Function(r) String.Join("|", r.ItemArray)), [Is].EqualTo({$"{Today.Year}0701|U|Sommer", $"{Today.Year}0702|U|Sommer"}), Alles())
+        Assert.That(frmKA.dgv01.Rows(6).Cells(2).Value, [Is].EqualTo("U"))
+        frmKA.Close()
+
+        ' Farben aller Mitarbeiter
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.lblFARBE_ANZ, {EventArgs.Empty})
+        Dim frmFA As frm20172_PersonalFarbe = Application.OpenForms.OfType(Of frm20172_PersonalFarbe).Single()
+        Assert.That(frmFA.dgv01.Rows.Count, [Is].EqualTo(2), Alles())
+        Assert.That(frmFA.dgv01.Rows(0).Cells(3).Style.BackColor.ToArgb, [Is].EqualTo(Drawing.Color.Red.ToArgb))
+        frmFA.Close()
+
+        ' Überstundenauszahlung März 2,5 Std.
+        ImFenster(Of frm20173_PersonalUebAuszahlung)(Function(u)
+                                                         u.txt03.Text = "2,5"
+                                                         u.txt04.Text = ""
+                                                         u.BUTH01.PerformClick()
+                                                         Return True
+                                                     End Function)
+        frm.butUEBAUS.PerformClick()
+        Assert.That(Lesen(strFIL, "SELECT PNNR, PNUEAUS03, PNUEAUS04 FROM tblPersonal WHERE PNUEAUS03 > 0").Rows.Cast(Of DataRow).
+                    Select(Function(r) String.Join("|", r.ItemArray)), [Is].EqualTo({"1001|2,5|0"}), Alles())
+    End Sub
+End Class
