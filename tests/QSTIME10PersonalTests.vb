@@ -294,4 +294,20 @@ Public Class QSTIME10PersonalTests
         Assert.That(Lesen(strFIL, "SELECT PNNR, PNUEAUS03, PNUEAUS04 FROM tblPersonal WHERE PNUEAUS03 > 0").Rows.Cast(Of DataRow).
                     Select(Function(r) String.Join("|", r.ItemArray)), [Is].EqualTo({"1001|2,5|0"}), Alles())
     End Sub
+
+    <Test>
+    Public Sub Wochenarbeitszeit_aus_den_Modelltagen_mit_Minuten()
+        ' beim Start, der die Auszahlungsfelder anlegt, rechnet DB_OPEN die Wochenarbeitszeit aus den Modelltagen neu
+        Lesen(strFIL, "ALTER TABLE tblPersonal DROP COLUMN PNUEAUS12")
+        Lesen(strFIL, "INSERT INTO tblZeitmodell (ZMMANR, ZMSTORT, ZMNR, ZMBEZ) VALUES ('1', '1', '7', 'Teilzeit')")
+        Dim lngZM As Long = CLng(Wert("SELECT ZMLFDNR FROM tblZeitmodell WHERE ZMNR = '7'"))
+        For intTAG As Integer = 1 To 5
+            Lesen(strFIL, "INSERT INTO tblZeitmodellTag (ZTZMLFD, ZTTAG, ZTAZ) VALUES (?, ?, 7.45)", lngZM, intTAG)
+        Next
+        Lesen(strFIL, "INSERT INTO tblPersonal (PNMANR, PNSTORT, PNNR, PNAKTIV, PNNACH, PNZMNR) VALUES ('1', '1', '1001', -1, 'Bergmann', '7'), ('1', '1', '1002', -1, 'Weber', '')")
+        cDB.DB_CLOSE()
+        Assert.That(cDB.DB_OPEN(), Alles())
+        Assert.That(Lesen(strFIL, "SELECT PNNR, PNWOAZ FROM tblPersonal ORDER BY PNNR").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)),
+                    [Is].EqualTo({"1001|2325", "1002|0"}), Alles())
+    End Sub
 End Class

@@ -31,7 +31,6 @@ Partial Public Class clsDB
         Dim intMINUTEN As Integer = 0
         Dim dblZEIT As Double = 0
         Dim bolLCK As Boolean
-        Dim strZEIT As String
 
         strSUB = "000"
         Try
@@ -251,7 +250,7 @@ Partial Public Class clsDB
                             Do While READER.Read()
                                 'SOLLZEIT in Minuten umrechnen
                                 Using conZMT As New OleDbConnection(strPcCONFIL)
-                                    Dim strXSQL As String = "SELECT Sum(tblZeitmodellTag.ZTAZ) AS SummevonZTAZ "
+                                    Dim strXSQL As String = "SELECT tblZeitmodellTag.ZTAZ "
                                     strXSQL = strXSQL & "From tblZeitmodell INNER JOIN tblZeitmodellTag ON tblZeitmodell.ZMLFDNR = tblZeitmodellTag.ZTZMLFD "
                                     strXSQL = strXSQL & "WHERE (((tblZeitmodell.ZMNR)=?));"
                                     Using conXSQL As New OleDbCommand(strXSQL, conPN)
@@ -260,23 +259,21 @@ Partial Public Class clsDB
                                         ' is the employee's PNZMNR as text.
                                         conXSQL.Parameters.AddWithValue("@p1", CStr(READER.Item("PNZMNR").ToString))
                                         conZMT.Open()
-                                        ' CInt turns the scalar sum into a whole number before it
-                                        ' is stored in dblZEIT, so the decimal part of the
-                                        ' formatted value below is "00"; a model without days (or no
-                                        ' model) sums to NULL, that is 0 hours.
-                                        Dim objSUMME As Object = conXSQL.ExecuteScalar
-                                        dblZEIT = If(IsDBNull(objSUMME), 0, CInt(objSUMME))
+                                        ' ZTAZ is hours.minutes (8.30 = 8:30): each day is turned
+                                        ' into minutes before it is added, so minutes carry into
+                                        ' hours; a model without days (or no model) gives 0.
+                                        dblZEIT = 0
+                                        Using rdrZT As OleDbDataReader = conXSQL.ExecuteReader
+                                            Do While rdrZT.Read()
+                                                If Not IsDBNull(rdrZT(0)) Then dblZEIT += Int(CDbl(rdrZT(0))) * 60 + Math.Round((CDbl(rdrZT(0)) - Int(CDbl(rdrZT(0)))) * 100)
+                                            Loop
+                                        End Using
                                         conXSQL.Dispose()
                                         conZMT.Close()
                                         conZMT.Dispose()
                                     End Using
-                                    ' Format produces two integer digits, a separator and two
-                                    ' decimals. Substring(3, 2) skips the separator whatever
-                                    ' character the culture uses. Example: a sum of 40 gives
-                                    ' "40.00", so 40 * 60 + 0 = 2400 minutes.
-                                    strZEIT = Format(dblZEIT, "00.00")
-                                    intMINUTEN = CInt(strZEIT.Substring(0, 2)) * 60
-                                    intMINUTEN = intMINUTEN + CInt(strZEIT.Substring(3, 2))
+                                    ' Example: five days of 7.45 give 5 * 465 = 2325 minutes.
+                                    intMINUTEN = CInt(dblZEIT)
 
                                     'Werte ergänzen
                                     Using conUPDATE As New OleDbConnection(strPcCONFIL)
