@@ -36,6 +36,13 @@ Public Class QSTIME10PersonalTests
         Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
     End Function
 
+    ''' <summary>Die Standardinstanz (My.Forms) der Maske, wie sie das Programm selbst aufruft.</summary>
+    Private Function Standardinstanz(Of T As Form)() As T
+        Dim objFORMS As Object = GetType(T).Assembly.GetType("QSTIME10.My.MyProject").
+            GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Return CType(objFORMS.GetType().GetProperty(GetType(T).Name).GetValue(objFORMS), T)
+    End Function
+
     Private Sub Stammdaten()
         Lesen(strFIL, "INSERT INTO tblAbteilung (ABMANR, ABSTORT, ABNR, ABBEZ) VALUES ('1', '1', '10', 'Lager')")
         Lesen(strFIL, "INSERT INTO tblKostenstelle (KSMANR, KSSTORT, KSNR, KSBEZ) VALUES ('1', '1', '100', 'Verwaltung')")
@@ -309,5 +316,41 @@ Public Class QSTIME10PersonalTests
         Assert.That(cDB.DB_OPEN(), Alles())
         Assert.That(Lesen(strFIL, "SELECT PNNR, PNWOAZ FROM tblPersonal ORDER BY PNNR").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)),
                     [Is].EqualTo({"1001|2325", "1002|0"}), Alles())
+    End Sub
+
+    <Test>
+    Public Sub Personalsuche_aus_dem_Menue_und_fuer_Urlaubsantrag_und_Wochenplan()
+        Stammdaten()
+        Mitarbeiter("1001", "Bergmann", "Anna")
+        Mitarbeiter("1002", "Weber", "Max")
+        Menue().tsPERSONAL.PerformClick()
+        Dim frmSU As frm20175_PersonalSuch = Application.OpenForms.OfType(Of frm20175_PersonalSuch).Single()
+        Assert.That(frmSU.dgv01.Rows.Count, [Is].EqualTo(2), Alles())
+        frmSU.txtSUCH.Text = "Web"
+        Assert.That(frmSU.dgv01.Rows.Count, [Is].EqualTo(1))
+        Klicken(frmSU.dgv01, "1002")
+        Dim frm As frm20170_Personal = Application.OpenForms.OfType(Of frm20170_Personal).Single()
+        Assert.That({frm.txtNR.Text, frm.txtNACH.Text}, [Is].EqualTo({"1002", "Weber"}), Alles())
+        frm.Close()
+        ' Aufrufer wie frm30300 und frm30115: modal, die Nummer kommt in cDB.tPNNR zurück, kein Personalstamm
+        Dim lstNR As New List(Of String)
+        For Each strWOHER In {"URLAUBSANTRAG", "PEP_WOCHE"}
+            For Each strSUCH In {"berg", "xyz"}
+                Dim strS As String = strSUCH
+                ImFenster(Of frm20175_PersonalSuch)(Function(s)
+                                                        s.txtSUCH.Text = strS
+                                                        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                                            Invoke(s.txtSUCH, {New KeyEventArgs(Keys.Enter)})
+                                                        If s.Visible Then s.BUTH01.PerformClick()
+                                                        Return True
+                                                    End Function)
+                strPcWOHER = strWOHER
+                Standardinstanz(Of frm20175_PersonalSuch)().ShowDialog()
+                lstNR.Add(strWOHER & ":" & cDB.tPNNR)
+            Next
+        Next
+        Assert.That(lstNR, [Is].EqualTo({"URLAUBSANTRAG:1001", "URLAUBSANTRAG:", "PEP_WOCHE:1001", "PEP_WOCHE:"}), Alles())
+        Assert.That(Meldung("Bitte wählen Sie zunächst eine/n Mitarbeiter/in aus!"), Alles())
+        Assert.That(Application.OpenForms.OfType(Of frm20170_Personal).Any(), [Is].False)
     End Sub
 End Class
