@@ -264,6 +264,8 @@ Public Class QSTIME10PersonalTests
         Mitarbeiter("1001", "Bergmann", "Anna")
         Mitarbeiter("1002", "Weber", "Max")
         Lesen(strFIL, "INSERT INTO tblPersonalKalender (PKMANR, PKSTORT, PKPNNR, PKDATUM, PKTYP, PKBEMERK) VALUES ('1', '1', '1001', ?, 'K', 'Grippe')", Today.Year * 10000 + 305)
+        Lesen(strFIL, "INSERT INTO tblUrlaubsantrag (UAMANR, UASTORT, UAPNNR, UAVONDAT, UABISDAT, UASTATUS) VALUES ('1', '1', '1001', ?, ?, 1)",
+              $"{Today.Year}-08-10 00:00:00", $"{Today.Year}-08-11 00:00:00")
         cDB.tPNNR = "1001"
         Menue().tsPERSONAL.PerformClick()
         Dim frm As frm20170_Personal = Application.OpenForms.OfType(Of frm20170_Personal).Single()
@@ -281,6 +283,14 @@ Public Class QSTIME10PersonalTests
         Assert.That(Lesen(strFIL, "SELECT PKDATUM, PKTYP, PKBEMERK FROM tblPersonalKalender WHERE PKPNNR = '1001' AND PKTYP = 'U' ORDER BY PKDATUM").Rows.Cast(Of DataRow).
                     Select(Function(r) String.Join("|", r.ItemArray)), [Is].EqualTo({$"{Today.Year}0701|U|Sommer", $"{Today.Year}0702|U|Sommer"}), Alles())
         Assert.That(frmKA.dgv01.Rows(6).Cells(2).Value, [Is].EqualTo("U"))
+        Assert.That({frmKA.dgv01.Rows(7).Cells(10).Value, frmKA.dgv01.Rows(7).Cells(11).Value, frmKA.dgv01.Rows(7).Cells(12).Value}, [Is].EqualTo({"A", "A", ""}), "offener Antrag")
+        frmKA.dgv01.ClearSelection()
+        frmKA.dgv01.Rows(2).Cells(5).Selected = True
+        Antworten.Enqueue(DialogResult.Yes)
+        frmKA.BUTH05.PerformClick()
+        Assert.That(Lesen(strFIL, "SELECT * FROM tblPersonalKalender WHERE PKTYP = 'K'").Rows.Count, [Is].EqualTo(0), Alles())
+        Assert.That(Lesen(strFIL, "SELECT PDFELD, PDALT, PDNEU FROM tblProtokollDSGVO WHERE PDBUCHDAT = ?", Today.Year * 10000 + 305).Rows.Cast(Of DataRow).
+                    Select(Function(r) String.Join("|", r.ItemArray)), [Is].EqualTo({"Personalkalender|K|"}))
         frmKA.Close()
 
         ' Farben aller Mitarbeiter
@@ -352,5 +362,64 @@ Public Class QSTIME10PersonalTests
         Assert.That(lstNR, [Is].EqualTo({"URLAUBSANTRAG:1001", "URLAUBSANTRAG:", "PEP_WOCHE:1001", "PEP_WOCHE:"}), Alles())
         Assert.That(Meldung("Bitte wählen Sie zunächst eine/n Mitarbeiter/in aus!"), Alles())
         Assert.That(Application.OpenForms.OfType(Of frm20170_Personal).Any(), [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub Personal_Bild_Farbe_und_Zeitkonto_abschalten()
+        Stammdaten()
+        Mitarbeiter("1001", "Bergmann", "Anna")
+        Lesen(strFIL, "UPDATE tblPersonal SET PNZKTO = -1, PNZKABDAT = ?, PNZKSALDO = 600, PNZKANF = 120 WHERE PNNR = '1001'", Today.Year * 100 + 1)
+        Dim strBILD As String = Path.Combine(strDIR, "bergmann.png")
+        Using bmp As New Drawing.Bitmap(20, 30)
+            bmp.Save(strBILD, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        cDB.tPNNR = "1001"
+        Menue().tsPERSONAL.PerformClick()
+        Dim frm As frm20170_Personal = Application.OpenForms.OfType(Of frm20170_Personal).Single()
+        ' Bild und Planfarbe über ihre Dialoge (OK)
+        frm.OpenFileDialog1.FileName = strBILD
+        DialogBestaetigen()
+        frm.butBILD.PerformClick()
+        Assert.That(frm.txtPICPATH.Text, [Is].EqualTo(strBILD), Alles())
+        Assert.That(frm.pbxBILD.Image.Height, [Is].EqualTo(30))
+        frm.lblFARBE_ANZ.BackColor = Drawing.Color.Blue
+        DialogBestaetigen()
+        frm.butFARBE.PerformClick()
+        ' Zeitkonto abschalten (J A)
+        ImFenster(Of frmMESSAGE)(Function(m)
+                                     If m.Timer1.Enabled Then Return False
+                                     m.BUTH02.PerformClick()
+                                     Return True
+                                 End Function)
+        frm.chkZKKTO.Checked = False
+        frm.BUTH02.PerformClick()
+        Assert.That(Lesen(strFIL, "SELECT PNPICPATH, PNFARBE, PNZKTO, PNZKSALDO, PNZKANF FROM tblPersonal WHERE PNNR = '1001'").Rows(0).ItemArray.Select(Function(o) o.ToString),
+                    [Is].EqualTo({strBILD, Drawing.Color.Blue.ToArgb.ToString, "False", "0", "0"}), Alles())
+        Assert.That(Lesen(strFIL, "SELECT PDFELD, PDALT, PDNEU FROM tblProtokollDSGVO WHERE PDFELD LIKE 'Zeitkonto%' OR PDFELD = 'Anfangswert Zeitkonto'").Rows.Cast(Of DataRow).
+                    Select(Function(r) String.Join("|", r.ItemArray)), Has.Member("Zeitkonto führen?|Ja|Nein").And.Member("Anfangswert Zeitkonto|120|0"), Alles())
+    End Sub
+
+    ''' <summary>Bestätigt den nächsten Standarddialog (Datei, Farbe) mit seinem OK- bzw. Öffnen-Knopf, bis er zu ist.</summary>
+    Private Sub DialogBestaetigen()
+        Dim tim As New Timer With {.Interval = 200}
+        Dim frmDLG As Form = Nothing
+        AddHandler tim.Tick, Sub()
+                                 If frmDLG IsNot Nothing AndAlso Not frmDLG.Visible Then
+                                     tim.Dispose()
+                                     Return
+                                 End If
+                                 frmDLG = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "DialogForm")
+                                 If frmDLG Is Nothing Then Return
+                                 Dim lstKNOPF As New List(Of Button)
+                                 Dim subSAMMELN As Action(Of Control) = Sub(c)
+                                                                            If TypeOf c Is Button Then lstKNOPF.Add(CType(c, Button))
+                                                                            For Each k As Control In c.Controls
+                                                                                subSAMMELN(k)
+                                                                            Next
+                                                                        End Sub
+                                 subSAMMELN(frmDLG)
+                                 lstKNOPF.FirstOrDefault(Function(b) {"OK", "Öffnen", "Open"}.Contains(b.Text.Replace("&", "")))?.PerformClick()
+                             End Sub
+        tim.Start()
     End Sub
 End Class
