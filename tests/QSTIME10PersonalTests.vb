@@ -210,11 +210,12 @@ Public Class QSTIME10PersonalTests
         Assert.That(dt.Rows.Count, [Is].EqualTo(1), Alles())
         Assert.That(dt.Rows(0).ItemArray.Select(Function(o) o.ToString), [Is].EqualTo({"Herr", "Bergmann", "10", "100", "NL", "1", "M", "2310", "20210401", "admin"}))
 
-        ' Änderung der Urlaubstage wird protokolliert
+        ' Änderungen von Urlaubstagen und Zeitwert eines Urlaubstags werden protokolliert
         frm.txtURLTAGE.Text = "28"
+        frm.txtZWURL.Text = "07:42"
         frm.BUTH02.PerformClick()
-        Dim dtPD As DataTable = Lesen(strFIL, "SELECT PDPNNR, PDFELD, PDALT, PDNEU, PDUSER FROM tblProtokollDSGVO WHERE PDFELD = 'Anzahl Urlaubstage'")
-        Assert.That(dtPD.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)), [Is].EqualTo({"1|Anzahl Urlaubstage|30|28|admin"}), Alles())
+        Dim dtPD As DataTable = Lesen(strFIL, "SELECT PDPNNR, PDFELD, PDALT, PDNEU, PDUSER FROM tblProtokollDSGVO WHERE PDFELD IN ('Anzahl Urlaubstage', 'Zeitwert Urlaubstag Minuten') ORDER BY PDFELD")
+        Assert.That(dtPD.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)), [Is].EqualTo({"1|Anzahl Urlaubstage|30|28|admin", "1|Zeitwert Urlaubstag Minuten|0|462|admin"}), Alles())
 
         ' Suchen (Filter) und Anzeigen der anderen Person, dann Löschen
         ImFenster(Of frm20175_PersonalSuch)(Function(s)

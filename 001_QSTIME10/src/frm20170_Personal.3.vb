@@ -212,7 +212,7 @@ Partial Public Class frm20170_Personal
                     ' before the comparison below.
                     intMinuten = modDECLARATIVES.funTimeToMinutes(txtZWURL.Text)
                     If modDECLARATIVES.cDB.drPN("PNZWURL") IsNot DBNull.Value Then
-                        If CInt(modDECLARATIVES.cDB.drPN("PNZWURL")) <> intMinuten Then modDECLARATIVES.cDB.funPROT_DSGVO(0, "Wochenarbeitszeit Minuten", modDECLARATIVES.cDB.drPN("PNZWURL").ToString, intMinuten.ToString, "Änderung Stammdaten")
+                        If CInt(modDECLARATIVES.cDB.drPN("PNZWURL")) <> intMinuten Then modDECLARATIVES.cDB.funPROT_DSGVO(0, "Zeitwert Urlaubstag Minuten", modDECLARATIVES.cDB.drPN("PNZWURL").ToString, intMinuten.ToString, "Änderung Stammdaten")
                     End If
                     modDECLARATIVES.cDB.drPN("PNZWURL") = If(txtZWURL.Text IsNot DBNull.Value And txtZWURL.Text <> "", CObj(intMinuten), CObj(0))
 
