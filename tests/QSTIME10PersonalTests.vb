@@ -386,6 +386,8 @@ Public Class QSTIME10PersonalTests
         frm.lblFARBE_ANZ.BackColor = Drawing.Color.Blue
         DialogBestaetigen()
         frm.butFARBE.PerformClick()
+        DialogBestaetigen("Cancel") ' Schriftfarbe abgebrochen: bleibt
+        frm.butFONT.PerformClick()
         ' Zeitkonto abschalten (J A)
         ImFenster(Of frmMESSAGE)(Function(m)
                                      If m.Timer1.Enabled Then Return False
@@ -394,14 +396,14 @@ Public Class QSTIME10PersonalTests
                                  End Function)
         frm.chkZKKTO.Checked = False
         frm.BUTH02.PerformClick()
-        Assert.That(Lesen(strFIL, "SELECT PNPICPATH, PNFARBE, PNZKTO, PNZKSALDO, PNZKANF FROM tblPersonal WHERE PNNR = '1001'").Rows(0).ItemArray.Select(Function(o) o.ToString),
-                    [Is].EqualTo({strBILD, Drawing.Color.Blue.ToArgb.ToString, "False", "0", "0"}), Alles())
+        Assert.That(Lesen(strFIL, "SELECT PNPICPATH, PNFARBE, PNFONT, PNZKTO, PNZKSALDO, PNZKANF FROM tblPersonal WHERE PNNR = '1001'").Rows(0).ItemArray.Select(Function(o) o.ToString),
+                    [Is].EqualTo({strBILD, Drawing.Color.Blue.ToArgb.ToString, "-1", "False", "0", "0"}), Alles())
         Assert.That(Lesen(strFIL, "SELECT PDFELD, PDALT, PDNEU FROM tblProtokollDSGVO WHERE PDFELD LIKE 'Zeitkonto%' OR PDFELD = 'Anfangswert Zeitkonto'").Rows.Cast(Of DataRow).
                     Select(Function(r) String.Join("|", r.ItemArray)), Has.Member("Zeitkonto führen?|Ja|Nein").And.Member("Anfangswert Zeitkonto|120|0"), Alles())
     End Sub
 
-    ''' <summary>Bestätigt den nächsten Standarddialog (Datei, Farbe) mit seinem OK- bzw. Öffnen-Knopf, bis er zu ist.</summary>
-    Private Sub DialogBestaetigen()
+    ''' <summary>Bestätigt den nächsten Standarddialog (Datei, Farbe) mit seinem OK- bzw. Öffnen-Knopf (oder strKNOPF), bis er zu ist.</summary>
+    Private Sub DialogBestaetigen(Optional strKNOPF As String = "OK")
         Dim tim As New Timer With {.Interval = 200}
         Dim frmDLG As Form = Nothing
         AddHandler tim.Tick, Sub()
@@ -419,7 +421,7 @@ Public Class QSTIME10PersonalTests
                                                                             Next
                                                                         End Sub
                                  subSAMMELN(frmDLG)
-                                 lstKNOPF.FirstOrDefault(Function(b) {"OK", "Öffnen", "Open"}.Contains(b.Text.Replace("&", "")))?.PerformClick()
+                                 lstKNOPF.FirstOrDefault(Function(b) {strKNOPF, "Öffnen", "Open"}.Contains(b.Text.Replace("&", "")))?.PerformClick()
                              End Sub
         tim.Start()
     End Sub

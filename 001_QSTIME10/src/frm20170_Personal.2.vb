@@ -203,10 +203,10 @@ Partial Public Class frm20170_Personal
             ' Color.FromArgb(ToArgb) turns a named colour into plain ARGB values, so the swatch
             ' holds the same numbers that are written to the text box.
             lblFARBE_ANZ.BackColor = Color.FromArgb(colFARBE.ToArgb)
+            ' The integer is turned into text implicitly. Opaque pure red, for example, is written as
+            ' -65536, because its alpha byte sets the sign bit.
+            txtFARBE.Text = colFARBE.ToArgb()
         End If
-        ' The integer is turned into text implicitly. Opaque pure red, for example, is written as
-        ' -65536, because its alpha byte sets the sign bit.
-        txtFARBE.Text = colFARBE.ToArgb()
     End Sub
 
     ''' <summary>
@@ -221,8 +221,8 @@ Partial Public Class frm20170_Personal
         If dlgEINSTELLFARBEN.ShowDialog = DialogResult.OK Then
             colFONT = dlgEINSTELLFARBEN.Color
             lblFONT_ANZ.BackColor = Color.FromArgb(colFONT.ToArgb)
+            txtFONT.Text = colFONT.ToArgb()
         End If
-        txtFONT.Text = colFONT.ToArgb()
     End Sub
 
     ''' <summary>
