@@ -167,6 +167,7 @@ Public Class QSTIME10PersonalTests
             End Function)
         frm.BUTH05.PerformClick()
         Assert.That(Meldung("Bitte prüfen Sie Ihre Eingabe für Mittwoch!"), Alles())
+        Assert.That(lngPcOBJNR, [Is].EqualTo(20160), "Meldungen der Zeitmodelle wieder unter ihrer Nummer")
         Assert.That(CDbl(Wert("SELECT ZTAZ FROM tblZeitmodellTag WHERE ZTZMLFD = ? AND ZTTAG = 3", lngZM)), [Is].EqualTo(8.05), Alles())
     End Sub
 

@@ -571,6 +571,8 @@ Public Class frm20160_Zeitmodelle
         End If
 
         frm20162_ZeitmodellWochen.ShowDialog()
+        ' The week editor set its own number; messages here are this form's again.
+        lngPcOBJNR = 20160
 
     End Sub
 
