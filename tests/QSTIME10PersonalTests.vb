@@ -186,6 +186,10 @@ Public Class QSTIME10PersonalTests
         Assert.That(CInt(Wert("SELECT PFPENR FROM tblParameter")), [Is].EqualTo(2))
         frm.BUTH02.PerformClick()
         Assert.That(Meldung("Feldinhalt fehlt oder ist falsch!"), Alles())
+        frm.BUTH06.PerformClick() ' Kalender ohne gewählte Person
+        Dim frmKA As frm30100_Urlaubskalender = Application.OpenForms.OfType(Of frm30100_Urlaubskalender).Single()
+        Assert.That(frmKA.lblPERS.Text, [Is].EqualTo("Bitte wählen Sie zunächst im Personalstamm eine/n Mitarbeiter/in aus!"))
+        frmKA.Close()
         frm.butHERR.PerformClick()
         frm.txtNACH.Text = "Bergmann"
         frm.txtVOR.Text = "Anna"
