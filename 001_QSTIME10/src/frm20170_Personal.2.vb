@@ -14,7 +14,7 @@ Partial Public Class frm20170_Personal
         ' in this form.
         If cMES.showMesForm(lngPcOBJNR, 3, "DE") = False Then
             strPcERRTXT = "Feldinhalt fehlt oder ist falsch!: " & strPcERRMES
-            MessageBox.Show(strPcERRMES, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(strPcERRTXT, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         Select Case intFELD
             Case 1
@@ -104,6 +104,7 @@ Partial Public Class frm20170_Personal
         ' two strings differ in their number of leading spaces.
         txtZKANF.Text = "   000"
         txtZKSALDO.Text = "  000"
+        intZKAUSZ = 0
         pbxBILD.Image = Nothing
         ' Refresh repaints the picture box at once, so the old photo disappears immediately rather
         ' than at the next paint.
@@ -202,10 +203,10 @@ Partial Public Class frm20170_Personal
             ' Color.FromArgb(ToArgb) turns a named colour into plain ARGB values, so the swatch
             ' holds the same numbers that are written to the text box.
             lblFARBE_ANZ.BackColor = Color.FromArgb(colFARBE.ToArgb)
+            ' The integer is turned into text implicitly. Opaque pure red, for example, is written as
+            ' -65536, because its alpha byte sets the sign bit.
+            txtFARBE.Text = colFARBE.ToArgb()
         End If
-        ' The integer is turned into text implicitly. Opaque pure red, for example, is written as
-        ' -65536, because its alpha byte sets the sign bit.
-        txtFARBE.Text = colFARBE.ToArgb()
     End Sub
 
     ''' <summary>
@@ -220,8 +221,8 @@ Partial Public Class frm20170_Personal
         If dlgEINSTELLFARBEN.ShowDialog = DialogResult.OK Then
             colFONT = dlgEINSTELLFARBEN.Color
             lblFONT_ANZ.BackColor = Color.FromArgb(colFONT.ToArgb)
+            txtFONT.Text = colFONT.ToArgb()
         End If
-        txtFONT.Text = colFONT.ToArgb()
     End Sub
 
     ''' <summary>
