@@ -275,6 +275,8 @@ Public Class QSTIME10PersonalTests
         cDB.tPNNR = "1001"
         Menue().tsPERSONAL.PerformClick()
         Dim frm As frm20170_Personal = Application.OpenForms.OfType(Of frm20170_Personal).Single()
+        frm.butHINW2.PerformClick() ' Hilfeseite zu den Urlaubstagen: die Webadresse geht an xdg-open
+        Assert.That(Warten(Function() Programme("https://timeapp.example/haeufig-gestellte-fragen/").Count > 0, 5), "Hilfeseite nicht geöffnet")
 
         ' Personalkalender: Krankheitstag sehen, zwei Urlaubstage eintragen
         frm.BUTH06.PerformClick()
@@ -411,6 +413,7 @@ Public Class QSTIME10PersonalTests
     Private Sub DialogBestaetigen(Optional strKNOPF As String = "OK")
         Dim tim As New Timer With {.Interval = 200}
         Dim frmDLG As Form = Nothing
+        Dim intTICKS As Integer = 0
         AddHandler tim.Tick, Sub()
                                  If frmDLG IsNot Nothing AndAlso Not frmDLG.Visible Then
                                      tim.Dispose()
@@ -418,6 +421,9 @@ Public Class QSTIME10PersonalTests
                                  End If
                                  frmDLG = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "DialogForm")
                                  If frmDLG Is Nothing Then Return
+                                 ' erst nach 2 s klicken: Monos Dateidialog verklemmt sich, wenn er beim Schließen noch Vorschaubilder erzeugt
+                                 intTICKS += 1
+                                 If intTICKS < 10 Then Return
                                  Dim lstKNOPF As New List(Of Button)
                                  Dim subSAMMELN As Action(Of Control) = Sub(c)
                                                                             If TypeOf c Is Button Then lstKNOPF.Add(CType(c, Button))
