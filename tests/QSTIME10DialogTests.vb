@@ -27,11 +27,7 @@ Public Class QSTIME10DialogTests
 
     <TearDown>
     Public Sub Aufraeumen()
-        FensterAktionenBeenden()
-        For Each frm In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Dispose()
-        Next
-        cDB.DB_CLOSE()
+        QSTIME10Schliessen()
         For Each p In Programme("QSYSUP70.EXE")
             p.Kill()
         Next

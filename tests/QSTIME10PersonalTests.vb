@@ -20,11 +20,7 @@ Public Class QSTIME10PersonalTests
 
     <TearDown>
     Public Sub Aufraeumen()
-        FensterAktionenBeenden()
-        For Each frm In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Dispose()
-        Next
-        cDB.DB_CLOSE()
+        QSTIME10Schliessen()
     End Sub
 
     Private Function Alles() As String
@@ -275,8 +271,6 @@ Public Class QSTIME10PersonalTests
         cDB.tPNNR = "1001"
         Menue().tsPERSONAL.PerformClick()
         Dim frm As frm20170_Personal = Application.OpenForms.OfType(Of frm20170_Personal).Single()
-        frm.butHINW2.PerformClick() ' Hilfeseite zu den Urlaubstagen: die Webadresse geht an xdg-open
-        Assert.That(Warten(Function() Programme("https://timeapp.example/haeufig-gestellte-fragen/").Count > 0, 5), "Hilfeseite nicht geöffnet")
 
         ' Personalkalender: Krankheitstag sehen, zwei Urlaubstage eintragen
         frm.BUTH06.PerformClick()
@@ -384,6 +378,8 @@ Public Class QSTIME10PersonalTests
         cDB.tPNNR = "1001"
         Menue().tsPERSONAL.PerformClick()
         Dim frm As frm20170_Personal = Application.OpenForms.OfType(Of frm20170_Personal).Single()
+        frm.butHINW2.PerformClick() ' Hilfeseite zu den Urlaubstagen: die Webadresse geht an xdg-open
+        Assert.That(Warten(Function() Programme("https://timeapp.example/haeufig-gestellte-fragen/").Count > 0, 5), "Hilfeseite nicht geöffnet")
         ' Bild und Planfarbe über ihre Dialoge (OK)
         frm.OpenFileDialog1.FileName = strBILD
         DialogBestaetigen()

@@ -31,11 +31,7 @@ Public Class QSTIME10PlanungTests
 
     <TearDown>
     Public Sub Aufraeumen()
-        FensterAktionenBeenden()
-        For Each frm In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Dispose()
-        Next
-        cDB.DB_CLOSE()
+        QSTIME10Schliessen()
     End Sub
 
     Private Function L(dat As Date) As Long

@@ -21,11 +21,7 @@ Public Class QSTIME10StammdatenTests
 
     <TearDown>
     Public Sub Aufraeumen()
-        FensterAktionenBeenden()
-        For Each frm In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Dispose()
-        Next
-        cDB.DB_CLOSE()
+        QSTIME10Schliessen()
     End Sub
 
     Private Function Offen(Of T As Form)() As T

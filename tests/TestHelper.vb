@@ -123,10 +123,14 @@ Public Module TestHelper
         tim.Start()
     End Sub
 
-    ''' <summary>Beendet die Fensteraktionen, die noch warten (TearDown).</summary>
-    Public Sub FensterAktionenBeenden()
+    ''' <summary>TearDown hinter der Anmeldung: wartende Fensteraktionen beenden, alle Fenster schließen, Datenbank zu.</summary>
+    Public Sub QSTIME10Schliessen()
         lstTIMER.ForEach(Sub(t) t.Dispose())
         lstTIMER.Clear()
+        For Each frm In Application.OpenForms.Cast(Of Form).ToList()
+            frm.Dispose()
+        Next
+        QSTIME10.cDB.DB_CLOSE()
     End Sub
 
     ''' <summary>Doppelklick (oder Klick) auf die Zeile des Rasters, deren erste Spalte strWERT hat.</summary>
