@@ -21,7 +21,7 @@ Public Class QSTIME10StartTests
     <TearDown>
     Public Sub Aufraeumen()
         For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If frm.GetType().Assembly Is GetType(frm10000_Kennwort).Assembly Then frm.Dispose()
+            If frm.GetType().Assembly Is GetType(frm10000_Kennwort).Assembly Then Entsorgen(frm)
         Next
         For Each p In Programme("QSTFST10.EXE")
             p.Kill()

@@ -102,6 +102,8 @@ Public Module TestHelper
               "PFSMTP, PFEMUSR, PFEMPWD, PFEMPORT, PFEMEIG, PFEMSSL) VALUES ('1', '1', 1, 1, 1, 5, -1, -1, -1, '127.0.0.1', 'zeit@krone.example', 'Mail-Kennwort', '25', '', -1)") ' Ja wie Access: -1
         QSTIME10Anmelden("admin", "Start12")
         Assert.That(QSTIME10.strPcUSER, [Is].EqualTo("admin"), String.Join(" / ", Meldungen))
+        ' die erste Prüfung auf offene Urlaubsanträge (1 s nach dem Start) abwarten; die nächste kommt erst nach fünf Minuten, nicht mitten im Test
+        Warten(Function() Not Menue().timURLAUB.Enabled Or Menue().timURLAUB.Interval > 1000, 5)
     End Sub
 
     Public Function Menue() As QSTIME10.frm10200_Auswahl
@@ -128,9 +130,15 @@ Public Module TestHelper
         lstTIMER.ForEach(Sub(t) t.Dispose())
         lstTIMER.Clear()
         For Each frm In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Dispose()
+            Entsorgen(frm)
         Next
         QSTIME10.cDB.DB_CLOSE()
+    End Sub
+
+    ''' <summary>Dispose samt den Komponenten: die Hauptauswahl gibt sie selbst nicht frei, ihr Urlaubsantrags-Timer liefe sonst in den nächsten Tests weiter.</summary>
+    Public Sub Entsorgen(frm As Form)
+        CType(frm.GetType().GetField("components", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(frm), IDisposable)?.Dispose()
+        frm.Dispose()
     End Sub
 
     ''' <summary>Doppelklick (oder Klick) auf die Zeile des Rasters, deren erste Spalte strWERT hat.</summary>
