@@ -148,15 +148,15 @@ Public Class QSTIME10DialogTests
         ' die zweite Schlüsseldatei bringt keinen Lizenzschlüssel (strLCKEY199): der Hinweis, wie man ihn beantragt
         Assert.That(frm.lbl01.Text, Does.StartWith("Ihre QUISY Time-Lizenz können Sie"))
         Dim strPDF As String = Path.Combine(Application.StartupPath, "QT_HANDBUCH.PDF") ' legt install.sh an
+        AnzeigeMitschreiben(strDIR)
         frm.butHANDBUCH.PerformClick()
-        Assert.That(Warten(Function() Programme(strPDF).Count > 0, 5), "Handbuch nicht geöffnet")
-        Warten(Function() Programme(strPDF).Count = 0, 5)
+        Assert.That(Angezeigt(strPDF), "Handbuch nicht geöffnet")
         frm.Button1.PerformClick()
-        Assert.That(Warten(Function() Programme("mailto:service@helpdesk.example").Count > 0, 5), "E-Mail nicht geöffnet")
+        Assert.That(Angezeigt("mailto:service@helpdesk.example"), "E-Mail nicht geöffnet")
         Menue().BUTH06.PerformClick() ' Webseiten der Hauptauswahl: häufige Fragen, Grundschulung
-        Assert.That(Warten(Function() Programme("https://zeiterfassung.example/haeufig-gestellte-fragen").Count > 0, 5), "Häufige Fragen nicht geöffnet")
+        Assert.That(Angezeigt("https://zeiterfassung.example/haeufig-gestellte-fragen"), "Häufige Fragen nicht geöffnet")
         Menue().BUTH07.PerformClick()
-        Assert.That(Warten(Function() Programme("https://zeiterfassung.example/grundschulung").Count > 0, 5), "Grundschulung nicht geöffnet")
+        Assert.That(Angezeigt("https://zeiterfassung.example/grundschulung"), "Grundschulung nicht geöffnet")
         frm.butFERN.PerformClick()
         Assert.That(Warten(Function() Programme("QSYSUP70.EXE").Count > 0), "QSYSUP70 nicht gestartet")
         frm.Location = New Drawing.Point(40, 50)

@@ -378,8 +378,9 @@ Public Class QSTIME10PersonalTests
         cDB.tPNNR = "1001"
         Menue().tsPERSONAL.PerformClick()
         Dim frm As frm20170_Personal = Application.OpenForms.OfType(Of frm20170_Personal).Single()
+        AnzeigeMitschreiben(strDIR)
         frm.butHINW2.PerformClick() ' Hilfeseite zu den Urlaubstagen: die Webadresse geht an xdg-open
-        Assert.That(Warten(Function() Programme("https://timeapp.example/haeufig-gestellte-fragen/").Count > 0, 5), "Hilfeseite nicht geöffnet")
+        Assert.That(Angezeigt("https://timeapp.example/haeufig-gestellte-fragen/"), "Hilfeseite nicht geöffnet")
         ' Bild und Planfarbe über ihre Dialoge (OK)
         frm.OpenFileDialog1.FileName = strBILD
         DialogBestaetigen()

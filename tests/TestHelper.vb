@@ -133,6 +133,7 @@ Public Module TestHelper
             Entsorgen(frm)
         Next
         QSTIME10.cDB.DB_CLOSE()
+        Environment.SetEnvironmentVariable("BROWSER", Nothing)
     End Sub
 
     ''' <summary>Dispose samt den Komponenten: die Hauptauswahl gibt sie selbst nicht frei, ihr Urlaubsantrags-Timer liefe sonst in den nächsten Tests weiter.</summary>
@@ -233,6 +234,23 @@ Public Module TestHelper
     Public Sub SetzeFeld(obj As Object, strNAME As String, wert As Object)
         obj.GetType().GetField(strNAME, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(obj, wert)
     End Sub
+
+    Private strANZEIGE As String
+
+    ''' <summary>Ohne Desktop gibt xdg-open Dateien und Adressen an $BROWSER: hier ein Skript, das sie in eine Datei des Ordners schreibt (zurückgegeben).</summary>
+    Public Function AnzeigeMitschreiben(strDIR As String) As String
+        strANZEIGE = Path.Combine(strDIR, "geoeffnet.txt")
+        Dim strSKRIPT As String = Path.Combine(strDIR, "browser.sh")
+        File.WriteAllText(strSKRIPT, "#!/bin/sh" & vbLf & "echo ""$@"" >> " & strANZEIGE & vbLf)
+        Process.Start("chmod", "+x " & strSKRIPT).WaitForExit()
+        Environment.SetEnvironmentVariable("BROWSER", strSKRIPT)
+        Return strANZEIGE
+    End Function
+
+    ''' <summary>Wartet, bis xdg-open strZIEL an das Skript von AnzeigeMitschreiben gegeben hat.</summary>
+    Public Function Angezeigt(strZIEL As String) As Boolean
+        Return Warten(Function() File.Exists(strANZEIGE) AndAlso File.ReadAllText(strANZEIGE).Contains(strZIEL), 10)
+    End Function
 
     Public Function Meldung(strTEIL As String) As Boolean
         Return Meldungen.Any(Function(m) m.Contains(strTEIL))
