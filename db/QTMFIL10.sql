@@ -6,7 +6,8 @@
 -- Yes/No columns: NOT NULL ON CONFLICT REPLACE DEFAULT 0, so a NULL written by a command builder's INSERT becomes
 -- False as in Access.
 -- An Access COUNTER that is not the key (KWLFDNR, ZMLFDNR, MOLFDNR, FTLFDNR, XKLFDNR; read without a NULL check
--- or used as a link) is numbered by an AFTER INSERT trigger, since SQLite counts only the key column.
+-- or used as a link) is numbered by an AFTER INSERT trigger, since SQLite counts only the key column; like an
+-- AutoNumber it never hands out a number twice: the highest one given is kept in sqlite_sequence as '<table>.<column>'.
 
 CREATE TABLE tblMandant (
   MANR TEXT COLLATE NOCASE, MABEZ TEXT COLLATE NOCASE, MABERATER TEXT COLLATE NOCASE, MAMANDANT TEXT COLLATE NOCASE,
@@ -22,7 +23,9 @@ CREATE TABLE tblKennwort (
   KWSTORT TEXT COLLATE NOCASE,
   PRIMARY KEY (KWNAME));
 CREATE TRIGGER tblKennwort_KWLFDNR AFTER INSERT ON tblKennwort WHEN NEW.KWLFDNR IS NULL BEGIN
-  UPDATE tblKennwort SET KWLFDNR = (SELECT IFNULL(MAX(KWLFDNR), 0) + 1 FROM tblKennwort) WHERE rowid = NEW.rowid; END;
+  INSERT INTO sqlite_sequence (name, seq) SELECT 'tblKennwort.KWLFDNR', 0 WHERE NOT EXISTS (SELECT 1 FROM sqlite_sequence WHERE name = 'tblKennwort.KWLFDNR');
+  UPDATE sqlite_sequence SET seq = MAX(seq, (SELECT IFNULL(MAX(KWLFDNR), 0) FROM tblKennwort)) + 1 WHERE name = 'tblKennwort.KWLFDNR';
+  UPDATE tblKennwort SET KWLFDNR = (SELECT seq FROM sqlite_sequence WHERE name = 'tblKennwort.KWLFDNR') WHERE rowid = NEW.rowid; END;
 
 CREATE TABLE tblParameter (
   PFMANR TEXT COLLATE NOCASE, PFSTORT TEXT COLLATE NOCASE, PFPENR INTEGER, PFSTDKAL INTEGER, PFBUNR INTEGER,
@@ -83,7 +86,9 @@ CREATE TABLE tblZeitmodell (
   ZMSCHICHT BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0, ZMKARMIN INTEGER,
   PRIMARY KEY (ZMMANR, ZMSTORT, ZMNR));
 CREATE TRIGGER tblZeitmodell_ZMLFDNR AFTER INSERT ON tblZeitmodell WHEN NEW.ZMLFDNR IS NULL BEGIN
-  UPDATE tblZeitmodell SET ZMLFDNR = (SELECT IFNULL(MAX(ZMLFDNR), 0) + 1 FROM tblZeitmodell) WHERE rowid = NEW.rowid; END;
+  INSERT INTO sqlite_sequence (name, seq) SELECT 'tblZeitmodell.ZMLFDNR', 0 WHERE NOT EXISTS (SELECT 1 FROM sqlite_sequence WHERE name = 'tblZeitmodell.ZMLFDNR');
+  UPDATE sqlite_sequence SET seq = MAX(seq, (SELECT IFNULL(MAX(ZMLFDNR), 0) FROM tblZeitmodell)) + 1 WHERE name = 'tblZeitmodell.ZMLFDNR';
+  UPDATE tblZeitmodell SET ZMLFDNR = (SELECT seq FROM sqlite_sequence WHERE name = 'tblZeitmodell.ZMLFDNR') WHERE rowid = NEW.rowid; END;
 
 CREATE TABLE tblZeitmodellTag (
   ZTZMLFD INTEGER, ZTTAG INTEGER, ZTAZ DOUBLE, ZTAANF INTEGER, ZTAEND INTEGER, ZTANF INTEGER, ZTEND INTEGER,
@@ -103,7 +108,9 @@ CREATE TABLE tblFeiertage (
   FTBEZ TEXT COLLATE NOCASE, FTANF INTEGER,
   PRIMARY KEY (FTMANR, FTSTORT, FTDATLNG));
 CREATE TRIGGER tblFeiertage_FTLFDNR AFTER INSERT ON tblFeiertage WHEN NEW.FTLFDNR IS NULL BEGIN
-  UPDATE tblFeiertage SET FTLFDNR = (SELECT IFNULL(MAX(FTLFDNR), 0) + 1 FROM tblFeiertage) WHERE rowid = NEW.rowid; END;
+  INSERT INTO sqlite_sequence (name, seq) SELECT 'tblFeiertage.FTLFDNR', 0 WHERE NOT EXISTS (SELECT 1 FROM sqlite_sequence WHERE name = 'tblFeiertage.FTLFDNR');
+  UPDATE sqlite_sequence SET seq = MAX(seq, (SELECT IFNULL(MAX(FTLFDNR), 0) FROM tblFeiertage)) + 1 WHERE name = 'tblFeiertage.FTLFDNR';
+  UPDATE tblFeiertage SET FTLFDNR = (SELECT seq FROM sqlite_sequence WHERE name = 'tblFeiertage.FTLFDNR') WHERE rowid = NEW.rowid; END;
 
 -- BKLFDNR is not a counter: frm30200 takes it from tblParameter.PFBUNR.
 CREATE TABLE tblBuchungenKopfdaten (
@@ -134,7 +141,9 @@ CREATE TABLE tblMonatsabschluss (
   MOURLTG DOUBLE, MOSOUTG DOUBLE, MOKRATG DOUBLE, MOKIKTG DOUBLE, MOFORTG DOUBLE,
   PRIMARY KEY (MOMANR, MOSTORT, MOPNNR, MOJAHR, MOMONAT));
 CREATE TRIGGER tblMonatsabschluss_MOLFDNR AFTER INSERT ON tblMonatsabschluss WHEN NEW.MOLFDNR IS NULL BEGIN
-  UPDATE tblMonatsabschluss SET MOLFDNR = (SELECT IFNULL(MAX(MOLFDNR), 0) + 1 FROM tblMonatsabschluss) WHERE rowid = NEW.rowid; END;
+  INSERT INTO sqlite_sequence (name, seq) SELECT 'tblMonatsabschluss.MOLFDNR', 0 WHERE NOT EXISTS (SELECT 1 FROM sqlite_sequence WHERE name = 'tblMonatsabschluss.MOLFDNR');
+  UPDATE sqlite_sequence SET seq = MAX(seq, (SELECT IFNULL(MAX(MOLFDNR), 0) FROM tblMonatsabschluss)) + 1 WHERE name = 'tblMonatsabschluss.MOLFDNR';
+  UPDATE tblMonatsabschluss SET MOLFDNR = (SELECT seq FROM sqlite_sequence WHERE name = 'tblMonatsabschluss.MOLFDNR') WHERE rowid = NEW.rowid; END;
 
 -- The code sets its own key (ACTYP, ACNAME, ACOBJEKT) after loading; the same key serves the command builder.
 CREATE TABLE tblAccessControl (
@@ -166,7 +175,9 @@ CREATE TABLE tblExportProfilKopf (
   XKJAMO BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0, XKTAG BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
   PRIMARY KEY (XKBEZ));
 CREATE TRIGGER tblExportProfilKopf_XKLFDNR AFTER INSERT ON tblExportProfilKopf WHEN NEW.XKLFDNR IS NULL BEGIN
-  UPDATE tblExportProfilKopf SET XKLFDNR = (SELECT IFNULL(MAX(XKLFDNR), 0) + 1 FROM tblExportProfilKopf) WHERE rowid = NEW.rowid; END;
+  INSERT INTO sqlite_sequence (name, seq) SELECT 'tblExportProfilKopf.XKLFDNR', 0 WHERE NOT EXISTS (SELECT 1 FROM sqlite_sequence WHERE name = 'tblExportProfilKopf.XKLFDNR');
+  UPDATE sqlite_sequence SET seq = MAX(seq, (SELECT IFNULL(MAX(XKLFDNR), 0) FROM tblExportProfilKopf)) + 1 WHERE name = 'tblExportProfilKopf.XKLFDNR';
+  UPDATE tblExportProfilKopf SET XKLFDNR = (SELECT seq FROM sqlite_sequence WHERE name = 'tblExportProfilKopf.XKLFDNR') WHERE rowid = NEW.rowid; END;
 
 CREATE TABLE tblExportProfilPos (
   XPLFDNR INTEGER PRIMARY KEY AUTOINCREMENT,

@@ -51,9 +51,11 @@ CREATE TABLE ttmpMonatsabschluss (
   MTGESAZ INTEGER, MTSTDAZ INTEGER, MTKTOAZ INTEGER,
   MTURLTG DOUBLE, MTSOUTG DOUBLE, MTKRATG DOUBLE, MTFORTG DOUBLE, MTKIKTG DOUBLE,
   PRIMARY KEY (MTMANR, MTSTORT, MTPNNR, MTJAHR, MTMONAT));
--- MTLFDNR: Access counter outside the key, read by tMT_FIND without a NULL check.
+-- MTLFDNR: Access counter outside the key, read by tMT_FIND without a NULL check; never handed out twice (sqlite_sequence).
 CREATE TRIGGER ttmpMonatsabschluss_MTLFDNR AFTER INSERT ON ttmpMonatsabschluss WHEN NEW.MTLFDNR IS NULL BEGIN
-  UPDATE ttmpMonatsabschluss SET MTLFDNR = (SELECT IFNULL(MAX(MTLFDNR), 0) + 1 FROM ttmpMonatsabschluss) WHERE rowid = NEW.rowid; END;
+  INSERT INTO sqlite_sequence (name, seq) SELECT 'ttmpMonatsabschluss.MTLFDNR', 0 WHERE NOT EXISTS (SELECT 1 FROM sqlite_sequence WHERE name = 'ttmpMonatsabschluss.MTLFDNR');
+  UPDATE sqlite_sequence SET seq = MAX(seq, (SELECT IFNULL(MAX(MTLFDNR), 0) FROM ttmpMonatsabschluss)) + 1 WHERE name = 'ttmpMonatsabschluss.MTLFDNR';
+  UPDATE ttmpMonatsabschluss SET MTLFDNR = (SELECT seq FROM sqlite_sequence WHERE name = 'ttmpMonatsabschluss.MTLFDNR') WHERE rowid = NEW.rowid; END;
 
 CREATE TABLE ttmpProtokollMonatsabschluss (
   PMLFDNR INTEGER PRIMARY KEY AUTOINCREMENT,

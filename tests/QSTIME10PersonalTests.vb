@@ -96,6 +96,21 @@ Public Class QSTIME10PersonalTests
         Assert.That(Meldung("Mindestens eine Personalnummer"), [Is].False, Alles())
         Assert.That(Lesen(strFIL, "SELECT ZMNR FROM tblZeitmodell").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))), [Is].EqualTo({"20"}))
         Assert.That(frm.dgv01.Rows.Count, [Is].EqualTo(1))
+
+        ' die höchste laufende Nummer eines gelöschten Modells (30, mit Tag) bekommt das nächste Modell (40) nicht
+        For Each strNR In {"30", "40"}
+            frm.BUTH06.PerformClick()
+            frm.txtZMNR.Text = strNR
+            frm.txtZMBEZ.Text = "Schicht " & strNR
+            frm.BUTH02.PerformClick()
+            If strNR = "40" Then Exit For
+            Lesen(strFIL, "INSERT INTO tblZeitmodellTag (ZTZMLFD, ZTTAG, ZTAZ) SELECT ZMLFDNR, 1, 8 FROM tblZeitmodell WHERE ZMNR = '30'")
+            Klicken(frm.dgv01, "30", "OnCellClick")
+            Antworten.Enqueue(DialogResult.Yes)
+            frm.BUTH03.PerformClick()
+        Next
+        Klicken(frm.dgv01, "40", "OnCellClick")
+        Assert.That(frm.txtHINWEIS.Text, [Is].EqualTo("bisher keine Details zum Zeitmodell erfasst!"), Alles())
     End Sub
 
     <Test>
@@ -245,17 +260,21 @@ Public Class QSTIME10PersonalTests
         Mitarbeiter("1002", "Weber", "Max")
         Lesen(strFIL, "UPDATE tblPersonal SET PNZKTO = -1, PNZKABDAT = ?, PNZKSALDO = 600, PNZKANF = 0, PNUEAUS01 = 1.5 WHERE PNNR = '1001'", Today.Year * 100 + 1)
         Lesen(strFIL, "UPDATE tblPersonal SET PNZKTO = 0, PNZKABDAT = 0, PNZKSALDO = 0 WHERE PNNR = '1002'")
-        For Each strNR In {"1001", "1001", "1002"}
+        Mitarbeiter("1003", "Krause", "Eva")
+        Lesen(strFIL, "UPDATE tblPersonal SET PNZKTO = -1, PNZKABDAT = ?, PNZKSALDO = -600, PNZKANF = 0 WHERE PNNR = '1003'", Today.Year * 100 + 1)
+        For Each strNR In {"1001", "1001", "1002", "1003"}
             cDB.tPNNR = strNR
             Menue().tsPERSONAL.PerformClick()
             Dim frm As frm20170_Personal = Application.OpenForms.OfType(Of frm20170_Personal).Single()
-            Assert.That({frm.txtNACH.Text, frm.txtZMNR.Text, frm.txtEIN1.Text}, [Is].EqualTo({If(strNR = "1001", "Bergmann", "Weber"), "1", "01.01.2020"}), Alles())
-            If strNR = "1001" Then Assert.That(frm.txtZKSALDO.Text, [Is].EqualTo("008:30"), "600 - 90 Minuten Auszahlung Januar")
+            Assert.That({frm.txtNACH.Text, frm.txtZMNR.Text, frm.txtEIN1.Text}, [Is].EqualTo({If(strNR = "1001", "Bergmann", If(strNR = "1002", "Weber", "Krause")), "1", "01.01.2020"}), Alles())
+            If strNR = "1001" Then Assert.That(frm.txtZKSALDO.Text, [Is].EqualTo(" 008:30"), "600 - 90 Minuten Auszahlung Januar")
+            If strNR = "1003" Then Assert.That(frm.txtZKSALDO.Text, [Is].EqualTo("-010:00"), "negativer Saldo")
             frm.BUTH02.PerformClick()
             frm.Close()
         Next
         Assert.That(Meldung("Fehler"), [Is].False, Alles())
         Assert.That(CInt(Wert("SELECT PNZKSALDO FROM tblPersonal WHERE PNNR = '1001'")), [Is].EqualTo(600))
+        Assert.That(CInt(Wert("SELECT PNZKSALDO FROM tblPersonal WHERE PNNR = '1003'")), [Is].EqualTo(-600))
         Assert.That(Lesen(strFIL, "SELECT PNAENDUSR FROM tblPersonal WHERE PNNR = '1002' AND PNAENDUSR = 'admin'").Rows.Count, [Is].EqualTo(1))
         Assert.That(Lesen(strFIL, "SELECT * FROM tblProtokollDSGVO WHERE PDFELD = 'Saldo Zeitkonto'").Rows.Count, [Is].EqualTo(0))
     End Sub
@@ -268,6 +287,7 @@ Public Class QSTIME10PersonalTests
         Lesen(strFIL, "INSERT INTO tblPersonalKalender (PKMANR, PKSTORT, PKPNNR, PKDATUM, PKTYP, PKBEMERK) VALUES ('1', '1', '1001', ?, 'K', 'Grippe')", Today.Year * 10000 + 305)
         Lesen(strFIL, "INSERT INTO tblUrlaubsantrag (UAMANR, UASTORT, UAPNNR, UAVONDAT, UABISDAT, UASTATUS) VALUES ('1', '1', '1001', ?, ?, 1)",
               $"{Today.Year}-08-10 00:00:00", $"{Today.Year}-08-11 00:00:00")
+        Lesen(strFIL, "UPDATE tblPersonal SET PNZKTO = -1, PNZKABDAT = ?, PNZKSALDO = 600, PNZKANF = 0 WHERE PNNR = '1001'", Today.Year * 100 + 1)
         cDB.tPNNR = "1001"
         Menue().tsPERSONAL.PerformClick()
         Dim frm As frm20170_Personal = Application.OpenForms.OfType(Of frm20170_Personal).Single()
@@ -312,6 +332,17 @@ Public Class QSTIME10PersonalTests
         frm.butUEBAUS.PerformClick()
         Assert.That(Lesen(strFIL, "SELECT PNNR, PNUEAUS03, PNUEAUS04 FROM tblPersonal WHERE PNUEAUS03 > 0").Rows.Cast(Of DataRow).
                     Select(Function(r) String.Join("|", r.ItemArray)), [Is].EqualTo({"1001|2,5|0"}), Alles())
+        ' die Maske hält danach, was gespeichert ist: der Saldo ohne die Auszahlung, beim zweiten Öffnen steht sie noch da
+        Assert.That(frm.txtZKSALDO.Text, [Is].EqualTo(" 007:30"), "600 - 150 Minuten Auszahlung März")
+        Dim strMAERZ As String = Nothing
+        ImFenster(Of frm20173_PersonalUebAuszahlung)(Function(u)
+                                                         strMAERZ = u.txt03.Text
+                                                         u.BUTH01.PerformClick()
+                                                         Return True
+                                                     End Function)
+        frm.butUEBAUS.PerformClick()
+        Assert.That(strMAERZ, [Is].EqualTo("2,5"))
+        Assert.That(Wert("SELECT PNUEAUS03 FROM tblPersonal WHERE PNNR = '1001'"), [Is].EqualTo(2.5), Alles())
     End Sub
 
     <Test>
@@ -323,11 +354,14 @@ Public Class QSTIME10PersonalTests
         For intTAG As Integer = 1 To 5
             Lesen(strFIL, "INSERT INTO tblZeitmodellTag (ZTZMLFD, ZTTAG, ZTAZ) VALUES (?, ?, 7.45)", lngZM, intTAG)
         Next
-        Lesen(strFIL, "INSERT INTO tblPersonal (PNMANR, PNSTORT, PNNR, PNAKTIV, PNNACH, PNZMNR) VALUES ('1', '1', '1001', -1, 'Bergmann', '7'), ('1', '1', '1002', -1, 'Weber', '')")
+        ' Mandant 2 hat ein Modell derselben Nummer mit einem Tag zu 8 Stunden
+        Lesen(strFIL, "INSERT INTO tblZeitmodell (ZMMANR, ZMSTORT, ZMNR, ZMBEZ) VALUES ('2', '1', '7', 'Aushilfe')")
+        Lesen(strFIL, "INSERT INTO tblZeitmodellTag (ZTZMLFD, ZTTAG, ZTAZ) SELECT ZMLFDNR, 1, 8 FROM tblZeitmodell WHERE ZMMANR = '2'")
+        Lesen(strFIL, "INSERT INTO tblPersonal (PNMANR, PNSTORT, PNNR, PNAKTIV, PNNACH, PNZMNR) VALUES ('1', '1', '1001', -1, 'Bergmann', '7'), ('1', '1', '1002', -1, 'Weber', ''), ('2', '1', '2001', -1, 'Linde', '7')")
         cDB.DB_CLOSE()
         Assert.That(cDB.DB_OPEN(), Alles())
         Assert.That(Lesen(strFIL, "SELECT PNNR, PNWOAZ FROM tblPersonal ORDER BY PNNR").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)),
-                    [Is].EqualTo({"1001|2325", "1002|0"}), Alles())
+                    [Is].EqualTo({"1001|2325", "1002|0", "2001|480"}), Alles())
     End Sub
 
     <Test>

@@ -198,6 +198,19 @@ Public Class QSTIME10StammdatenTests
         Assert.That(Meldungen.Count, [Is].EqualTo(1), Berichtet())
         Assert.That(Meldungen(0), Does.Contain("'Date'"))
         Assert.That(Werte("SELECT FTBEZ FROM tblFeiertage WHERE FTBEZ = 'Ohne Datum'"), [Is].Empty)
+        ' Hamburg hat den Reformationstag, Hessen Fronleichnam (2027: 31.10. und 27.05.)
+        For Each strLAND In {"HH|20271031 Reformationstag", "HE|20270527 Fronleichnam"}
+            Lesen(strFIL, "UPDATE tblStandort SET SOBULA = ?", strLAND.Split("|"c)(0))
+            Application.OpenForms.Cast(Of Form).ToList().ForEach(AddressOf Entsorgen)
+            QSTIME10NeuerProzess()
+            QSTIME10Anmelden("admin", "Start12")
+            Menue().tsFEIERTAGE.PerformClick()
+            frm = Offen(Of frm20130_Feiertage)()
+            frm.txtJAHR.Text = "2027"
+            JaImMeldungsfenster()
+            frm.BUTH05.PerformClick()
+            Assert.That(Werte("SELECT FTDATLNG || ' ' || FTBEZ FROM tblFeiertage WHERE FTDATLNG IN (20271031, 20270527)"), [Is].EqualTo({strLAND.Split("|"c)(1)}), Berichtet())
+        Next
     End Sub
 
     <Test>

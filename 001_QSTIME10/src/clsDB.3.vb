@@ -237,7 +237,7 @@ Partial Public Class clsDB
                 'Sollzeit neu berechnen und in Minuten umrechnen
                 Using conPN As New OleDbConnection(strPcCONFIL)
                     ' Only active employees (PNAKTIV True) are recalculated, in PNNR order.
-                    Dim strSQL As String = "SELECT PNID, PNNR, PNZMNR FROM tblPersonal "
+                    Dim strSQL As String = "SELECT PNID, PNMANR, PNSTORT, PNNR, PNZMNR FROM tblPersonal "
                     strSQL = strSQL & "WHERE (((tblPersonal.PNAKTIV)=True)) "
                     strSQL = strSQL & "ORDER BY tblPersonal.PNNR;"
                     Using conSQL As New OleDbCommand(strSQL, conPN)
@@ -245,19 +245,21 @@ Partial Public Class clsDB
                         Dim READER As OleDbDataReader = conSQL.ExecuteReader()
                         If READER.HasRows Then
                             ' For each employee, ZTAZ is summed over all days of the time model
-                            ' whose ZMNR equals the employee's PNZMNR. The sum is converted to
-                            ' minutes and written to PNWOAZ.
+                            ' whose ZMNR equals the employee's PNZMNR, of the employee's own client
+                            ' and site. The sum is converted to minutes and written to PNWOAZ.
                             Do While READER.Read()
                                 'SOLLZEIT in Minuten umrechnen
                                 Using conZMT As New OleDbConnection(strPcCONFIL)
                                     Dim strXSQL As String = "SELECT tblZeitmodellTag.ZTAZ "
                                     strXSQL = strXSQL & "From tblZeitmodell INNER JOIN tblZeitmodellTag ON tblZeitmodell.ZMLFDNR = tblZeitmodellTag.ZTZMLFD "
-                                    strXSQL = strXSQL & "WHERE (((tblZeitmodell.ZMNR)=?));"
+                                    strXSQL = strXSQL & "WHERE (((tblZeitmodell.ZMNR)=?) AND ((tblZeitmodell.ZMMANR)=?) AND ((tblZeitmodell.ZMSTORT)=?));"
                                     Using conXSQL As New OleDbCommand(strXSQL, conPN)
                                         ' OleDb binds parameters by position to the ?
-                                        ' placeholders, so the name "@p1" has no effect; the value
-                                        ' is the employee's PNZMNR as text.
+                                        ' placeholders, so the names have no effect; the values
+                                        ' are the employee's PNZMNR, PNMANR and PNSTORT as text.
                                         conXSQL.Parameters.AddWithValue("@p1", CStr(READER.Item("PNZMNR").ToString))
+                                        conXSQL.Parameters.AddWithValue("@p2", READER.Item("PNMANR").ToString)
+                                        conXSQL.Parameters.AddWithValue("@p3", READER.Item("PNSTORT").ToString)
                                         conZMT.Open()
                                         ' ZTAZ is hours.minutes (8.30 = 8:30): each day is turned
                                         ' into minutes before it is added, so minutes carry into

@@ -422,7 +422,7 @@ Public Class frm20130_Feiertage
                         Select Case strPcSTOBULA
                             ' Reformationstag is added for each listed state code on 31 October
                             ' (11031 → yyyy1031).
-                            Case "BB", "MV", "SN", "ST", "TH", "NI"
+                            Case "BB", "MV", "SN", "ST", "TH", "NI", "HB", "HH", "SH"
                                 cDB.drFT = cDB.dtFT.NewRow
                                 cDB.drFT.Item("FTMANR") = strPcMANR
                                 cDB.drFT.Item("FTSTORT") = strPcSTORT
@@ -549,7 +549,7 @@ Public Class frm20130_Feiertage
                         cDB.drFT.Item("FTDATUM") = CDate(Strings.Right(lngDATUM, 2) + "." + Mid(lngDATUM, 5, 2) + "." + Strings.Left(lngDATUM, 4))
                         cDB.dtFT.Rows.Add(cDB.drFT)
                         Select Case strPcSTOBULA
-                            Case "BW", "BY", "NW", "RP", "SL"
+                            Case "BW", "BY", "HE", "NW", "RP", "SL"
                                 ' Corpus Christi is Easter plus 60 days, 19 June 2025, and is
                                 ' added for these states only.
                                 datFROLN = DateAdd("d", 60, datOSTSO)

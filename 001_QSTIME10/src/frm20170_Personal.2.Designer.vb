@@ -1597,9 +1597,10 @@ Partial Class frm20170_Personal
         Me.txtZKSALDO.Font = New System.Drawing.Font("Trebuchet MS", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtZKSALDO.ForeColor = System.Drawing.Color.FromArgb(CType(CType(87, Byte), Integer), CType(CType(87, Byte), Integer), CType(CType(87, Byte), Integer))
         Me.txtZKSALDO.Location = New System.Drawing.Point(1094, 552)
-        Me.txtZKSALDO.Mask = "900:00"
+        Me.txtZKSALDO.Mask = "C000:00"
         Me.txtZKSALDO.Name = "txtZKSALDO"
         Me.txtZKSALDO.Size = New System.Drawing.Size(50, 23)
+        Me.txtZKSALDO.SkipLiterals = False
         Me.txtZKSALDO.TabIndex = 33
         Me.txtZKSALDO.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.txtZKSALDO.ValidatingType = GetType(Date)

@@ -110,8 +110,10 @@ Partial Public Class frm20170_Personal
 
 
     Private Sub butUEBAUS_Click(sender As Object, e As EventArgs) Handles butUEBAUS.Click
-        ' The dialog is modal, so this form waits until it is closed.
+        ' The dialog is modal, so this form waits until it is closed. It writes the payouts to
+        ' the database; the record and the balance shown are then read again from there.
         frm20173_PersonalUebAuszahlung.ShowDialog()
+        subPOSANZ()
 
     End Sub
 

@@ -265,7 +265,7 @@ Partial Public Class frm20170_Personal
                     Next
 
                     ' The balance is shown whether or not the time-account flag below is set.
-                    txtZKSALDO.Text = funMinutesToTime(intZKSALDO, 3)
+                    txtZKSALDO.Text = funMinutesToTime(intZKSALDO, 4)
                     intZKAUSZ = cDB.tPNZKSALDO - intZKSALDO
 
                     ' With the account switched off, txtZKABDAT and txtZKANF are not written and
