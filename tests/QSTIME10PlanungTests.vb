@@ -14,7 +14,7 @@ Public Class QSTIME10PlanungTests
     Public Sub Vorbereiten()
         strDIR = QSTIME10Neu()
         intRESP = 0
-        strPcABTL = "" ' wie in einem neuen Prozess
+        strPcABTL = CStr(StartwertQSTIME10("strPcABTL")) ' wie in einem neuen Prozess
         strFIL = Path.Combine(strDIR, "QTMFIL10.accdb")
         datMO = Today.AddDays(-((Today.DayOfWeek + 6) Mod 7))
         ' Abteilungen, Zeitmodell (Mo-Fr 8:00-16:30, Pause 12:00 30 Min.) und Personal, wie sie 20140/20160/20170 schreiben
@@ -176,6 +176,9 @@ Public Class QSTIME10PlanungTests
                 f.MonthCalendar1.SetDate(New Date(2027, 3, 17))
                 f.cbxVONUHR.Text = "25:00"
                 Verlassen(f.cbxVONUHR)
+                f.cbxVONUHR.Text = "09:00"
+                f.cbxBISUHR.Text = "17:75"
+                Verlassen(f.cbxBISUHR)
                 ' eine Schicht anlegen, dann ändern
                 f.cbxVONUHR.Text = "09:00"
                 f.cbxBISUHR.Text = "13:00"
@@ -202,7 +205,7 @@ Public Class QSTIME10PlanungTests
                 Return True
             End Function)
         frm.BUTH02.PerformClick()
-        Assert.That(Meldungen.First(), [Is].EqualTo("Falsches Zeitformat <Beginn Arbeitszeit>: 25:00"))
+        Assert.That(Meldungen.Take(2), [Is].EqualTo({"Falsches Zeitformat <Beginn Arbeitszeit>: 25:00", "Falsches Zeitformat <Ende Arbeitszeit>: 17:75"}))
         Assert.That(Meldung("Sollen folgende Daten eingetragen werden: Pers.-Nr. 1001, vom 01.03.2027 bis 31.03.2027, jeweils 08:00 bis 16:30"))
         Assert.That(Meldung("Soll das Einsatzdatum wirklich gelöscht werden?"))
         Assert.That(lstERG(0), Does.StartWith("1001     Anna Bergmann"))
@@ -216,7 +219,7 @@ Public Class QSTIME10PlanungTests
         Assert.That(Lesen(strFIL, "SELECT COUNT(*) FROM tblEinsatzplan WHERE EPPNNR = '1001' AND EPVON = 800 AND EPDATUM BETWEEN 20270301 AND 20270331").Rows(0)(0), [Is].EqualTo(22))
         Assert.That(Lesen(strFIL, "SELECT COUNT(*) FROM tblEinsatzplan WHERE EPDATUM = 20270303").Rows(0)(0), [Is].EqualTo(0))
         Warten(Function() False, 2)
-        Assert.That(Meldungen.Count, [Is].EqualTo(4), String.Join(" / ", Meldungen))
+        Assert.That(Meldungen.Count, [Is].EqualTo(5), String.Join(" / ", Meldungen))
         Assert.That(Fehler, [Is].Empty)
     End Sub
 
@@ -347,10 +350,12 @@ Public Class QSTIME10PlanungTests
         Assert.That(Meldung("Möchten Sie den Urlaubsantrag  genehmigen?"))
         Assert.That(Kalender(), [Is].EqualTo({"20270304 S Url.-Antrag 1", "20270305 K ", "20270309 H Url.-Antrag 1"}))
         Assert.That(String.Join(" ", Lesen(strFIL, "SELECT UASTATUS, UAURLTYP, UAGENDAT FROM tblUrlaubsantrag").Rows(0).ItemArray), [Is].EqualTo("3 2 " & Today.ToString()))
-        ' Urlaubsliste ab dem Antrag und zurück
+        ' Urlaubsliste ab dem Antrag und zurück: 80 Tage, 1002 nur am letzten (22.05.)
+        Lesen(strFIL, "INSERT INTO tblPersonalKalender (PKMANR, PKSTORT, PKPNNR, PKDATUM, PKTYP) VALUES ('1', '1', '1002', 20270522, 'U')")
         frm.BUTH03.PerformClick()
         Assert.That(frm.dgv01.Columns(5).HeaderText, [Is].EqualTo("04.03"))
         Assert.That(String.Join(" ", frm.dgv01(2, 0).Value, frm.dgv01(5, 0).Value, frm.dgv01(6, 0).Value, frm.dgv01(10, 0).Value), [Is].EqualTo("1001 S K H"))
+        Assert.That(frm.dgv01.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(2).Value & " " & r.Cells(84).Value), [Is].EqualTo({"1001 ", "1002 U"}))
         frm.BUTH03.PerformClick()
         Assert.That(frm.dgv01.Columns(13).HeaderText, [Is].EqualTo("Bemerkung"))
         ' ablehnen: der Kalender der Person im Zeitraum wird geleert; dann löschen
@@ -395,8 +400,7 @@ Public Class QSTIME10PlanungTests
             Select(Function(x) x.Left & "/" & x.Top & "/" & x.Height & "/" & x.BackColor.ToArgb()).OrderBy(Function(x) x).ToList()
         Assert.That(lstBALKEN, [Is].EqualTo({"152/332/60/-16776961", "170/832/80/-65536", "859/892/40/-16776961"}), String.Join(" ", lstBALKEN))
         ' eine Seite im Querformat
-        Assert.That(Drucken(frm.BUTH02, frm.PrintDocument1).Take(1), [Is].EqualTo({False}))
-        Assert.That(frm.PrintDocument1.DefaultPageSettings.Landscape)
+        Assert.That(Drucken(frm.BUTH02, frm.PrintDocument1).Take(1), [Is].EqualTo({"False quer"}))
         Assert.That(Fehler.Concat(Meldungen), [Is].Empty)
     End Sub
 
@@ -439,16 +443,16 @@ Public Class QSTIME10PlanungTests
     End Sub
     ''' <summary>
     ''' Druckt wie der Benutzer: im Druckdialog den Drucker bestätigen (der Testlauf richtet den CUPS-Drucker QST ein), die
-    ''' Vorschau schließen, sobald sie ihre Seiten erzeugt hat. Gibt je erzeugter Seite HasMorePages zurück.
+    ''' Vorschau schließen, sobald sie ihre Seiten erzeugt hat. Gibt je erzeugter Seite HasMorePages und die Lage zurück.
     ''' </summary>
-    Private Function Drucken(btn As Button, doc As Drawing.Printing.PrintDocument) As List(Of Boolean)
-        Dim lstSEITEN As New List(Of Boolean)
-        AddHandler doc.PrintPage, Sub(sender As Object, e As Drawing.Printing.PrintPageEventArgs) lstSEITEN.Add(e.HasMorePages)
+    Private Function Drucken(btn As Button, doc As Drawing.Printing.PrintDocument) As List(Of String)
+        Dim lstSEITEN As New List(Of String)
+        AddHandler doc.PrintPage, Sub(sender As Object, e As Drawing.Printing.PrintPageEventArgs) lstSEITEN.Add(e.HasMorePages & If(e.PageBounds.Width > e.PageBounds.Height, " quer", " hoch"))
         Using tim As New Timer With {.Interval = 200, .Enabled = True}
             AddHandler tim.Tick, Sub()
                                      For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible).ToList()
                                          If f.Text = "Print" AndAlso f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick()
-                                         If TypeOf f Is PrintPreviewDialog AndAlso lstSEITEN.Count > 0 AndAlso Not lstSEITEN.Last() Then f.Close()
+                                         If TypeOf f Is PrintPreviewDialog AndAlso lstSEITEN.Count > 0 AndAlso lstSEITEN.Last().StartsWith(False) Then f.Close()
                                      Next
                                  End Sub
             btn.PerformClick()
@@ -463,8 +467,8 @@ Public Class QSTIME10PlanungTests
         Schicht("1002", datMO.AddDays(5), 800, 1200)
         Dim frm As frm30110_PEP_Woche = Wochenplan()
         AbteilungWaehlen(frm.butABTL)
-        ' Mo-Fr auf der ersten, Sa/So auf der zweiten Seite
-        Assert.That(Drucken(frm.BUTH06, frm.PrintDocument1).Take(2), [Is].EqualTo({True, False}))
+        ' Mo-Fr auf der ersten, Sa/So auf der zweiten Seite, beide im Querformat
+        Assert.That(Drucken(frm.BUTH06, frm.PrintDocument1).Take(2), [Is].EqualTo({"True quer", "False quer"}))
         Assert.That(Fehler.Concat(Meldungen), [Is].Empty)
     End Sub
 End Class

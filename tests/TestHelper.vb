@@ -252,6 +252,23 @@ Public Module TestHelper
         Return Warten(Function() File.Exists(strANZEIGE) AndAlso File.ReadAllText(strANZEIGE).Contains(strZIEL), 10)
     End Function
 
+    ''' <summary>Der Wert eines Felds von QSTIME10.modDECLARATIVES, wie ihn ein neuer Prozess hat: in einer neuen AppDomain gelesen.</summary>
+    Public Function StartwertQSTIME10(strFELD As String) As Object
+        Dim dom As AppDomain = AppDomain.CreateDomain("Start", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Try
+            dom.SetData("FELD", strFELD)
+            dom.DoCallBack(AddressOf StartwertLesen)
+            Return dom.GetData("WERT")
+        Finally
+            AppDomain.Unload(dom)
+        End Try
+    End Function
+
+    Private Sub StartwertLesen()
+        Dim dom As AppDomain = AppDomain.CurrentDomain
+        dom.SetData("WERT", GetType(QSTIME10.modDECLARATIVES).GetField(CStr(dom.GetData("FELD"))).GetValue(Nothing))
+    End Sub
+
     Public Function Meldung(strTEIL As String) As Boolean
         Return Meldungen.Any(Function(m) m.Contains(strTEIL))
     End Function

@@ -133,6 +133,17 @@ Partial Public Class frm30110_PEP_Woche
 
 #Region "Drucken"
     ''' <summary>
+    ''' Mono lays each page out on the paper as it stands and leaves Landscape aside (Windows turns it):
+    ''' there the page of a landscape print is turned here, so that the preview and the page bounds
+    ''' come out landscape.
+    ''' </summary>
+    Private Sub PrintDocument1_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintDocument1.QueryPageSettings
+        If e.PageSettings.Landscape And Environment.OSVersion.Platform = PlatformID.Unix Then
+            e.PageSettings.PaperSize = New System.Drawing.Printing.PaperSize(e.PageSettings.PaperSize.PaperName, e.PageSettings.PaperSize.Height, e.PageSettings.PaperSize.Width)
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Draws one page per call. When intSEITE is 0 it draws page one (the grid with five columns,
     ''' the labels left of X 1078 and the lblT blocks left of X 1180), then sets intSEITE to 1 and
     ''' asks for another page. Otherwise it draws page two (the grid with two columns and the labels

@@ -373,10 +373,10 @@ Public Class frm30115_PEP_Woche_Verwalten
     End Sub
 
     Private Sub cbxBISUHR_LostFocus(sender As Object, e As EventArgs) Handles cbxBISUHR.LostFocus
-        ' Hours and minutes come from the first two and the last two characters. "24:00" fails the
-        ' hour test.
-        intST = Format(Microsoft.VisualBasic.Left(cbxBISUHR.Text, 2), "00")
-        intMI = Format(Microsoft.VisualBasic.Right(cbxBISUHR.Text, 2), "00")
+        ' Hours and minutes are the numbers in the first two and the last two characters. "24:00"
+        ' fails the hour test, "17:75" the minute test.
+        intST = Val(Microsoft.VisualBasic.Left(cbxBISUHR.Text, 2))
+        intMI = Val(Microsoft.VisualBasic.Right(cbxBISUHR.Text, 2))
         If intST > 23 Or intMI > 59 Then
             strPcERRMES = cbxBISUHR.Text
             If Not cMES.showMesForm(lngPcOBJNR, 5, "DE") Then

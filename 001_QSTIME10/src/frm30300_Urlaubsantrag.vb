@@ -950,10 +950,9 @@ Public Class frm30300_Urlaubsantrag
                                 intZTAG = DateDiff(DateInterval.Day, datVONDAT, datDATUM)
                                 intZTAG += 5 ' Beginnt bei Spalte 5 in dgv01
 
-                                ' Only offsets 0 to 75 are written, into columns 5 to 80. Rows
-                                ' from offsets 76 to 80, which the query still returns, are passed
-                                ' over.
-                                If intZTAG < 81 Then
+                                ' Offsets 0 to 79 are written, into the 80 day columns 5 to 84. A
+                                ' row at offset 80, which the query still returns, is passed over.
+                                If intZTAG < 85 Then
                                     ' Writes the calendar letter (U, S, Z, H and so on) into that
                                     ' day's column by index. This depends on dtUP having the four
                                     ' detail columns and one empty column before the day columns.

@@ -1,6 +1,17 @@
 Partial Public Class frm30400_Urlaubsverwaltung
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Mono lays each page out on the paper as it stands and leaves Landscape aside (Windows turns it):
+    ''' there the page of a landscape print is turned here, so that the preview and the page bounds
+    ''' come out landscape.
+    ''' </summary>
+    Private Sub PrintDocument1_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintDocument1.QueryPageSettings
+        If e.PageSettings.Landscape And Environment.OSVersion.Platform = PlatformID.Unix Then
+            e.PageSettings.PaperSize = New System.Drawing.Printing.PaperSize(e.PageSettings.PaperSize.PaperName, e.PageSettings.PaperSize.Height, e.PageSettings.PaperSize.Width)
+        End If
+    End Sub
+
     ' Diese Prozedur verwaltet den Ausdruck
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Draws the whole plan onto a single page because HasMorePages is never set. The grid has

@@ -678,9 +678,9 @@ Public Class frm40140_AnwesenheitForm
                                             With INSTMP
                                                 .Parameters.AddWithValue("@1", readA04.Item("BKPNNR").ToString)
                                                 .Parameters.AddWithValue("@2", strPNNAME)
-                                                ' The hint inserted here is whatever strBKHIN holds
-                                                ' at this point, so it can carry over from an
-                                                ' earlier row.
+                                                ' The person's first booking starts the hint as a
+                                                ' single space, as the update path's first slot does.
+                                                strBKHIN = " "
                                                 .Parameters.AddWithValue("@3", strBKHIN)
                                                 .Parameters.AddWithValue("@4", CInt(readA04.Item("BKDATUM")))
                                                 strDATUM = CInt(readA04.Item("BKDATUM")).ToString.Substring(6, 2) & "." & CInt(readA04.Item("BKDATUM")).ToString.Substring(4, 2) & "." & CInt(readA04.Item("BKDATUM")).ToString.Substring(0, 4)

@@ -460,11 +460,12 @@ Partial Public Class frm40400_Monatsabschluss
                         strWRITE = "[Stammdaten]"
                         sw.WriteLine(strWRITE)
 
-                        ' Loops over the employee rows that tPN_OPEN loads, writing one type 1
-                        ' line per employee. A type 2 line follows only when the employee has a
-                        ' first entry date.
+                        ' Loops over the employee rows that tPN_OPEN loads (the whole table), writing
+                        ' one type 1 line per employee of this client and site. A type 2 line follows
+                        ' only when the employee has a first entry date.
                         If .tPN_OPEN Then
                             For Each .drPN In .dtPN.Rows
+                                If .drPN("PNMANR").ToString <> strPcMANR Or .drPN("PNSTORT").ToString <> strPcSTORT Then Continue For
 
                                 strWRITE = "1;"
 
@@ -579,7 +580,7 @@ Partial Public Class frm40400_Monatsabschluss
                                     strWRITE += "'" & .drAMF("AMPNNR").ToString & "';"
 
                                     ' Abrechnungszeitraum 01.MM.JJJJ!!!
-                                    strWRITE += "01." & .drAMF("AMMONAT").ToString & "." & .drAMF("AMJAHR").ToString & ";"
+                                    strWRITE += "01." & Format(CInt(.drAMF("AMMONAT")), "00") & "." & .drAMF("AMJAHR").ToString & ";"
 
                                     ' Basis BS pnr
                                     strWRITE += "1;"
@@ -608,6 +609,7 @@ Partial Public Class frm40400_Monatsabschluss
                         ' URLAUBSANSPRUCH
                         If .tPN_OPEN Then
                             For Each .drPN In .dtPN.Rows
+                                If .drPN("PNMANR").ToString <> strPcMANR Or .drPN("PNSTORT").ToString <> strPcSTORT Then Continue For
 
                                 strWRITE = "4;"
 
@@ -642,7 +644,7 @@ Partial Public Class frm40400_Monatsabschluss
                                     strWRITE += "'" & .drAMF("AMPNNR").ToString & "';"
 
                                     ' Abrechnungszeitraum 01.MM.JJJJ!!!
-                                    strWRITE += "01." & .drAMF("AMMONAT").ToString & "." & .drAMF("AMJAHR").ToString & ";"
+                                    strWRITE += "01." & Format(CInt(.drAMF("AMMONAT")), "00") & "." & .drAMF("AMJAHR").ToString & ";"
 
                                     ' Urlaubstage
                                     strWRITE += .drAMF("AMMONURL").ToString & ";"

@@ -305,10 +305,9 @@ Public Class frm40500_Auftragszeiten
                                     intZEITVO = intZEITVO + 1440
                                 End If
                                 ' If no end of order work has been stored yet, the end of shift
-                                ' closes the open order span from strBUKEY(2). TimeSpan.Parse
-                                ' needs a start time there, otherwise it throws and the Catch
-                                ' below reports the error.
-                                If strZTO(2) = "" Then
+                                ' closes the open order span from strBUKEY(2). A day without an
+                                ' order start has no order minutes.
+                                If strZTO(2) = "" And strBUKEY(2) <> "" Then
                                     strZEIT = Format(CInt(.drBUKF.Item("BPZEIT")), "0000")
                                     strZTO(2) = Microsoft.VisualBasic.Left(strZEIT, 2) & ":" & Microsoft.VisualBasic.Right(strZEIT, 2)
                                     tempTSVO = TimeSpan.Parse(strBUKEY(2))

@@ -44,7 +44,7 @@ Module modDECLARATIVES
     Public strPcALTSTORT As String
     Public strPcSTOBEZ As String
     Public strPcSTOBULA As String
-    Public strPcABTL As String
+    Public strPcABTL As String = ""
     Public strPcVONABTL As String = ""
     Public strPcBISABTL As String = ""
     Public strPcLDKURZ As String
