@@ -73,7 +73,8 @@ Public Class QSTIME10StartTests
         Dim uhr As Stopwatch = Stopwatch.StartNew()
         Dim strAUS As String = StarteProzess(15, "QSTIME10")
         Assert.That(strAUS, Does.Contain("MELDUNG: Error OPEN_DB"))
-        Assert.That(uhr.Elapsed.TotalSeconds, [Is].GreaterThanOrEqualTo(15), "das Anmeldefenster bleibt offen")
+        ' WaitForExit kehrt unter Mono bis zu einigen Hundertstelsekunden vor der Frist zurück
+        Assert.That(uhr.Elapsed.TotalSeconds, [Is].GreaterThanOrEqualTo(14.5), "das Anmeldefenster bleibt offen")
     End Sub
 
     <Test>
