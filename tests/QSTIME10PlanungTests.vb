@@ -452,7 +452,7 @@ Public Class QSTIME10PlanungTests
             AddHandler tim.Tick, Sub()
                                      For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible).ToList()
                                          If f.Text = "Print" AndAlso f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick()
-                                         If TypeOf f Is PrintPreviewDialog AndAlso lstSEITEN.Count > 0 AndAlso lstSEITEN.Last().StartsWith(False) Then f.Close()
+                                         If TypeOf f Is PrintPreviewDialog AndAlso lstSEITEN.Count > 0 AndAlso lstSEITEN.Last().StartsWith("False") Then f.Close()
                                      Next
                                  End Sub
             btn.PerformClick()
