@@ -246,10 +246,8 @@ Public Class frm20107_Kennwörter
             strPcERRMES = ex.Message + vbLf + _
                         "Reason: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50) + vbLf + _
                         "Source: " & ex.Source
-            If Not cMES.showMesForm(lngPcOBJNR, 3, "DE") Then
-                strPcERRTXT = "Fehler beim Speichern Auftrag: " + strPcERRMES
-                MessageBox.Show(strPcERRMES, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Hand)
-            End If
+            strPcERRTXT = "Fehler beim Speichern Auftrag: " + strPcERRMES
+            MessageBox.Show(strPcERRMES, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Exit Sub
         End Try
     End Sub
