@@ -98,16 +98,17 @@ Partial Public Class frm10200_Auswahl
             End If
 
             cDB.tUA2_CLOSE_SQL()
-            ' Re-arming happens only on the success path, so if an exception is caught the timer
-            ' stays disabled.
-            timURLAUB.Interval = 300000 ' 5 Minuten
-            timURLAUB.Enabled = True
         Catch ex As Exception
             ' Only the last 100 characters of the stack trace are kept as the location.
             strPcERRTXT = "Fehler bei Prüfung Urlaubsantrag: " & ex.Message & " / Ort: " & Microsoft.VisualBasic.Right(ex.StackTrace, 100)
 
             MessageBox.Show(strPcERRTXT)
 
+        Finally
+            frm1.Dispose()
+            ' Re-arming happens on every path, so the timer runs again even after an exception.
+            timURLAUB.Interval = 300000 ' 5 Minuten
+            timURLAUB.Enabled = True
         End Try
     End Sub
     '---------------------------------------------------------------
