@@ -211,7 +211,7 @@ Partial Public Class clsDB
             Else
                 ' On a miss the buffer is reset to blank-record defaults, with tPNAKTIV set to
                 ' True. tPNNR is cleared, so the number just searched for is lost. tPNID, tPNMANR,
-                ' tPNSTORT, tPNHAUSNR, tPNFAMSTA, tPNMMAZ, tPNARBTAG, tPNWOAZ, tPNZWURL,
+                ' tPNSTORT, tPNFAMSTA, tPNMMAZ, tPNARBTAG, tPNWOAZ, tPNZWURL,
                 ' tPNRESTURL, tPNVERFURL and tPNFONT are not reset and keep the values from the
                 ' previous call.
                 tPNNR = ""
@@ -222,6 +222,7 @@ Partial Public Class clsDB
                 tPNVOR = ""
                 tPNZUSATZ = ""
                 tPNSTRASSE = ""
+                tPNHAUSNR = ""
                 tPNPLZ = ""
                 tPNORT = ""
                 tPNLAND = ""
