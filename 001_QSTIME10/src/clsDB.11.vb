@@ -71,6 +71,7 @@ Partial Public Class clsDB
             ' shorter. The message is kept in strPcERRMES, shown in a dialog, and the function
             ' returns False instead of rethrowing.
             strPcERRMES = "Error tblPersonalKalender_FIND: " & ex.Message & Chr(10) & "Reason: " & Right(ex.StackTrace, 51) & Chr(10) & "Source: " & Right(ex.StackTrace, 50)
+            conFIL.Close()
             MessageBox.Show(strPcERRMES, "QUISY Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             tPK_FIND = False
         End Try
