@@ -71,7 +71,7 @@ Partial Public Class clsDB
                 ' Restricts rows to the department in strPcABTL. Each single quote is doubled so
                 ' the value stays one SQL string literal: A'1 becomes 'A''1'.
                 .CommandText = "SELECT * FROM ttmpUrlaubsplanung WHERE UPABTLNR = '" & Replace(strPcABTL, "'", "''") & "'"
-                .CommandType = CommandType.TableDirect
+                .CommandType = CommandType.Text
             End With
 
             With daUP
