@@ -463,23 +463,26 @@ Partial Public Class clsDB
                 If cmd.Connection.State = ConnectionState.Closed Then
                     cmd.Connection.Open()
                 End If
-                Using dr As OleDbDataReader = cmd.ExecuteReader
-                    If dr.HasRows = True Then
-                        ' If several rows match, each one overwrites the fields, so the last row
-                        ' read wins.
-                        Do While dr.Read
-                            If dr IsNot Nothing Then
-                                ' CStr throws on a null BLBEZ, so the catch shows an error and
-                                ' returns False.
-                                tBLKURZ = CStr(dr("BLKURZ"))
-                                tBLBEZ = CStr(dr("BLBEZ"))
-                            End If
-                        Loop
-                    End If
-                End Using
-                ' If the reader throws, this Close is skipped and the connection can stay open
-                ' after the message box.
-                cmd.Connection.Close()
+                Try
+                    Using dr As OleDbDataReader = cmd.ExecuteReader
+                        If dr.HasRows = True Then
+                            ' If several rows match, each one overwrites the fields, so the last row
+                            ' read wins.
+                            Do While dr.Read
+                                If dr IsNot Nothing Then
+                                    ' CStr throws on a null BLBEZ, so the catch shows an error and
+                                    ' returns False.
+                                    tBLKURZ = CStr(dr("BLKURZ"))
+                                    tBLBEZ = CStr(dr("BLBEZ"))
+                                End If
+                            Loop
+                        End If
+                    End Using
+                Finally
+                    ' This Close also runs when the reader throws, so the connection is closed
+                    ' before the message box.
+                    cmd.Connection.Close()
+                End Try
             End Using
             Return True
         Catch ex As Exception
