@@ -83,10 +83,10 @@ Partial Public Class clsDB
                 Else
                     tBUKKERNEND = CInt(drBUK("BKKERNEND"))
                 End If
-                If drBUK("BKZEND") Is System.DBNull.Value Then
+                If drBUK("BKZAEND") Is System.DBNull.Value Then
                     tBUKZAEND = 0
                 Else
-                    tBUKZAEND = CInt(drBUK("BKZEND"))
+                    tBUKZAEND = CInt(drBUK("BKZAEND"))
                 End If
 
                 If drBUK("BKSANF") Is System.DBNull.Value Then
@@ -404,6 +404,8 @@ Partial Public Class clsDB
 
             Exit Do
         Loop
+        MsgReader.Close()
+        OleDbMsgCmd.Dispose()
         tMESFIND = True
     End Function
 
@@ -465,6 +467,8 @@ Partial Public Class clsDB
                 strPcERRMES = "Error EXECUTE QTMFIL10: " & ex.Message & vbLf & "Reason: " & Microsoft.VisualBasic.Right(ex.StackTrace, 51) & vbLf & "Source: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50)
                 MessageBox.Show(strPcERRMES, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 tFIL_EXECUTE = False
+                cm0.Connection.Close()
+                Exit Function
             End Try
             tFIL_EXECUTE = True
         Catch ex As Exception
