@@ -244,6 +244,7 @@ Partial Public Class clsDB
                 tMTFORTG = CType(drMT.Item("MTFORTG"), Double)
                 tMTKIKTG = CType(drMT.Item("MTKIKTG"), Double)
             Else
+                tMTLFDNR = 0
                 tMTNAME = ""
                 tMTABTL = ""
                 tMTABTLTX = ""
