@@ -256,9 +256,10 @@ Partial Public Class clsDB
         Try
             'TABLE FELDER MANR STORT QUERY
             tSOBEZ = ""
+            tSOBULA = ""
             ' tSONR is passed as a single value rather than an array, which Find accepts for a
-            ' one-column key. tSOBEZ was emptied just before, so on a miss it stays "" while
-            ' tSOBULA keeps whatever it held from an earlier call.
+            ' one-column key. tSOBEZ and tSOBULA were emptied just before, so on a miss both
+            ' stay "".
             drSO = dtSO.Rows.Find(tSONR)
             'VIEW: in dtSO ? 
             If Not drSO Is Nothing Then
