@@ -583,11 +583,26 @@ Partial Public Class clsDB
                 End If
 
             Else
-                ' When no row matches, only the fields listed here are reset. tPFINTVAL,
-                ' tPFLIZENZ, tPFEMEIG, the PFFREI fields, tPFSTDARBTAG, tPFSFTP, tPFFTPFPT,
-                ' tPFBUNR, tPFPNTRANS and tPFAUTRANS keep whatever a previous call left in them.
+                ' When no row matches, every field but tPFLIZENZ is reset to the same default used
+                ' for a NULL column, so nothing else is kept from a previous call.
                 tPFPENR = 0
                 tPFSTDKAL = 0
+                tPFINTVAL = 1
+                tPFEMEIG = ""
+                tPFFREIMO = False
+                tPFFREIDI = False
+                tPFFREIMI = False
+                tPFFREIDO = False
+                tPFFREIFR = False
+                tPFFREISA = False
+                tPFFREISO = False
+                tPFFREIFT = False
+                tPFSTDARBTAG = 5
+                tPFSFTP = False
+                tPFFTPFPT = ""
+                tPFBUNR = 1
+                tPFPNTRANS = 0
+                tPFAUTRANS = 0
                 '-------------------------------------------------------
                 tPFSMTP = ""
                 tPFEMUSR = ""
