@@ -33,7 +33,7 @@ Partial Public Class frm10200_Auswahl
             ' Weeks start on Monday, and week 1 is the first week with at least four days in the
             ' new year, as ISO 8601 counts them. So 1 January on a Friday still belongs to the
             ' last week of the previous year.
-            Dim intKW As Integer = DatePart(DateInterval.WeekOfYear, Now, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
+            Dim intKW As Integer = DatePart(DateInterval.WeekOfYear, Now.AddDays(4 - Weekday(Now, FirstDayOfWeek.Monday)), FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
 
             ' The shared strPcERRTXT is reused to build the caption: the long date in the current
             ' culture, the calendar week and the assembly version. Any earlier error text held in
@@ -628,9 +628,9 @@ Partial Public Class frm10200_Auswahl
                 End If
             End If
         End With
-        frm30200_PEP_Stempeluhr.ShowDialog()
         frm30200_PEP_Stempeluhr.WindowState = FormWindowState.Normal
         frm30200_PEP_Stempeluhr.StartPosition = FormStartPosition.CenterScreen
+        frm30200_PEP_Stempeluhr.ShowDialog()
     End Sub
 
     ''' <summary>
@@ -651,9 +651,9 @@ Partial Public Class frm10200_Auswahl
                 End If
             End If
         End With
-        frm40400_Monatsabschluss.ShowDialog()
         frm40400_Monatsabschluss.WindowState = FormWindowState.Normal
         frm40400_Monatsabschluss.StartPosition = FormStartPosition.CenterScreen
+        frm40400_Monatsabschluss.ShowDialog()
     End Sub
 
     ''' <summary>
@@ -716,9 +716,9 @@ Partial Public Class frm10200_Auswahl
                 End If
             End If
         End With
-        frm40500_Auftragszeiten.ShowDialog()
         frm40500_Auftragszeiten.WindowState = FormWindowState.Normal
         frm40500_Auftragszeiten.StartPosition = FormStartPosition.CenterScreen
+        frm40500_Auftragszeiten.ShowDialog()
 
     End Sub
 
@@ -746,7 +746,7 @@ Partial Public Class frm10200_Auswahl
         PLSDTX.Visible = False
         Panel1.Visible = True
         BUTH02.ForeColor = Color.White
-        BUTH01.ForeColor = Color.FromArgb(RGB(255, 255, 255))
+        BUTH01.ForeColor = Color.White
     End Sub
     ''' <summary>
     ''' This closes the planning strip and its text panel, brings the main strip back and resets the
@@ -756,7 +756,7 @@ Partial Public Class frm10200_Auswahl
         PLPLAUS.Visible = False
         Panel1.Visible = True
         BUTH03.ForeColor = Color.White
-        BUTH01.ForeColor = Color.FromArgb(RGB(255, 255, 255))
+        BUTH01.ForeColor = Color.White
         PLPLTX.Visible = False
     End Sub
 
@@ -773,7 +773,7 @@ Partial Public Class frm10200_Auswahl
         PLAWAUS.Visible = False
         Panel1.Visible = True
         BUTH04.ForeColor = Color.White
-        BUTH01.ForeColor = Color.FromArgb(RGB(255, 255, 255))
+        BUTH01.ForeColor = Color.White
         PLAWTX.Visible = False
     End Sub
 
@@ -873,7 +873,7 @@ Partial Public Class frm10200_Auswahl
         ' The personnel form opens directly only when tPNNR holds a non-empty value. Otherwise the
         ' search form opens, with strPcWOHER set to "PERSONAL" first, so the search knows which
         ' caller it serves.
-        If Not cDB.tPNNR Is System.DBNull.Value And cDB.tPNNR <> "" Then
+        If Not cDB.tPNNR Is System.DBNull.Value AndAlso cDB.tPNNR <> "" Then
             frm20170_Personal.Show()
             frm20170_Personal.WindowState = FormWindowState.Maximized
 
