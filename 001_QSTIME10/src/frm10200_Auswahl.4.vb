@@ -23,6 +23,7 @@ Partial Public Class frm10200_Auswahl
         PLSDAUS.Visible = False
         PLSDAUS2.Visible = False
         PLSDAUS3.Visible = False
+        PLSDAUS4.Visible = False
         PLSDTX.Visible = False
         PLAWAUS.Visible = False
         PLPLAUS.Visible = False
@@ -347,11 +348,10 @@ Partial Public Class frm10200_Auswahl
             End If
         End If
         ' ShowDialog is modal and returns only after the dialog closes, so this handler waits
-        ' there. The WindowState and StartPosition lines below run after closing and act on that
-        ' instance's next showing.
-        frm40200_AnwesenheitMonat.ShowDialog()
+        ' there. The WindowState and StartPosition lines before it apply to this showing.
         frm40200_AnwesenheitMonat.WindowState = FormWindowState.Normal
         frm40200_AnwesenheitMonat.StartPosition = FormStartPosition.CenterScreen
+        frm40200_AnwesenheitMonat.ShowDialog()
     End Sub
 #End Region
 
@@ -392,11 +392,11 @@ Partial Public Class frm10200_Auswahl
                 Exit Sub
             End If
         End If
-        ' Modal as with the monthly attendance form, so the two property assignments below run
-        ' only once the dialog has closed.
-        frm40140_AnwesenheitForm.ShowDialog()
+        ' Modal as with the monthly attendance form, so the two property assignments run
+        ' before the dialog is shown.
         frm40140_AnwesenheitForm.WindowState = FormWindowState.Maximized
         frm40140_AnwesenheitForm.StartPosition = FormStartPosition.CenterScreen
+        frm40140_AnwesenheitForm.ShowDialog()
     End Sub
 #End Region
 
@@ -516,9 +516,9 @@ Partial Public Class frm10200_Auswahl
             End If
         End If
         ' When cDB.tPNNR holds a value that is neither DBNull nor empty, the staff form opens
-        ' straight away; otherwise the search form opens instead. VB's And evaluates both
-        ' comparisons in every case.
-        If cDB.tPNNR IsNot DBNull.Value And cDB.tPNNR <> "" Then
+        ' straight away; otherwise the search form opens instead. AndAlso skips the second
+        ' comparison when the first one is False.
+        If cDB.tPNNR IsNot DBNull.Value AndAlso cDB.tPNNR <> "" Then
             frm20170_Personal.Show()
             frm20170_Personal.WindowState = FormWindowState.Maximized
         Else
@@ -550,9 +550,9 @@ Partial Public Class frm10200_Auswahl
                 Exit Sub
             End If
         End If
-        frm40140_AnwesenheitForm.ShowDialog()
         frm40140_AnwesenheitForm.WindowState = FormWindowState.Maximized
         frm40140_AnwesenheitForm.StartPosition = FormStartPosition.CenterScreen
+        frm40140_AnwesenheitForm.ShowDialog()
     End Sub
 #End Region
 
@@ -572,9 +572,9 @@ Partial Public Class frm10200_Auswahl
                 Exit Sub
             End If
         End If
-        frm40200_AnwesenheitMonat.ShowDialog()
         frm40200_AnwesenheitMonat.WindowState = FormWindowState.Normal
         frm40200_AnwesenheitMonat.StartPosition = FormStartPosition.CenterScreen
+        frm40200_AnwesenheitMonat.ShowDialog()
 
     End Sub
 #End Region
