@@ -171,6 +171,7 @@ Public Class frm20140_Abteilungen
                                 strPcERRTXT = "Keine Berechtigung zum Anlegen!"
                                 MessageBox.Show(strPcERRTXT)
                             End If
+                            cDB.tAB_CLOSE()
                             Exit Sub
                         End If
                         cDB.drAB = cDB.dtAB.NewRow()
@@ -187,6 +188,7 @@ Public Class frm20140_Abteilungen
                                 strPcERRTXT = "Keine Berechtigung zum Ändern!"
                                 MessageBox.Show(strPcERRTXT)
                             End If
+                            cDB.tAB_CLOSE()
                             Exit Sub
                         End If
                         cDB.drAB.Item("ABNR") = txtABNR.Text
@@ -281,7 +283,7 @@ Public Class frm20140_Abteilungen
                 If cDB.tAB_FIND() = True Then
                     ' Delete only marks the row. The record is removed from the database when
                     ' tAB_UPDATE succeeds.
-                    If cDB.drAB Is Nothing Then Exit Sub
+                    If cDB.drAB Is Nothing Then cDB.tAB_CLOSE() : Exit Sub
                     cDB.drAB.Delete()
                 End If
                 strPcERRTXT = "Die Abteilung " & " " & txtABNR.Text & " " & " wurde gelöscht!"
