@@ -8,8 +8,8 @@ Partial Public Class frm20162_ZeitmodellWochen
     ''' the shared cDB object, looks the row up, checks the create or change right, fills the row,
     ''' and calls tZT_UPDATE before moving to the next day, so each day is written on its own. Any
     ''' stop part-way through, whether a denied right, a failed lookup or an exception, keeps the
-    ''' days already updated and skips the closing steps at the end. Only a run through all seven
-    ''' days clears bolPc20162, shows LBL99, starts Timer1 and closes the table.
+    ''' days already updated and closes the table. Only a run through all seven days clears
+    ''' bolPc20162, shows LBL99 and starts Timer1.
     ''' </summary>
     Private Sub subSAVE()
 
@@ -46,8 +46,9 @@ Partial Public Class frm20162_ZeitmodellWochen
                                     strPcERRTXT = "Keine Berechtigung zum Anlegen!"
                                     MessageBox.Show(strPcERRTXT)
                                 End If
-                                ' Leaving here skips tZT_CLOSE and the disposal at the end, and
-                                ' bolPc20162 keeps its current value.
+                                ' Before leaving, the table is closed, and bolPc20162 keeps its
+                                ' current value.
+                                cDB.tZT_CLOSE()
                                 Exit Sub
                             End If
                             ' The new row is added to dtZT straight away with zero window and
@@ -77,8 +78,8 @@ Partial Public Class frm20162_ZeitmodellWochen
                                     strPcERRTXT = "Keine Berechtigung zum Ändern!"
                                     MessageBox.Show(strPcERRTXT)
                                 End If
-                                ' As with the create check, this exit skips closing and disposing
-                                ' the table.
+                                ' As with the create check, the table is closed before leaving.
+                                cDB.tZT_CLOSE()
                                 Exit Sub
                             End If
                         End If
@@ -423,9 +424,10 @@ Partial Public Class frm20162_ZeitmodellWochen
                         ' failed lookup or exception leaves this day as written.
                         cDB.tZT_UPDATE()
                     Else
-                        ' A failed lookup releases the command, adapter and table, then leaves
-                        ' without calling tZT_CLOSE, without clearing bolPc20162 and without any
+                        ' A failed lookup closes the table and releases the command, adapter and
+                        ' table, then leaves without clearing bolPc20162 and without any
                         ' message.
+                        cDB.tZT_CLOSE()
                         cDB.cmZT.Dispose()
                         cDB.daZT.Dispose()
                         cDB.dtZT.Clear()
@@ -455,14 +457,16 @@ Partial Public Class frm20162_ZeitmodellWochen
             End If
 
         Catch ex As Exception
+            ' The table is closed before the message is shown.
+            cDB.tZT_CLOSE()
             ' Microsoft.VisualBasic.Right keeps only the last 50 characters of the stack trace, so
             ' a long trace is cut from the front.
-            strPcERRMES = ex.Message & vbLf & "Reason: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50) & vbLf & "Source: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50)
+            strPcERRMES = ex.Message & vbLf & "Reason: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50) & vbLf & "Source: " & ex.Source
             ' As with the permission messages, the error box is a fallback shown only when
             ' showMesForm, called here with lngPcOBJNR, returns False.
             If cMES.showMesForm(lngPcOBJNR, 2, "DE") = False Then
                 strPcERRTXT = "Fehler beim Speichern Wochenmodell: " & strPcERRMES
-                MessageBox.Show(strPcERRMES, "QUISY Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(strPcERRTXT, "QUISY Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End Try
 
