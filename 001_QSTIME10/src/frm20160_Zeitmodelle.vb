@@ -472,18 +472,18 @@ Public Class frm20160_Zeitmodelle
             cDB.tZMNR = txtZMNR.Text
 
             If cDB.tZM_OPEN() Then
-                If cDB.tZM_FIND() Then
+                If cDB.tZM_FIND() AndAlso cDB.drZM IsNot Nothing Then
                     ' Delete only marks the row. The removal is written to the database by
                     ' tZM_UPDATE.
                     cDB.drZM.Delete()
-                End If
-                strPcERRTXT = "Das Zeitmodell  " & txtZMNR.Text & "  wurde gelöscht!"
-                If cDB.tZM_UPDATE() Then
-                    ' The log entry is written only after the update succeeds. The deleted label
-                    ' shows only if logging succeeds too.
-                    If cMES.funPROTOKOLL(strPcERRTXT) Then
-                        lbl98.Visible = True
-                        Timer1.Enabled = True
+                    strPcERRTXT = "Das Zeitmodell  " & txtZMNR.Text & "  wurde gelöscht!"
+                    If cDB.tZM_UPDATE() Then
+                        ' The log entry is written only after the update succeeds. The deleted label
+                        ' shows only if logging succeeds too.
+                        If cMES.funPROTOKOLL(strPcERRTXT) Then
+                            lbl98.Visible = True
+                            Timer1.Enabled = True
+                        End If
                     End If
                 End If
                 cDB.tZM_CLOSE()
