@@ -64,6 +64,7 @@ Partial Public Class frm20162_ZeitmodellWochen
             ' The close and dispose steps below are skipped as well, because they live inside this
             ' block.
             If cDB.tZT_OPEN = True Then
+              Try
                 txtBEZ.Text = cDB.tZMBEZ
                 txtKURZ.Text = cDB.tZMKURZ
 
@@ -221,17 +222,20 @@ Partial Public Class frm20162_ZeitmodellWochen
                     ' ending the loop. Day 7 is the last pass.
                     intTAG += 1
                 Loop
-                ' The reader is closed once, after all seven lookups. Then its command, adapter
-                ' and table are released so the next opening starts without old rows.
+                ' The reader is closed once, after the lookups end, even when one of them fails.
+                ' Then its command, adapter and table are released so the next opening starts
+                ' without old rows.
+              Finally
                 cDB.tZT_CLOSE()
 
                 cDB.cmZT.Dispose() : cDB.daZT.Dispose() : cDB.dtZT.Clear() : cDB.dtZT.Dispose()
+              End Try
             End If
 
         Catch ex As Exception
             ' VB.Right keeps only the last 50 characters of the stack trace, or the whole trace if
             ' it is shorter. For example, a 300-character trace is cut to its final 50 characters.
-            strPcERRMES = ex.Message & vbLf & "Reason: " & VB.Right(ex.StackTrace, 50) & vbLf & "Source: " & VB.Right(ex.StackTrace, 50)
+            strPcERRMES = ex.Message & vbLf & "Reason: " & VB.Right(ex.StackTrace, 50) & vbLf & "Source: " & ex.Source
             ' showMesForm is tried first with object number 20162, type 1 and language "DE". The
             ' fallback below runs only when it returns False.
             If cMES.showMesForm(lngPcOBJNR, 1, "DE") = False Then
