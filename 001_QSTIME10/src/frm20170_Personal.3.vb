@@ -206,7 +206,7 @@ Partial Public Class frm20170_Personal
                     End If
                     ' CObj boxes both branches so the If operator yields Object; the column
                     ' receives either the minutes or 0.
-                    modDECLARATIVES.cDB.drPN("PNWOAZ") = If(txtWOAZ.Text IsNot DBNull.Value And txtURLTAGE.Text <> "", CObj(intMinuten), CObj(0))
+                    modDECLARATIVES.cDB.drPN("PNWOAZ") = If(txtWOAZ.Text IsNot DBNull.Value And txtWOAZ.Text <> "", CObj(intMinuten), CObj(0))
 
                     ' intMinuten is reused for the second time value, so it must be recomputed
                     ' before the comparison below.
@@ -376,8 +376,7 @@ Partial Public Class frm20170_Personal
                     lbl99.Visible = True
                     Timer1.Enabled = True
                 End If
-                modDECLARATIVES.cDB.tPN_CLOSE()
-                ' bolAEND is cleared after closing whether or not tPN_UPDATE succeeded, so the
+                ' bolAEND is cleared whether or not tPN_UPDATE succeeded, so the
                 ' form then counts as unchanged.
                 bolAEND = False
                 ' Focus returns to the employee number so the next record can be entered.
@@ -385,13 +384,15 @@ Partial Public Class frm20170_Personal
             Catch ex As Exception
                 ' The error text combines the exception message with the last 50 characters of
                 ' its stack trace.
-                modDECLARATIVES.strPcERRMES = ex.Message & vbLf & "Reason: " & Strings.Right(ex.StackTrace, 50) & vbLf & "Source: " & Strings.Right(ex.StackTrace, 50)
+                modDECLARATIVES.strPcERRMES = ex.Message & vbLf & "Reason: " & Strings.Right(ex.StackTrace, 50) & vbLf & "Source: " & ex.Source
                 ' showMesForm is tried first with the module object number lngPcOBJNR; the
                 ' MessageBox only appears when it returns False.
                 If Not modDECLARATIVES.cMES.showMesForm(modDECLARATIVES.lngPcOBJNR, 4, "DE") Then
                     modDECLARATIVES.strPcERRTXT = "Fehler beim Speichern Personaldaten: " & modDECLARATIVES.strPcERRMES
-                    MessageBox.Show(modDECLARATIVES.strPcERRMES, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                    MessageBox.Show(modDECLARATIVES.strPcERRTXT, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 End If
+            Finally
+                modDECLARATIVES.cDB.tPN_CLOSE()
             End Try
         End If
     End Sub
