@@ -75,7 +75,7 @@ Partial Public Class frm20170_Personal
                     ' the cDB fields are zeroed below. Zeroing first would log 0 as the old value.
                     cDB.funPROT_DSGVO(0, "Zeitkonto führen?", "Ja", "Nein", "Änderung Stammdaten")
                     cDB.funPROT_DSGVO(0, "Saldo Zeitkonto", cDB.tPNZKSALDO.ToString, "0", "Änderung Stammdaten")
-                    cDB.funPROT_DSGVO(0, "Saldo Zeitkonto", cDB.tPNZKSALDO.ToString, "0", "Änderung Stammdaten")
+                    cDB.funPROT_DSGVO(0, "Zeitkonto saldieren ab TT.MM.JJJJ", cDB.tPNZKABDAT.ToString, "0", "Änderung Stammdaten")
                     cDB.funPROT_DSGVO(0, "Anfangswert Zeitkonto", cDB.tPNZKANF.ToString, "0", "Änderung Stammdaten")
                     cDB.tPNZKABDAT = 0
                     cDB.tPNZKSALDO = 0
