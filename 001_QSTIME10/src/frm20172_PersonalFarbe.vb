@@ -36,9 +36,11 @@ Public Class frm20172_PersonalFarbe
                         dgv01.Rows(intC).Cells(3).Style.BackColor = Color.FromArgb(lngP)
                         dgv01.Rows(intC).Cells(3).Style.ForeColor = Color.FromArgb(lngP)
 
-                        lngP = dgv01.Item(4, intC).Value
-                        dgv01.Rows(intC).Cells(4).Style.BackColor = Color.FromArgb(lngP)
-                        dgv01.Rows(intC).Cells(4).Style.ForeColor = Color.FromArgb(lngP)
+                        If dgv01.Rows(intC).Cells(4).Value IsNot DBNull.Value Then
+                            lngP = dgv01.Item(4, intC).Value
+                            dgv01.Rows(intC).Cells(4).Style.BackColor = Color.FromArgb(lngP)
+                            dgv01.Rows(intC).Cells(4).Style.ForeColor = Color.FromArgb(lngP)
+                        End If
 
                     End If
                 Next
