@@ -130,8 +130,8 @@ Public Class frm20173_PersonalUebAuszahlung
     End Sub
 
     ''' <summary>
-    ''' Runs on every close path and has no validation or cancel step, so a parse or database
-    ''' exception raised here surfaces while the form is closing.
+    ''' Runs on every close path. If a box does not hold a number, closing is cancelled so it can be
+    ''' corrected; a database exception raised here surfaces while the form is closing.
     ''' </summary>
     Private Sub frm20173_PersonalUebAuszahlung_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
@@ -149,6 +149,16 @@ Public Class frm20173_PersonalUebAuszahlung
         If Me.txt11.Text = "" Then Me.txt11.Text = "0"
         If Me.txt12.Text = "" Then Me.txt12.Text = "0"
 
+        ' nicht numerische Felder: Schließen abbrechen
+        For Each txt As TextBox In New TextBox() {Me.txt01, Me.txt02, Me.txt03, Me.txt04, Me.txt05, Me.txt06, Me.txt07, Me.txt08, Me.txt09, Me.txt10, Me.txt11, Me.txt12}
+            If Not IsNumeric(txt.Text) Then
+                MessageBox.Show("Bitte nur Zahlen eingeben.")
+                txt.Focus()
+                e.Cancel = True
+                Exit Sub
+            End If
+        Next
+
         With cDB
 
             Using cnTR As New OleDbConnection(strPcCONFIL) ' TIME
@@ -165,7 +175,7 @@ Public Class frm20173_PersonalUebAuszahlung
                     With cmdTR
                         ' CDbl throws on empty text, which is why empty boxes are set to "0"
                         ' above. Text that is still not a number, such as a lone decimal
-                        ' separator, throws here and the update is not run.
+                        ' separator, cancels the close above before reaching this point.
                         .Parameters.AddWithValue("@1", CDbl(Me.txt01.Text))
                         .Parameters.AddWithValue("@2", CDbl(Me.txt02.Text))
                         .Parameters.AddWithValue("@3", CDbl(Me.txt03.Text))
