@@ -211,7 +211,7 @@ Partial Public Class frm30110_PEP_Woche
             strPcERRMES = ex.Message & vbLf & "Reason: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50) & vbLf & "Source: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50)
             If cMES.showMesForm(lngPcOBJNR, 1, "DE") = False Then
                 strPcERRTXT = "Fehler beim Öffnen Personaleinsatzplanung: " & strPcERRMES
-                MessageBox.Show(strPcERRMES, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(strPcERRTXT, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End Try
     End Sub
