@@ -66,8 +66,8 @@ Public Class frm30115_PEP_Woche_Verwalten
     ' Open Form and set values ********************************************************************************************************************************
     Private Sub frm30110_PEP_Woche_Verwalten_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Order matters here: config flag, employee search, week bounds, shift list, time lists
-        ' and finally the overview grid. Setting chkEIGABTL.Checked below fires CheckedChanged and
-        ' therefore runs subTAGANZ once before the week bounds are computed.
+        ' and finally the overview grid. CheckedChanged is detached while chkEIGABTL.Checked is
+        ' set below, so subTAGANZ does not run before the week bounds are computed.
         Try
             Dim t1 As Integer
             Dim strCDATA As String = ""
@@ -82,11 +82,13 @@ Public Class frm30115_PEP_Woche_Verwalten
             Else
                 bol30115_1 = False
             End If
+            RemoveHandler chkEIGABTL.CheckedChanged, AddressOf chkEIGABTL_CheckedChanged
             If bol30115_1 Then
                 chkEIGABTL.Checked = True
             Else
                 chkEIGABTL.Checked = False
             End If
+            AddHandler chkEIGABTL.CheckedChanged, AddressOf chkEIGABTL_CheckedChanged
             strPcWOHER = "PEP_WOCHE"
             ' The search dialog is modal, and the chosen employee comes back through cDB.tPNNR.
             frm20175_PersonalSuch.ShowDialog()
@@ -103,8 +105,8 @@ Public Class frm30115_PEP_Woche_Verwalten
                 datDATUM = CDate(TXTDATUM.Text)
                 ' Example: Wednesday 15.03.2023 gives week 11. CalendarWeek(11, 2023) then returns
                 ' Monday 13.03.2023, and datBIS becomes Sunday 19.03.2023.
-                intWOCHE = DatePart(DateInterval.WeekOfYear, datDATUM, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
-                intJAHR = Format(datDATUM, "yyyy")
+                intWOCHE = DatePart(DateInterval.WeekOfYear, DateAdd(DateInterval.Day, 4 - Weekday(datDATUM, FirstDayOfWeek.Monday), datDATUM), FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
+                intJAHR = Format(DateAdd(DateInterval.Day, 4 - Weekday(datDATUM, FirstDayOfWeek.Monday), datDATUM), "yyyy")
                 datVON = CalendarWeek(intWOCHE, intJAHR)
                 datBIS = DateAdd(DateInterval.Day, 6, datVON)
                 ' Format returns a string that is stored into the Long globals, for example
@@ -320,6 +322,8 @@ Public Class frm30115_PEP_Woche_Verwalten
                             intMIN = intTIME
                             LBLPLAN.Text = "geplant in Monat " & strMONAT
                             TXTPLAN.Text = intSTD.ToString & ":" & Format(intMIN, "00")
+                        Else
+                            TXTPLAN.Text = ""
                         End If
                     End If
                 End If
@@ -360,9 +364,14 @@ Public Class frm30115_PEP_Woche_Verwalten
     Private Sub cbxVONUHR_LostFocus(sender As Object, e As EventArgs) Handles cbxVONUHR.LostFocus
         ' "08:30" becomes 830 in intPcVONUHR, and the last two digits give minutes 30. "25:00"
         ' (2500) or "08:75" (75 minutes) is rejected, and focus goes back to the box.
-        intPcVONUHR = Replace(cbxVONUHR.Text, ":", "")
-        intMI = Microsoft.VisualBasic.Right(intPcVONUHR, 2)
-        If intPcVONUHR > 2359 Or intMI > 59 Then
+        Dim intVON As Integer
+        Dim bolFEHLER As Boolean = Not Integer.TryParse(Replace(cbxVONUHR.Text, ":", ""), intVON)
+        If Not bolFEHLER Then
+            intPcVONUHR = intVON
+            intMI = Microsoft.VisualBasic.Right(intPcVONUHR, 2)
+            bolFEHLER = intPcVONUHR > 2359 Or intMI > 59
+        End If
+        If bolFEHLER Then
             strPcERRMES = cbxVONUHR.Text
             If Not cMES.showMesForm(lngPcOBJNR, 5, "DE") Then
                 strPcERRTXT = "Falsches Zeitformat <Beginn Arbeitszeit>: " & strPcERRMES
@@ -463,16 +472,16 @@ Public Class frm30115_PEP_Woche_Verwalten
                         lbl99.Visible = True
                         Timer1.Enabled = True
                         .tEP_UPDATE()
-                        .tEP_CLOSE()
                     End If   ' Suche im Zeitmodell
                 End If
-                ' The time-model tables are closed on every path. tEP is closed only after a
-                ' successful model lookup.
+                ' The entry table and the time-model tables are closed on every path.
+                .tEP_CLOSE()
                 .tZM_CLOSE()
                 .tZT_CLOSE()
             End With
         Catch ex As Exception
             strPcERRMES = ex.Message & vbLf & "Reason: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50) & vbLf & "Source: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50)
+            cDB.tEP_CLOSE()
             If Not cMES.showMesForm(lngPcOBJNR, 10, "DE") Then
                 strPcERRTXT = "Fehler beim Duplizieren: " & strPcERRMES
                 MessageBox.Show(strPcERRMES, "QUISY Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -488,8 +497,8 @@ Public Class frm30115_PEP_Woche_Verwalten
         TXTDATUM.Text = Microsoft.VisualBasic.Left(MonthCalendar1.SelectionStart.ToString, 10)
         MonthCalendar1.Visible = False
         datDATUM = CDate(TXTDATUM.Text)
-        intWOCHE = DatePart(DateInterval.WeekOfYear, datDATUM, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
-        intJAHR = Format(datDATUM, "yyyy")
+        intWOCHE = DatePart(DateInterval.WeekOfYear, DateAdd(DateInterval.Day, 4 - Weekday(datDATUM, FirstDayOfWeek.Monday), datDATUM), FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
+        intJAHR = Format(DateAdd(DateInterval.Day, 4 - Weekday(datDATUM, FirstDayOfWeek.Monday), datDATUM), "yyyy")
         datVON = CalendarWeek(intWOCHE, intJAHR)
         datBIS = DateAdd(DateInterval.Day, 6, datVON)
         lngPcANFDAT = Format(datVON, "yyyyMMdd")
@@ -567,6 +576,7 @@ Public Class frm30115_PEP_Woche_Verwalten
                                         strPcERRTXT = "Keine Berechtigung zum Anlegen!"
                                         MessageBox.Show(strPcERRTXT)
                                     End If
+                                    .tEP_CLOSE()
                                     Exit Sub
                                 End If
                                 .drEP = .dtEP.NewRow   ' Neue Zeile (Datensatz) anlegen
@@ -587,6 +597,7 @@ Public Class frm30115_PEP_Woche_Verwalten
                                         strPcERRTXT = "Keine Berechtigung zum Ändern!"
                                         MessageBox.Show(strPcERRTXT)
                                     End If
+                                    .tEP_CLOSE()
                                     Exit Sub
                                 End If
                                 .drEP.Item("EPVON") = CInt(Microsoft.VisualBasic.Left(cbxVONUHR.Text, 2) & Microsoft.VisualBasic.Right(cbxVONUHR.Text, 2))
@@ -641,8 +652,9 @@ Public Class frm30115_PEP_Woche_Verwalten
                 With cDB
                     If .tEP_OPEN() Then
                         If .tEP_FIND() Then
-                            ' The record is removed only when found. tEP_UPDATE still runs either
-                            ' way.
+                            ' The record is removed only when found; without one the table is
+                            ' closed and nothing else happens.
+                            If .drEP Is Nothing Then .tEP_CLOSE() : Exit Sub
                             .drEP.Delete()
                         End If
                         strPcERRTXT = "Das Einsatzdatum  " & lngPcDATUM & "  wurde gelöscht (Pers.Nr. " & .tPNNR & ")!"
@@ -748,9 +760,11 @@ Public Class frm30115_PEP_Woche_Verwalten
                 strPcERRTXT = "Sollen folgende Daten eingetragen werden: " & strPcERRMES
                 intRESP = MessageBox.Show(strPcERRTXT, "Bitte bestätigen!", MessageBoxButtons.YesNo)
             End If
-            ' A No answer leaves lngPcANFDAT and lngPcENDDAT at the month bounds, and datVON and
-            ' datBIS at the month's first and last day.
+            ' A No answer restores lngPcANFDAT and lngPcENDDAT to the week bounds, and leaves
+            ' datVON and datBIS at the month's first and last day.
             If intRESP <> vbYes Then
+                lngPcANFDAT = lngAltANF
+                lngPcENDDAT = lngAltEND
                 Exit Sub
             Else
                 subANLAGE()
@@ -827,8 +841,8 @@ Public Class frm30115_PEP_Woche_Verwalten
     End Sub
 
     Private Sub TXTDATUM_LostFocus(sender As Object, e As EventArgs) Handles TXTDATUM.LostFocus
-        If TXTDATUM.Text <> "" Then
-            ' An empty box keeps the previous datDATUM.
+        If TXTDATUM.Text <> "" AndAlso IsDate(TXTDATUM.Text) Then
+            ' An empty or unreadable entry keeps the previous datDATUM.
             datDATUM = CDate(TXTDATUM.Text)
         End If
     End Sub
