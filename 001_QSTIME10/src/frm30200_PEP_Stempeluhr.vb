@@ -275,6 +275,15 @@ Public Class frm30200_PEP_Stempeluhr
                                             .drBUP("BPBSKEY") = 1000
                                             .dtBUP.Rows.Add(.drBUP)
 
+                                            ' Zeittabelle für den aktuellen Satz suchen (Pausen)
+                                            .tZTZMLFD = .drEPF("ZMLFDNR")
+                                            .tZTTAG = Weekday(.drEPF("EPDATANZ"), FirstDayOfWeek.Monday)
+                                            If Not .tZT_FIND() OrElse .drZT Is Nothing Then
+                                                .tZTP1TYP = 0
+                                                .tZTP2TYP = 0
+                                                .tZTP3TYP = 0
+                                            End If
+
                                             Select Case .tZTP1TYP
                                                 Case 1
                                                     ' neue Pausen-Buchungen erzeugen
@@ -517,6 +526,8 @@ Public Class frm30200_PEP_Stempeluhr
             strVONABTL = "!*"
             txtVONABTL.Text = strVONABTL
         End If
+        strVONABTL = txtVONABTL.Text
+        strBISABTL = txtBISABTL.Text
         strPcSQL = "SELECT tblPersonal.PNMANR, tblPersonal.PNSTORT, tblAbteilung.ABNR, tblPersonal.PNNR, tblPersonal.PNNACH, tblPersonal.PNVOR FROM tblAbteilung INNER JOIN tblPersonal ON (tblAbteilung.ABNR = tblPersonal.PNABTL) AND (tblAbteilung.ABSTORT = tblPersonal.PNSTORT) AND (tblAbteilung.ABMANR = tblPersonal.PNMANR) WHERE (((tblPersonal.PNMANR) Like ?) AND ((tblPersonal.PNSTORT) Like ?) AND ((tblAbteilung.ABNR) Between ? And ?)) ORDER BY tblPersonal.PNNR;"
         cDB.cmPNF = cDB.CRECOMM(strPcSQL, {strPcMANR, strPcSTORT, strVONABTL, strBISABTL})
 
@@ -551,6 +562,8 @@ Public Class frm30200_PEP_Stempeluhr
             strBISABTL = "zzz*"
             txtBISABTL.Text = strBISABTL
         End If
+        strVONABTL = txtVONABTL.Text
+        strBISABTL = txtBISABTL.Text
         strPcSQL = "SELECT tblPersonal.PNMANR, tblPersonal.PNSTORT, tblAbteilung.ABNR, tblPersonal.PNNR, tblPersonal.PNNACH, tblPersonal.PNVOR FROM tblAbteilung INNER JOIN tblPersonal ON (tblAbteilung.ABNR = tblPersonal.PNABTL) AND (tblAbteilung.ABSTORT = tblPersonal.PNSTORT) AND (tblAbteilung.ABMANR = tblPersonal.PNMANR) WHERE (((tblPersonal.PNMANR) Like ?) AND ((tblPersonal.PNSTORT) Like ?) AND ((tblAbteilung.ABNR) Between ? And ?)) ORDER BY tblPersonal.PNNR;"
         cDB.cmPNF = cDB.CRECOMM(strPcSQL, {strPcMANR, strPcSTORT, strVONABTL, strBISABTL})
 
