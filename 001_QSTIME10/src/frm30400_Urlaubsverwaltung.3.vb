@@ -38,6 +38,7 @@ Partial Public Class frm30400_Urlaubsverwaltung
         datDATUM = CDate(strDATUM)
         strPcINH = "Urlaubsplan Abteilung " & Me.txtABNR.Text & " " & Me.txtABTL.Text
         e.Graphics.DrawString(strPcINH, tFont0, Brushes.Black, 65, 12)
+        tFont0.Dispose()
 
         ' Schriftart Beschriftungen
         '-----------------------------------------------------------------------------------------
@@ -45,6 +46,7 @@ Partial Public Class frm30400_Urlaubsverwaltung
         ' The right side of the header shows the print time and the running application version.
         strPcINH = Format(Now, "dd.MM.yyyy HH:mm") & " QUISY Time Rev. " & My.Application.Info.Version.ToString
         e.Graphics.DrawString(strPcINH, tFont1, Brushes.Black, 800, 12)
+        tFont1.Dispose()
 
         ' Kopfinfo
         '-----------------------------------------------------------------------------------------
@@ -116,13 +118,14 @@ Partial Public Class frm30400_Urlaubsverwaltung
                             Case "10"
                                 intPosX = 390 : intPosY = 760
                         End Select
-                        ' The box is the label's size less 4 units in width. It is outlined,
-                        ' filled with the label's back colour, and then the name is written at its
+                        ' The box is the label's size less 4 units in width. It is filled with
+                        ' the label's back colour, outlined, and then the name is written at its
                         ' top-left corner.
                         Dim ProtokollKasten As New Rectangle(intPosX, intPosY, Controls(x).Size.Width - 4, Controls(x).Size.Height)
-                        e.Graphics.DrawRectangle(penRectangle, ProtokollKasten)
                         Dim bgBrush As SolidBrush = New SolidBrush(Controls(x).BackColor)
                         e.Graphics.FillRectangle(bgBrush, ProtokollKasten)
+                        bgBrush.Dispose()
+                        e.Graphics.DrawRectangle(penRectangle, ProtokollKasten)
                         e.Graphics.DrawString(Controls(x).Text, Controls(x).Font, foreBrush, intPosX, intPosY)
                     End If
 
@@ -169,9 +172,10 @@ Partial Public Class frm30400_Urlaubsverwaltung
                             intPosY = CInt(dblPOs)
 
                             Dim ProtokollEintrag As New Rectangle(intPosX, intPosY - intKOPF, 12, intHOEHE)
-                            e.Graphics.DrawRectangle(penRectangle, ProtokollEintrag)
                             Dim bgBrush As SolidBrush = New SolidBrush(Controls(x).BackColor)
                             e.Graphics.FillRectangle(bgBrush, ProtokollEintrag)
+                            bgBrush.Dispose()
+                            e.Graphics.DrawRectangle(penRectangle, ProtokollEintrag)
 
                         ' Seven-character names starting with lblWT are holiday texts. The row
                         ' comes from the last two digits, but x is the unscaled screen X minus 55.
@@ -213,8 +217,11 @@ Partial Public Class frm30400_Urlaubsverwaltung
                             End If
                     End Select
                 End If
+                foreBrush.Dispose()
+                backBrush.Dispose()
             End If
         Next
+        penRectangle.Dispose()
     End Sub
 
     ''' <summary>
