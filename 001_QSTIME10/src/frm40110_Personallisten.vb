@@ -494,11 +494,13 @@ Public Class frm40110_Personallisten
 
                 ' An end date earlier than the start date is reported through the message form or
                 ' a message box.
+                strPcERRMES = "Bis-Jahr/Monat liegt vor Von-Jahr/Monat."
                 If cMES.showMesForm(lngPcOBJNR, 1, "DE") Then
                 Else
                     strPcERRTXT = "Eingabefehler <Datum>: " & strPcERRMES
                     MessageBox.Show(strPcERRMES, "NORDEVIK Time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
+                Exit Sub
 
             End If
 
