@@ -93,13 +93,14 @@ Partial Public Class frm40400_Monatsabschluss
         Dim bolDONNERSTAG As Boolean
         Dim bolFREITAG As Boolean
         Dim bolWF As Boolean
+        Dim drVGLBUPF As System.Data.DataRow = Nothing
 
         ' Without a month the run stops before anything is deleted. showMesForm is asked for
         ' message 5, and a standard MessageBox is shown only when it returns False.
         If cbxMONAT.Text = "" Then
             If cMES.showMesForm(lngPcOBJNR, 5, "DE") = False Then
                 strPcERRTXT = "Eingabe <Monat> fehlt!"
-                MessageBox.Show(strPcERRMES, "QUISY Time Error",
+                MessageBox.Show(strPcERRTXT, "QUISY Time Error",
                             MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
@@ -209,7 +210,7 @@ Partial Public Class frm40400_Monatsabschluss
             If cDB.dtBUKF.Rows.Count = 0 Then
                 If cMES.showMesForm(lngPcOBJNR, 10, "DE") = False Then
                     strPcERRTXT = "Keine Buchungssätze gefunden!"
-                    MessageBox.Show(strPcERRMES, "QUISY Time Error",
+                    MessageBox.Show(strPcERRTXT, "QUISY Time Error",
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
 
@@ -261,6 +262,10 @@ Partial Public Class frm40400_Monatsabschluss
                                 ' intTOTALMIN is the employee's running total of worked minutes
                                 ' across days, written as AMGESARB.
                                 intTOTALMIN = 0
+                                strBESTZVERG = "0"
+                                strBESTZBEZ = "F E H L T"
+                                strKST = "0"
+                                strKSTBEZ = "F E H L T"
 
                                 'Personalkalender  - Jahreswechselproblematik !!!!!!
                                 '_s Personalkalnder: Beginn
@@ -377,8 +382,8 @@ Partial Public Class frm40400_Monatsabschluss
 
                                     ' Sums MOKTOAZ per year and month over already closed months
                                     ' of this employee. HAVING limits years to the range from the
-                                    ' start year to intZKABJAHR, and months to those at or above
-                                    ' the start month and below intZKABMON. Example: start month 3
+                                    ' start year to intZKABJAHR, and year and month together to those
+                                    ' at or after the start month and before intZKABMON of intZKABJAHR. Example: start month 3
                                     ' and closing month 7 in the same year sum months 3 to 6.
                                     strSQLMO = "SELECT tblPersonal.PNMANR, tblPersonal.PNSTORT, tblPersonal.PNNR, tblMonatsabschluss.MOMONAT, "
                                     strSQLMO += "Sum(tblMonatsabschluss.MOKTOAZ) AS SUMZKTO, tblPersonal.PNZKABDAT "
@@ -388,19 +393,19 @@ Partial Public Class frm40400_Monatsabschluss
                                     strSQLMO += "tblMonatsabschluss.MOMONAT, tblPersonal.PNZKABDAT "
                                     strSQLMO += "HAVING (((tblPersonal.PNMANR)=?) AND ((tblPersonal.PNSTORT)=?) AND "
                                     strSQLMO += "((tblPersonal.PNNR)=?) And ((tblMonatsabschluss.MOJAHR) Between ? And ?) And "
-                                    strSQLMO += "((tblMonatsabschluss.MOMONAT)>=? And (tblMonatsabschluss.MOMONAT)<?));"
+                                    strSQLMO += "((tblMonatsabschluss.MOJAHR*100+tblMonatsabschluss.MOMONAT)>=? And (tblMonatsabschluss.MOJAHR*100+tblMonatsabschluss.MOMONAT)<?));"
 
                                     ' Parameters follow the placeholder order of the HAVING
                                     ' clause: client, location, personnel number, start year, end
-                                    ' year, start month, end month.
+                                    ' year, start year and month, end year and month.
                                     cDB.cmMOF = cDB.CRECOMM(strSQLMO,
                                                    strPcMANR,
                                                    strPcSTORT,
                                                    cDB.tPNNR,
                                                    intZKABDAT2,
                                                    intZKABJAHR,
-                                                   intZKABDAT1,
-                                                   intZKABMON)
+                                                   intZKABDAT2 * 100 + intZKABDAT1,
+                                                   intZKABJAHR * 100 + intZKABMON)
 
                                     'Zeitkonto - Übertrag Vormonate
                                     intZKTOSUM = 0
@@ -433,7 +438,7 @@ Partial Public Class frm40400_Monatsabschluss
                                         strPcSQL = strPcSQL & "WHERE ttmpAnwesendMonat.AMPNNR = '" _
                                                     & cDB.drBUKF("BKPNNR").ToString
 
-                                        strPcSQL = strPcSQL & "' And ttmpAnwesendMonat.AMTAG = " & CStr(intTAG) & ";"
+                                        strPcSQL = strPcSQL & "' And ttmpAnwesendMonat.AMTAG = " & CStr(CByte(Format(cDB.drFTF("FTDATUM"), "dd"))) & ";"
 
                                         ' A holiday row is inserted only when the lookup in
                                         ' ttmpAnwesendMonat returns no rows.
@@ -838,6 +843,8 @@ Partial Public Class frm40400_Monatsabschluss
                                             If lngVGLDAT = 0 Then
                                                 lngVGLDAT = cDB.drBUPF("BKDATUM")
                                                 intGESPAUSE = 0
+                                                strSTEMPFEHL = ""
+                                                blnDATAFOUND = True
 
                                                 ' Each of the three head pause slots adds its
                                                 ' minutes BKPnGES to the break total only when its
@@ -916,27 +923,27 @@ Partial Public Class frm40400_Monatsabschluss
                                                     If cDB.dtAMF.Rows.Count > 0 Then '**********hier z.internen (Kind krank)**********
                                                         strPcSQL = "UPDATE ttmpAnwesendMonat SET "
 
-                                                        ' On such a day, the head pause minutes of the row
-                                                        ' in drBUPF are taken back out of the break total
+                                                        ' On such a day, the head pause minutes of the
+                                                        ' finished day are taken back out of the break total
                                                         ' and added back to the running total.
-                                                        If (cDB.drBUPF("BKP1TYP") Is System.DBNull.Value) = False Then
-                                                            If CInt(cDB.drBUPF("BKP1TYP")) = 2 Then
-                                                                intGESPAUSE -= CInt(cDB.drBUPF("BKP1GES"))
-                                                                intTOTALMIN += CInt(cDB.drBUPF("BKP1GES"))
+                                                        If (drVGLBUPF("BKP1TYP") Is System.DBNull.Value) = False Then
+                                                            If CInt(drVGLBUPF("BKP1TYP")) = 2 Then
+                                                                intGESPAUSE -= CInt(drVGLBUPF("BKP1GES"))
+                                                                intTOTALMIN += CInt(drVGLBUPF("BKP1GES"))
                                                             End If
                                                         End If
 
-                                                        If (cDB.drBUPF("BKP2TYP") Is System.DBNull.Value) = False Then
-                                                            If CInt(cDB.drBUPF("BKP2TYP")) = 2 Then
-                                                                intGESPAUSE -= CInt(cDB.drBUPF("BKP2GES"))
-                                                                intTOTALMIN += CInt(cDB.drBUPF("BKP2GES"))
+                                                        If (drVGLBUPF("BKP2TYP") Is System.DBNull.Value) = False Then
+                                                            If CInt(drVGLBUPF("BKP2TYP")) = 2 Then
+                                                                intGESPAUSE -= CInt(drVGLBUPF("BKP2GES"))
+                                                                intTOTALMIN += CInt(drVGLBUPF("BKP2GES"))
                                                             End If
                                                         End If
 
-                                                        If (cDB.drBUPF("BKP3TYP") Is System.DBNull.Value) = False Then
-                                                            If CInt(cDB.drBUPF("BKP3TYP")) = 2 Then
-                                                                intGESPAUSE -= CInt(cDB.drBUPF("BKP3GES"))
-                                                                intTOTALMIN += CInt(cDB.drBUPF("BKP3GES"))
+                                                        If (drVGLBUPF("BKP3TYP") Is System.DBNull.Value) = False Then
+                                                            If CInt(drVGLBUPF("BKP3TYP")) = 2 Then
+                                                                intGESPAUSE -= CInt(drVGLBUPF("BKP3GES"))
+                                                                intTOTALMIN += CInt(drVGLBUPF("BKP3GES"))
                                                             End If
                                                         End If
 
@@ -1034,8 +1041,8 @@ Partial Public Class frm40400_Monatsabschluss
 
                                                             'Berufsstammdaten - Arbeitszeit Tag, Monat, Jahr
                                                             'mindtens kommen direkt von Personalstammdaten creator
-                                                            dblAZTAZ = Int(CDbl(cDB.drBUPF("BKTAZ")))
-                                                            dblAZRES2 = CInt((CDbl(cDB.drBUPF("BKTAZ")) - dblAZTAZ) * 100)
+                                                            dblAZTAZ = Int(CDbl(drVGLBUPF("BKTAZ")))
+                                                            dblAZRES2 = CInt((CDbl(drVGLBUPF("BKTAZ")) - dblAZTAZ) * 100)
                                                             ' The target for a newly inserted day comes straight
                                                             ' from BKTAZ. The same value is added to intSUSOLL
                                                             ' and subtracted in AMZEITKTO.
@@ -1193,9 +1200,9 @@ Partial Public Class frm40400_Monatsabschluss
                                                 intKKA = 0
                                                 intKKE = 0
 
-                                                ' blnDATAFOUND becomes True only here, when a second
-                                                ' date appears in an employee's punches. A run in
-                                                ' which no employee's punches span two dates ends
+                                                ' blnDATAFOUND is set on an employee's first punch
+                                                ' and again here. A run in which no employee has
+                                                ' any punches ends
                                                 ' with message 6 further down.
                                                 blnDATAFOUND = True
                                             End If
@@ -1273,6 +1280,7 @@ Partial Public Class frm40400_Monatsabschluss
                                                     intGESMIN -= funDIFFMIN(intKKA, intKKE, "Stempelfehler Kind krank ")
 
                                             End Select
+                                            drVGLBUPF = drBUPF
                                         Next
 
                                         cDB.tBUP_CLOSE_SQL()
@@ -1481,6 +1489,9 @@ Partial Public Class frm40400_Monatsabschluss
                                             cDB.cm0.Dispose()
                                             'UPDATE für GESARB über alle Tage Ende
                                         End If
+                                        lngVGLDAT = 0
+                                        intGESMIN = 0
+                                        intGESPAUSE = 0
                                     End If
                                 End If
                             Next
@@ -1497,12 +1508,12 @@ Partial Public Class frm40400_Monatsabschluss
                             'Datensatz letztes Buchung
                             'Fügt Datensatz ein
                             strPcSQL = "SELECT * FROM ttmpAnwesendMonat "
-                            ' Revisits the last day of the last employee processed, using tPNNR
+                            ' Revisits a day still left open in lngVGLDAT, using tPNNR
                             ' and lngVGLDAT as the loops left them and drBUPF as the last punch
-                            ' read.
+                            ' read; each employee's own last day is written inside the loop.
                             strPcSQL = strPcSQL & "WHERE ttmpAnwesendMonat.AMJAHR = " & intJAHR & " And ttmpAnwesendMonat.AMMONAT = " & intMONAT
                             strPcSQL = strPcSQL & " And AMPNNR = '" & cDB.tPNNR & "' AND AMTAG = " & CInt(Microsoft.VisualBasic.Strings.Right(lngVGLDAT, 2)) & ";"
-                            If cDB.tAM_OPEN_SQL = True Then
+                            If lngVGLDAT <> 0 AndAlso cDB.tAM_OPEN_SQL = True Then
                                 If cDB.dtAMF.Rows.Count > 0 Then
                                     strPcSQL = "UPDATE ttmpAnwesendMonat SET "
 
@@ -1733,12 +1744,12 @@ Partial Public Class frm40400_Monatsabschluss
                 End If
             End If
 
-            ' Reached when no employee produced a day change. It shows message 6 and skips the
+            ' Reached when no employee had any punches. It shows message 6 and skips the
             ' report preparation, leaving whatever rows were written in ttmpAnwesendMonat.
             If blnDATAFOUND = False Then
                 If cMES.showMesForm(lngPcOBJNR, 6, "DE") = False Then
                     strPcERRTXT = "Keine übereinstimmende Datensätze gefunden!"
-                    MessageBox.Show(strPcERRMES, "QUISY Time Error",
+                    MessageBox.Show(strPcERRTXT, "QUISY Time Error",
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
 
@@ -1789,9 +1800,9 @@ Partial Public Class frm40400_Monatsabschluss
                         End If
                     Next
 
-                    ' Saving through tAMF_UPDATE runs only when the row left in cDB.drAMF after
-                    ' the loop has RowState Modified.
-                    If .drAMF.RowState = DataRowState.Modified Then
+                    ' Saving through tAMF_UPDATE runs only when at least one row of dtAMF
+                    ' was changed in the loop.
+                    If .dtAMF.GetChanges(DataRowState.Modified) IsNot Nothing Then
                         .tAMF_UPDATE()
                     End If
 
@@ -1826,6 +1837,9 @@ Partial Public Class frm40400_Monatsabschluss
                             & strPcERRMES
                 MessageBox.Show(strPcERRMES, "QUISY Time Error",
                              MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
+            If cDB.conTMP.State <> System.Data.ConnectionState.Closed Then
+                cDB.conTMP.Close()
             End If
             ' The cursor is reset on the error path as on the success path.
             Cursor.Current = Cursors.Default
