@@ -45,7 +45,7 @@ Partial Public Class frm40400_Monatsabschluss
 
 				While iMINUTE <> 0
 					iANFZEIT = iANFZEIT + 1
-					If Strings.Left(Format(iANFZEIT, "0000"), 2) = "60" Then
+					If Strings.Right(Format(iANFZEIT, "0000"), 2) = "60" Then
 						iANFZEIT = iANFZEIT + 100
 						iANFZEIT = iANFZEIT - 60
 					End If
