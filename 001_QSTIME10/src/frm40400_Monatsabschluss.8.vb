@@ -117,6 +117,8 @@ Partial Public Class frm40400_Monatsabschluss
                         '* die Arbeitszeit in Minuten in Tabelle ttmpAnwesendMonat je Datum schreiben
                         '**************************************************************************************************
                         If intVONDAT > 0 Then
+                            ' The finished day's net minutes are added to the month total once.
+                            If intGESMIN <> 0 Then intTOTALMIN += intGESMIN - intGESPAUSE
                             Using conLOCAL3 As New OleDbConnection(strPcCONTMP)
                                 Dim strTMPSQL As String = "UPDATE ttmpAnwesendMonat SET "
                                 ' Net minutes of the day: working minutes less the statutory and
@@ -134,7 +136,7 @@ Partial Public Class frm40400_Monatsabschluss
                                 strTMPSQL &= "ttmpAnwesendMonat.AMPNNAME = ?, "
                                 ' Format pads the HHMM integer to four digits and the parts are
                                 ' split with a colon, so 730 becomes "0730" and then "07:30".
-                                strTMPSQL &= "ttmpAnwesendMonat.AMBEGINN = '" & Strings.Left(Format(intARA, "0000"), 2) & ":" & Strings.Right(Format(intARA, "0000"), 2) & "', "
+                                strTMPSQL &= "ttmpAnwesendMonat.AMBEGINN = '" & Strings.Left(Format(intARAERST, "0000"), 2) & ":" & Strings.Right(Format(intARAERST, "0000"), 2) & "', "
                                 strTMPSQL &= "ttmpAnwesendMonat.AMPAUSE = " & intGESPAUSE & ", "
                                 strTMPSQL &= "ttmpAnwesendMonat.AMENDE = '" & Strings.Left(Format(intARE, "0000"), 2) & ":" & Strings.Right(Format(intARE, "0000"), 2) & "', "
                                 strTMPSQL &= "ttmpAnwesendMonat.AMARBZEIT = '" & funMinutesToTime(intGESMIN - intGESPAUSE, 1) & "', "
@@ -170,10 +172,12 @@ Partial Public Class frm40400_Monatsabschluss
                                     conLOCAL3.Close()
                                     conLOCAL3.Dispose()
                                 End Using
-                                If bolPNFLEX = True Then
-                                    ' The month target grows by one daily target for each day that
-                                    ' has at least one booking, using the same rule (flexible or
-                                    ' time model) as above.
+                                If bolFREI = True Then
+                                    ' A free day adds no target, matching the zero written above.
+                                ElseIf bolPNFLEX = True Then
+                                    ' The month target grows by one daily target for each non-free
+                                    ' day that has at least one booking, using the same rule
+                                    ' (flexible or time model) as above.
                                     intSOLL = intSOLL + CInt(funRUNDEN(intPNWOAZ / dblPNARBTAG, 0))
                                 Else
                                     intSOLL = intSOLL + intZMSOLLAZ(intZMTAGPOS)
@@ -186,10 +190,9 @@ Partial Public Class frm40400_Monatsabschluss
                         intVONDAT = CInt(OLEreadZeitLOCAL!BKDATUM.ToString.Substring(6, 2))
                         strVONDAT = CInt(OLEreadZeitLOCAL!BKDATUM.ToString.Substring(6, 2)) & "." & CInt(OLEreadZeitLOCAL!BKDATUM.ToString.Substring(4, 2)) & "." & CInt(OLEreadZeitLOCAL!BKDATUM.ToString.Substring(0, 4))
                         datVONDAT = CDate(strVONDAT)
-                        ' The weekday number depends on the system's first day of the week; the 1
-                        ' = Monday mapping used for the arrays and the cases below holds only
-                        ' where the system week starts on Monday.
-                        intZMTAGPOS = Weekday(datVONDAT, FirstDayOfWeek.System) ' Position Zeitmodell-Tage: 1=Montag, 7=Sonntag
+                        ' The weekday number is counted from Monday, matching the 1 = Monday
+                        ' mapping used for the arrays and the cases below.
+                        intZMTAGPOS = Weekday(datVONDAT, FirstDayOfWeek.Monday) ' Position Zeitmodell-Tage: 1=Montag, 7=Sonntag
                         bolFREI = False
                         Select Case intZMTAGPOS
                             Case 1 ' Montag
@@ -229,6 +232,7 @@ Partial Public Class frm40400_Monatsabschluss
                         ' HHMM.
                         Case 1000 '**** Arbeit beginnen
                             intARA = OLEreadZeitLOCAL!BPZEIT
+                            If intARAERST = 0 Then intARAERST = intARA
 
                         ' A clock-out closes a work segment begun by the last 1000 booking;
                         ' several segments in one day are summed into intGESMIN.
@@ -344,9 +348,6 @@ Partial Public Class frm40400_Monatsabschluss
                         If intUAE > intUAA Then strSTEMPFEHL = "Überstundenausgleich"
                         If intURE > intURA Then strSTEMPFEHL = "Urlaub"
                         If intKHE > intKHA Then strSTEMPFEHL = "Krankheit"
-                    Else
-                        intTOTALMIN += intGESMIN
-                        intTOTALMIN -= intGESPAUSE
                     End If
 
                 End While '**************************************************************************************************
@@ -357,6 +358,7 @@ Partial Public Class frm40400_Monatsabschluss
                 '* fehlende Daten
                 '**************************************************************************************************
                 ' die Arbeitszeit in Minuten für den letzten Buchungstag in Tabelle ttmpAnwesendMonat schreiben
+                If intVONDAT > 0 And intGESMIN <> 0 Then intTOTALMIN += intGESMIN - intGESPAUSE
                 Using conLOCAL2 As New OleDbConnection(strPcCONTMP)
                     ' The loop writes a day only when the next day begins, so the last day is
                     ' written here. With no bookings at all, intVONDAT stays 0, this update
@@ -371,12 +373,12 @@ Partial Public Class frm40400_Monatsabschluss
                         strTMPSQL2 &= "ttmpAnwesendMonat.AMZEITKTO = " & (intGESMIN - intGESPAUSE - intZMSOLLAZ(intZMTAGPOS)) & ", "
                     End If
                     strTMPSQL2 &= "ttmpAnwesendMonat.AMPNNAME = ?, "
-                    strTMPSQL2 &= "ttmpAnwesendMonat.AMBEGINN = '" & Strings.Left(Format(intARA, "0000"), 2) & ":" & Strings.Right(Format(intARA, "0000"), 2) & "', "
+                    strTMPSQL2 &= "ttmpAnwesendMonat.AMBEGINN = '" & Strings.Left(Format(intARAERST, "0000"), 2) & ":" & Strings.Right(Format(intARAERST, "0000"), 2) & "', "
                     strTMPSQL2 &= "ttmpAnwesendMonat.AMPAUSE = " & intGESPAUSE & ", "
                     strTMPSQL2 &= "ttmpAnwesendMonat.AMENDE = '" & Strings.Left(Format(intARE, "0000"), 2) & ":" & Strings.Right(Format(intARE, "0000"), 2) & "', "
                     strTMPSQL2 &= "ttmpAnwesendMonat.AMARBZEIT = '" & funMinutesToTime(intGESMIN - intGESPAUSE, 1) & "', "
                     strTMPSQL2 &= "ttmpAnwesendMonat.AMGESARB = '" & funMinutesToTime(intTOTALMIN, 1) & "', "
-                    strTMPSQL2 &= "ttmpAnwesendMonat.AMBEMERK = '', "
+                    strTMPSQL2 &= "ttmpAnwesendMonat.AMBEMERK = '" & strSTEMPFEHL & "', "
                     If bolFREI = True Then
                         strTMPSQL2 &= "ttmpAnwesendMonat.AMAZSOLL = 0 "
                     Else
@@ -403,7 +405,9 @@ Partial Public Class frm40400_Monatsabschluss
                         conLOCAL2.Dispose()
                         ' The last day's target is counted into the month target just as in the
                         ' loop.
-                        If bolPNFLEX = True Then ' Wochen-Sollarbeitszeit in Minuten laut Personalstamm speicher
+                        If bolFREI = True Then
+                            ' freier Tag: kein Soll
+                        ElseIf bolPNFLEX = True Then ' Wochen-Sollarbeitszeit in Minuten laut Personalstamm speicher
                             intSOLL = intSOLL + CInt(funRUNDEN(intPNWOAZ / dblPNARBTAG, 0))
                         Else
                             intSOLL = intSOLL + intZMSOLLAZ(intZMTAGPOS)
