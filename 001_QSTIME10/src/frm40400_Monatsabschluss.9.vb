@@ -18,9 +18,10 @@ Partial Public Class frm40400_Monatsabschluss
         Dim intBEGINNMONAT As Integer
         Dim intENDEJAHR As Integer
         Dim intENDEMONAT As Integer
-        ' When intPNZKABDAT is not positive, no query runs and intPNZKVORTRAG is not reset.
-        ' intBEGINNMONAT stays 0, so the loop below subtracts months 1 to intMONAT from whatever
-        ' value it already held.
+        ' When intPNZKABDAT is not positive, no query runs and intPNZKVORTRAG keeps the opening value.
+        ' intBEGINNMONAT stays 0, so the loop below subtracts months 1 to intMONAT from the
+        ' opening value.
+        intPNZKVORTRAG = intPNZKANF
         If intPNZKABDAT > 0 Then
             ' The first four digits are read as the year and the next two as the month, so a
             ' positive value must have at least six digits.
@@ -125,9 +126,10 @@ Partial Public Class frm40400_Monatsabschluss
         '001.50
         '015.15
         '100.00
-        strSTUNDEN = Format(dblSTDMIN, "000.00")
-        intRET = CInt(strSTUNDEN.Substring(4, 2))
-        intRET += (CInt(strSTUNDEN.Substring(0, 3)) * 60)
+        strSTUNDEN = Format(Math.Abs(dblSTDMIN), "000.00")
+        intRET = CInt(strSTUNDEN.Substring(strSTUNDEN.Length - 2, 2))
+        intRET += (CInt(strSTUNDEN.Substring(0, strSTUNDEN.Length - 3)) * 60)
+        If dblSTDMIN < 0 Then intRET = -intRET
         Return intRET
     End Function
 
