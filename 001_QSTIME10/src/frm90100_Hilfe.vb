@@ -19,8 +19,13 @@ Public Class frm90100_Hilfe
 
 
         ' Saved on every close so the next Load restores this size and place.
-        My.Settings.frm90100_Hilfe_Size = Me.Size
-        My.Settings.frm90100_Hilfe_Position = Me.Location
+        If Me.WindowState = FormWindowState.Normal Then
+            My.Settings.frm90100_Hilfe_Size = Me.Size
+            My.Settings.frm90100_Hilfe_Position = Me.Location
+        Else
+            My.Settings.frm90100_Hilfe_Size = Me.RestoreBounds.Size
+            My.Settings.frm90100_Hilfe_Position = Me.RestoreBounds.Location
+        End If
         My.Settings.Save()
 
     End Sub
@@ -64,7 +69,6 @@ Public Class frm90100_Hilfe
         ' default mail program.
         If strLCKEY201 <> "" Then
             strFrage = "mailto:service@helpdesk.example?subject='QUISY Time / Frage von Kunde '" + strLCKEY201 + "&body='Bitte geben Sie hier Ihre Frage ein'"
-            strFrage = strFrage + strLCKEY201
         Else
             strFrage = "mailto:service@helpdesk.example?subject='QUISY Time / Frage zum Programm'&body='Bitte geben Sie hier Ihre Frage ein'"
         End If
