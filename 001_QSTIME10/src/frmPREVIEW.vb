@@ -48,7 +48,7 @@ Public Class frmPREVIEW
                 ' With strLCKEY101 empty, the 2xx keys are used; otherwise the 1xx keys are used.
                 ' The parts are joined by middle dots, except the last two, which are joined by a
                 ' space: "A · B · C D".
-                strPcERRTXT = strLCKEY203 & " " & Chr(183) & " " & strLCKEY204 & " " & Chr(183) & " " & strLCKEY205 & " " & strLCKEY206
+                strPcERRTXT = strLCKEY202 & " " & Chr(183) & " " & strLCKEY203 & " " & Chr(183) & " " & strLCKEY204 & " " & Chr(183) & " " & strLCKEY205 & " " & strLCKEY206
             Else
                 strPcERRTXT = strLCKEY102 & " " & Chr(183) & " " & strLCKEY103 & " " & Chr(183) & " " & strLCKEY104 & " " & Chr(183) & " " & strLCKEY105 & " " & strLCKEY106
             End If
