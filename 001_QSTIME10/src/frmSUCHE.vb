@@ -320,8 +320,8 @@ Public Class frmSUCHE
                 strPcSUAUS1 = dgv01.Item(0, i).Value
                 strPcSUAUS2 = ""
             Case Else
-                strPcSUAUS1 = dgv01.Item(0, i).Value
-                strPcSUAUS2 = dgv01.Item(1, i).Value
+                strPcSUAUS1 = Convert.ToString(dgv01.Item(0, i).Value)
+                strPcSUAUS2 = Convert.ToString(dgv01.Item(1, i).Value)
         End Select
         ' The caller reads strPcSUAUS1 and strPcSUAUS2 after the form closes; the form is disposed
         ' here, so it cannot be shown again.
