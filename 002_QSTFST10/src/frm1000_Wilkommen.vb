@@ -40,6 +40,7 @@ Public Class frm1000_Wilkommen
             reg_value = rkey.GetValue("basepath")
             reg_progpath = rkey.GetValue("progpath")
             reg_wizzard = rkey.GetValue("wizzard")
+            rkey.Close()
 
             If reg_value Is Nothing Then
                 strREGINH = ""
