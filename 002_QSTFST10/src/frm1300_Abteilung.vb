@@ -85,7 +85,7 @@ Public Class frm1300_Abteilung
             dtAB.Clear()
             dtAB.Dispose()
 
-            strPcSQL = "SELECT tblAbteilung.ABNR, tblAbteilung.ABBEZ FROM tblAbteilung WHERE (((tblAbteilung.ABMANR)<>'KRONE')) ORDER BY tblAbteilung.ABNR;"
+            strPcSQL = "SELECT tblAbteilung.ABNR, tblAbteilung.ABBEZ FROM tblAbteilung WHERE (((tblAbteilung.ABMANR)=?) AND ((tblAbteilung.ABSTORT)=?)) ORDER BY tblAbteilung.ABNR;"
 
             cmABF.Dispose()
             daABF.Dispose()
@@ -98,6 +98,9 @@ Public Class frm1300_Abteilung
                 .Connection = conFIL
                 .CommandText = strPcSQL
                 .CommandType = CommandType.Text
+                .Parameters.Clear()
+                .Parameters.AddWithValue("@a1", strPcMANR)
+                .Parameters.AddWithValue("@a2", strPcSTORT)
             End With
 
             With daABF
@@ -117,7 +120,7 @@ Public Class frm1300_Abteilung
             End With
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
