@@ -152,7 +152,7 @@ Module modREG
 
     '--- subREADREG() --------------------------------------------------------------------------------------------------------------------------------
     Public Sub subREADREG()
-        Dim oREGKEY As Microsoft.Win32.RegistryKey
+        Dim oREGKEY As Microsoft.Win32.RegistryKey = Nothing
 
         '--- Reg-Key öffnen --------------------------------------------------------------------------------------------------
 
@@ -210,6 +210,12 @@ Module modREG
             strPcERRMES = strPcERRMES & "Grund: " & Right(oREGEX.StackTrace, 50) & vbCrLf
             strPcERRMES = strPcERRMES & "Quelle: " & oREGEX.Source
             MessageBox.Show(strPcERRMES, "QUISY time " & "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+
+        Finally
+
+            If oREGKEY IsNot Nothing Then
+                oREGKEY.Close()
+            End If
 
         End Try
 
