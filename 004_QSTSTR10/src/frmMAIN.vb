@@ -366,6 +366,7 @@ Public Class frmMAIN
                 "Grund: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50) & vbNewLine & _
                 "Quelle: " & ex.Source
             subPROTOKOLL()
+            Application.Exit()
         End Try
     End Sub
     Private Sub subWRITEREG()
