@@ -161,8 +161,8 @@ Module modDECLARATIVES
     Public Sub subREADREG()
         Dim mykey As String = "Software\BRIVIVEL\QSYTIME"
         Dim regkey, pathkey, wizzkey As Object
+        Dim registry As Microsoft.Win32.RegistryKey = Nothing
         Try
-            Dim registry As Microsoft.Win32.RegistryKey
             ' Opening with write access returns Nothing when the key is missing, and that Nothing
             ' selects the first-run branch.
             registry = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(mykey, True)
@@ -192,6 +192,8 @@ Module modDECLARATIVES
                           "Grund: " & Right(ex.StackTrace, 50) & vbNewLine &
                           "Quelle: " & ex.Source
             MessageBox.Show(strPcERRMES, "QUISY time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If registry IsNot Nothing Then registry.Close()
         End Try
     End Sub
     ''' <summary>
