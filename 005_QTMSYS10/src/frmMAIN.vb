@@ -639,7 +639,7 @@ Public Class frmMAIN
                 End If
                 regKEY2 = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(strPATH2, True)
                 If NoExchangeCheckBox.Checked = True Then
-                    regKEY2.DeleteValue("QUISYTIME")
+                    regKEY2.DeleteValue("QUISYTIME", False)
                 Else
                     regKEY2.SetValue("QUISYTIME", Chr(34) & Replace(strPROGPATH, "QSTIME10", "QTMEXC10", 1, -1, CompareMethod.Binary) & Chr(34))
                 End If
