@@ -115,8 +115,8 @@ Module modDECLARATIVES
     Public Sub subREADREG()
         Dim mykey As String = "Software\BRIVIVEL\QSYTIME"
         Dim regkey, pathkey, wizzkey As Object
+        Dim registry As Microsoft.Win32.RegistryKey = Nothing
         Try
-            Dim registry As Microsoft.Win32.RegistryKey
             registry = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(mykey, True)
             If registry Is Nothing Then
                 registry = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(mykey) ''CreateSubKey instead of just opening it
@@ -138,6 +138,8 @@ Module modDECLARATIVES
                           "Grund: " & Right(ex.StackTrace, 50) & vbNewLine &
                           "Quelle: " & ex.Source
             MessageBox.Show(strPcERRMES, "QUISY time Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If registry IsNot Nothing Then registry.Close()
         End Try
     End Sub
 

@@ -681,6 +681,7 @@ Public Class frmMAIN
                 varWERT3 = regKEY.GetValue("funpwd")
                 varWERT4 = regKEY.GetValue("excinterval")
                 varWERT5 = regKEY.GetValue("noexchange")
+                regKEY.Close()
 
                 If varWERT1 Is Nothing Then strBASEPATH = "" Else strBASEPATH = varWERT1
                 If varWERT2 Is Nothing Then strPROGPATH = "" Else strPROGPATH = varWERT2
