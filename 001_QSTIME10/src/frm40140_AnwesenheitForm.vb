@@ -941,12 +941,12 @@ Public Class frm40140_AnwesenheitForm
         strPcPERSNAME = dgvAT.Item(1, intPcROW).Value
         datPcTAGDAT = datDATUM
 
-        ' ShowDialog blocks until the correction form closes. The window settings on the next
-        ' lines therefore apply from the next time that form is shown.
-        frm40300_BuchungKorrektur.ShowDialog()
+        ' ShowDialog blocks until the correction form closes. The window settings on the lines
+        ' before it apply to this showing.
         frm40300_BuchungKorrektur.WindowState = FormWindowState.Normal
         frm40300_BuchungKorrektur.StartPosition = FormStartPosition.CenterScreen
         frm40300_BuchungKorrektur.FormBorderStyle = FormBorderStyle.FixedDialog
+        frm40300_BuchungKorrektur.ShowDialog()
 
     End Sub
 
@@ -1061,10 +1061,10 @@ Public Class frm40140_AnwesenheitForm
             strPcPERSNAME = dgvAT.Item(1, intPcROW).Value
             datPcTAGDAT = datDATUM
 
-            frm40300_BuchungKorrektur.ShowDialog()
             frm40300_BuchungKorrektur.WindowState = FormWindowState.Normal
             frm40300_BuchungKorrektur.StartPosition = FormStartPosition.CenterScreen
             frm40300_BuchungKorrektur.FormBorderStyle = FormBorderStyle.FixedDialog
+            frm40300_BuchungKorrektur.ShowDialog()
 
             ' The rebuild happens after ShowDialog returns, so it reflects whatever the correction
             ' form saved.
