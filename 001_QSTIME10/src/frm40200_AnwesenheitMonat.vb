@@ -1812,7 +1812,7 @@ Public Class frm40200_AnwesenheitMonat
                                         .Parameters.AddWithValue("@1", intGESMIN - intGESPAUSE)
                                         .Parameters.AddWithValue("@2", intAMZEITKTO)
                                         .Parameters.AddWithValue("@3", strPNNAME)
-                                        .Parameters.AddWithValue("@4", Strings.Left(Format(intARA, "0000"), 2) & ":" & Strings.Right(Format(intARA, "0000"), 2))
+                                        .Parameters.AddWithValue("@4", Strings.Left(Format(intARAERST, "0000"), 2) & ":" & Strings.Right(Format(intARAERST, "0000"), 2))
                                         .Parameters.AddWithValue("@5", intGESPAUSE)
                                         .Parameters.AddWithValue("@6", Strings.Left(Format(intARE, "0000"), 2) & ":" & Strings.Right(Format(intARE, "0000"), 2))
                                         .Parameters.AddWithValue("@7", funMinutesToTime(intGESMIN - intGESPAUSE, 1))
@@ -1910,6 +1910,7 @@ Public Class frm40200_AnwesenheitMonat
                     Select Case CInt(drKopf.Item("BPBSKEY"))
                         Case 1000
                             intARA = drKopf.Item("BPZEIT")
+                            If intARAERST = 0 Then intARAERST = intARA
                         Case 2000
                             intARE = drKopf.Item("BPZEIT")
 
@@ -2057,7 +2058,7 @@ Public Class frm40200_AnwesenheitMonat
                             .Parameters.AddWithValue("@1", intGESMIN - intGESPAUSE)
                             .Parameters.AddWithValue("@2", intAMZEITKTO)
                             .Parameters.AddWithValue("@3", strPNNAME)
-                            .Parameters.AddWithValue("@4", Strings.Left(Format(intARA, "0000"), 2) & ":" & Strings.Right(Format(intARA, "0000"), 2))
+                            .Parameters.AddWithValue("@4", Strings.Left(Format(intARAERST, "0000"), 2) & ":" & Strings.Right(Format(intARAERST, "0000"), 2))
                             .Parameters.AddWithValue("@5", intGESPAUSE)
                             .Parameters.AddWithValue("@6", Strings.Left(Format(intARE, "0000"), 2) & ":" & Strings.Right(Format(intARE, "0000"), 2))
                             .Parameters.AddWithValue("@7", funMinutesToTime(intGESMIN - intGESPAUSE, 1))
