@@ -96,6 +96,13 @@ Public Class QSTIME10PersonalTests
         Assert.That(Meldung("Mindestens eine Personalnummer"), [Is].False, Alles())
         Assert.That(Lesen(strFIL, "SELECT ZMNR FROM tblZeitmodell").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))), [Is].EqualTo({"20"}))
         Assert.That(frm.dgv01.Rows.Count, [Is].EqualTo(1))
+        ' eine eingetippte Nummer ohne Modell: nichts gelöscht, keine Fehlermeldung
+        Meldungen.Clear()
+        frm.txtZMNR.Text = "99"
+        Antworten.Enqueue(DialogResult.Yes)
+        frm.BUTH03.PerformClick()
+        Assert.That(Meldungen.Concat(Fehler), [Is].EqualTo({"Soll das Zeitmodell wirklich gelöscht werden?"}), Alles())
+        Assert.That(frm.dgv01.Rows.Count, [Is].EqualTo(1))
 
         ' die höchste laufende Nummer eines gelöschten Modells (30, mit Tag) bekommt das nächste Modell (40) nicht
         For Each strNR In {"30", "40"}
@@ -323,13 +330,19 @@ Public Class QSTIME10PersonalTests
         frmFA.Close()
 
         ' Überstundenauszahlung März 2,5 Std.
+        ' ein Feld ohne Zahl hält das Fenster offen, bis es berichtigt ist
         ImFenster(Of frm20173_PersonalUebAuszahlung)(Function(u)
                                                          u.txt03.Text = "2,5"
                                                          u.txt04.Text = ""
+                                                         u.txt05.Text = ","
+                                                         u.BUTH01.PerformClick()
+                                                         If Not u.Visible Then Return True
+                                                         u.txt05.Text = ""
                                                          u.BUTH01.PerformClick()
                                                          Return True
                                                      End Function)
         frm.butUEBAUS.PerformClick()
+        Assert.That(Meldung("Bitte nur Zahlen eingeben."), Alles())
         Assert.That(Lesen(strFIL, "SELECT PNNR, PNUEAUS03, PNUEAUS04 FROM tblPersonal WHERE PNUEAUS03 > 0").Rows.Cast(Of DataRow).
                     Select(Function(r) String.Join("|", r.ItemArray)), [Is].EqualTo({"1001|2,5|0"}), Alles())
         ' die Maske hält danach, was gespeichert ist: der Saldo ohne die Auszahlung, beim zweiten Öffnen steht sie noch da

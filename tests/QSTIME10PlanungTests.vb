@@ -296,6 +296,14 @@ Public Class QSTIME10PlanungTests
         dt = Lesen(strFIL, "SELECT BPBULFD, BPZEIT, BPBSKEY FROM tblBuchungenPositionen ORDER BY BPBULFD, BPLFDNR")
         Assert.That(dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)),
                     [Is].EqualTo({"1 800 1000", "1 1200 2050", "1 1230 1050", "1 1630 2000", "2 700 1000", "2 1200 2050", "2 1230 1050", "2 1500 2000", "78 900 1000"}))
+        ' ein Samstag, für den das Zeitmodell keinen Tag hat: keine Pausen aus dem zuletzt gelesenen Modelltag
+        Schicht("1003", datANF.AddDays(5), 700, 1100)
+        frm.txtVONDAT.Text = "06.03.2027"
+        frm.txtBISDAT.Text = "06.03.2027"
+        Antworten.Enqueue(DialogResult.Yes)
+        frm.BUTH02.PerformClick()
+        dt = Lesen(strFIL, "SELECT BPZEIT, BPBSKEY FROM tblBuchungenPositionen WHERE BPBULFD = 3 ORDER BY BPLFDNR")
+        Assert.That(dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)), [Is].EqualTo({"700 1000", "1100 2000"}), String.Join(" / ", Meldungen))
         ' die Maske steht wieder, wo sie geschlossen wurde
         frm.Location = New Drawing.Point(40, 50)
         frm.BUTH01.PerformClick()
