@@ -275,7 +275,7 @@ Public Class frm20107_Kennwörter
                                       MessageBoxIcon.Question, _
                                       MessageBoxDefaultButton.Button2)
         End If
-        If intRESP <> 6 Then
+        If intRESP <> vbYes Then
             Exit Sub
         End If
 

@@ -273,7 +273,7 @@ Public Class frm20140_Abteilungen
         End If
         ' 6 is the numeric value of DialogResult.Yes, so any other answer in intRESP ends the
         ' delete here.
-        If intRESP <> 6 Then
+        If intRESP <> vbYes Then
             Exit Sub
         End If
 

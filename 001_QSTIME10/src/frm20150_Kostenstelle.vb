@@ -245,7 +245,7 @@ Public Class frm20150_Kostenstelle
 		End If
 		' DialogResult.Yes has the value 6. When showMesForm returns True no box is shown here, so
 		' intRESP keeps the value it had before and that value decides.
-		If intRESP <> 6 Then
+		If intRESP <> vbYes Then
 			Exit Sub
 		End If
 

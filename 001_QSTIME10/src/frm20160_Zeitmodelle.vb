@@ -463,7 +463,7 @@ Public Class frm20160_Zeitmodelle
         End If
 
         ' Only a Yes answer, value 6, that is stored in intRESP lets the deletion go on.
-        If intRESP <> 6 Then
+        If intRESP <> vbYes Then
             Exit Sub
         End If
 

@@ -67,7 +67,7 @@ Partial Public Class frm20170_Personal
 
                 ' 6 is the Yes value of the standard message-box results, so only a Yes clears the
                 ' account.
-                If intRESP = 6 Then
+                If intRESP = vbYes Then
                     txtZKABDAT.Text = ""
                     txtZKANF.Text = ""
                     txtZKSALDO.Text = ""

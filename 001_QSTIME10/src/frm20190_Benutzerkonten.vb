@@ -362,7 +362,7 @@ Public Class frm20190_Benutzerkonten
             End If
             ' 6 is the numeric value of DialogResult.Yes, so any other answer leaves the entry
             ' untouched.
-            If intRESP <> 6 Then Exit Sub
+            If intRESP <> vbYes Then Exit Sub
 
             If cDB.tOJ_OPEN() = True Then
                 strPcKRIT = "OBJBEZ = '" & txtFUNK.Text.Replace("'", "''") & "' AND OBJLANG = 'DE'"

@@ -294,7 +294,7 @@ Public Class frm20200_Aufträge
         End If
         ' 6 is the value of DialogResult.Yes. Any other answer, including No as the default
         ' button, cancels the delete.
-        If Not intRESP = 6 Then
+        If Not intRESP = vbYes Then
             Exit Sub
         End If
 

@@ -335,7 +335,7 @@ Public Class frm20210_Stempeluhren
 
         ' 6 is the numeric value of DialogResult.Yes. Anything else, including No, the default
         ' button, cancels the delete.
-        If intRESP <> 6 Then Exit Sub
+        If intRESP <> vbYes Then Exit Sub
 
         Try
             With cDB

@@ -227,6 +227,6 @@ Public Class frm30100_Urlaubskalender
             strPcERRTXT = "Sollen die Einträge der markierten Tage gelöscht werden?"
             intRESP = MessageBox.Show(strPcERRTXT, "Bitte bestätigen!", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
         End If
-        If intRESP = 6 Then subSPEICHERN("")
+        If intRESP = vbYes Then subSPEICHERN("")
     End Sub
 End Class

@@ -378,7 +378,7 @@ Partial Public Class frm30110_PEP_Woche
         End If
         ' 6 is DialogResult.Yes. Any other stored answer cancels the copy before anything is
         ' deleted.
-        If intRESP <> 6 Then Exit Sub
+        If intRESP <> vbYes Then Exit Sub
         'Datumsberechnung Mehrfachanlage
         strPcSQL = "SELECT DISTINCT tblPersonal.PNABTL, tblEinsatzplan.EPPNNR "
         strPcSQL = strPcSQL & "From tblPersonal INNER JOIN tblEinsatzplan ON (tblPersonal.PNNR = tblEinsatzplan.EPPNNR) AND "

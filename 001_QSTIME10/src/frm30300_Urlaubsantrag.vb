@@ -458,9 +458,9 @@ Public Class frm30300_Urlaubsantrag
                 ' other text matches no case.
                 Select Case cbxSTATUS.Text
                     Case "1"
-                        intRESP = 6
+                        intRESP = vbYes
                     Case "2"
-                        intRESP = 6
+                        intRESP = vbYes
                     Case "3"
                         If cMES.showMesForm(lngPcOBJNR, 6, "DE") = False Then
                             strPcERRTXT = "Möchten Sie den Urlaubsantrag  genehmigen?"
@@ -485,7 +485,7 @@ Public Class frm30300_Urlaubsantrag
 
                 ' 6 is the numeric value of DialogResult.Yes, so only a Yes, or status 1 or 2,
                 ' leads to a write.
-                If intRESP = 6 Then
+                If intRESP = vbYes Then
                     If .tUA_OPEN Then
                         If .tUA_FIND Then
                             bolPcNEW = False

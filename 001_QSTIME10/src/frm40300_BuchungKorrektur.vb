@@ -229,7 +229,7 @@ Public Class frm40300_BuchungKorrektur
             strPcERRTXT = "Soll die Buchung " & funZEILE() & " gelöscht werden?"
             intRESP = MessageBox.Show(strPcERRTXT, "Bitte bestätigen!", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
         End If
-        If intRESP <> 6 Then Exit Sub
+        If intRESP <> vbYes Then Exit Sub
         strPcSQL = "DELETE FROM tblBuchungenPositionen WHERE BPLFDNR = ?;"
         subAUSFUEHREN(funZEILE(), "", CLng(dgv01.CurrentRow.Cells(0).Value))
     End Sub

@@ -49,7 +49,7 @@ Partial Public Class frm40400_Monatsabschluss
             strPcERRTXT = "ACHTUNG! Der Jahresabschluss kann NICHT wiederholt werden. Soll der Jahresabschluss jetzt ausgeführt werden?"
             intRESP = CInt(MessageBox.Show(strPcERRTXT, "Bitte bestätigen!", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2))
         End If
-        If intRESP <> 6 Then
+        If intRESP <> vbYes Then
             Exit Sub
         End If
 

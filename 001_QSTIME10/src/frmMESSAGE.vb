@@ -227,7 +227,7 @@ Public Class frmMESSAGE
 
         If Me.chk04.CheckState = CheckState.Checked Then cMES.sendERRMAIL(Me.txt02.Text)
 
-        intRESP = 2
+        intRESP = vbCancel
 
         ' Cancel stores its answer but leaves the pending message flags and texts as they are.
         Me.Close()
