@@ -374,6 +374,18 @@ Public Class QSTIME10StammdatenTests
         Antworten.Enqueue(DialogResult.Yes)
         frm.BUTH03.PerformClick()
         Assert.That(Werte("SELECT ACOBJEKT FROM tblAccessControl"), [Is].EqualTo({"20140"}))
+        ' eine Funktion, die es nicht gibt, speichert nichts; ein Eintrag ohne Funktionsnamen erscheint nicht
+        Lesen(strFIL, "INSERT INTO tblAccessControl (ACTYP, ACNAME, ACOBJEKT, ACOFF, ACAEN, ACLOE, ACNEU, ACDRU) VALUES (2, 'meier', 99999, 1, 1, 1, 1, 1)")
+        frm.txtFUNK.Text = "Kostenstelle"
+        frm.chkOPEN.Checked = True
+        frm.BUTH02.PerformClick()
+        Assert.That(Meldungen.Last(), [Is].EqualTo("Bitte wählen Sie zunächst eine Funktion aus!"))
+        Assert.That(Werte("SELECT ACOBJEKT FROM tblAccessControl"), [Is].EqualTo({"20140", "99999"}))
+        ImSuchdialog("meier")
+        frm.butUSER.PerformClick()
+        Assert.That(frm.dgv01.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join(",", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))),
+                    [Is].EqualTo({"Abteilungen,0,0,0,0,0"}), Berichtet())
+        Lesen(strFIL, "DELETE FROM tblAccessControl WHERE ACOBJEKT = 99999")
         ' eigene Rechte nicht
         frm.txtUSER.Text = "admin"
         frm.txtFUNK.Text = "Abteilungen"

@@ -53,8 +53,8 @@ Public Class QSTIME10StartTests
     End Sub
 
     ''' <summary>Anmeldung im eigenen Prozess (der Weg endet mit End); das Programm muss sich selbst beenden.</summary>
-    Private Function AnmeldungImProzess(strPWD As String) As String
-        Environment.SetEnvironmentVariable("QST_EINGABEN", "txtUSR=admin;txtPWD=" & strPWD & ";butOK")
+    Private Function AnmeldungImProzess(strPWD As String, Optional strUSR As String = "admin") As String
+        Environment.SetEnvironmentVariable("QST_EINGABEN", "txtUSR=" & strUSR & ";txtPWD=" & strPWD & ";butOK")
         Dim uhr As Stopwatch = Stopwatch.StartNew()
         Dim strAUS As String = StarteProzess(40, "QSTIME10", "strLCKEY211=" & New String("x"c, 14))
         Assert.That(uhr.Elapsed.TotalSeconds, [Is].LessThan(40), "Programm nicht beendet")
@@ -66,6 +66,8 @@ Public Class QSTIME10StartTests
         Assert.That(AnmeldungImProzess("falsch"), Does.Contain("MELDUNG: Das kennwort ist falsch!"))
         ' das Kennwort in anderer Schreibweise findet die Suche, die genaue Prüfung weist es ab
         Assert.That(AnmeldungImProzess("GEHEIM"), Does.Contain("MELDUNG: Das Kennwort ist falsch!"))
+        ' der Entwicklername braucht das Kennwort von admin, das Tagesdatum genügt nicht
+        Assert.That(AnmeldungImProzess(Format(Today, "yyyyMMdd"), "DEV"), Does.Contain("MELDUNG: Das kennwort ist falsch!"))
     End Sub
 
     <Test>

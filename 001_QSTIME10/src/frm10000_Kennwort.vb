@@ -86,9 +86,9 @@ Public Class frm10000_Kennwort
 
                 If cDB.tKW_OPEN = True Then
 
-                    If txtUSR.Text = "DEV" And txtPWD.Text = Format(Now, "yyyyMMdd") Then
+                    If txtUSR.Text = "DEV" Then
 
-                        strPcKRIT = "KWNAME = 'admin'"
+                        strPcKRIT = "KWNAME = 'admin' AND KWKENN = '" & Replace(txtPWD.Text, "'", "''") & "'"
                         dtROWS = cDB.dtKW.Select(strPcKRIT)
                         intPcDEV = 1
 
@@ -205,6 +205,9 @@ Public Class frm10000_Kennwort
 
                     End If
 
+                Else
+                    Application.Exit()
+                    Exit Sub
                 End If
 
             Else

@@ -479,12 +479,11 @@ Partial Public Class frm10200_Auswahl
     End Sub
 
     ''' <summary>
-    ''' Access here depends only on the user name, not on cDB. UCase makes the check
-    ''' case-insensitive, so "admin", "Dev" and "test" all pass, and every other name is refused.
+    ''' Access here depends on the stored right for 20190, as in BUT53_Click_1.
     ''' </summary>
     Private Sub BUT53_Click(sender As System.Object, e As System.EventArgs)
         lngPcOBJNR = 20190
-        If UCase(strPcUSER) <> "ADMIN" And UCase(strPcUSER) <> "DEV" And UCase(strPcUSER) <> "TEST" Then
+        If cDB.tAC_READ AndAlso Not cDB.tACOFF Then
             If Not cMES.showMesForm(CLng(100), 1, "DE") Then
                 strPcERRTXT = "Keine Berechtigung zum Öffnen!"
                 MessageBox.Show(strPcERRTXT)

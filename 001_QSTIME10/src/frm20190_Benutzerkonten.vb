@@ -97,6 +97,8 @@ Public Class frm20190_Benutzerkonten
                             dtROWS = cDB.dtOJ.Select(strPcKRIT)
                             If dtROWS.Length > 0 Then
                                 .Rows.Add(CStr(dtROWS(0)("OBJBEZ")))
+                            Else
+                                Continue For
                             End If
                             ' Each Boolean flag is written as the text "1" or "0", which matches
                             ' the header's legend. The click handler compares these cells with
@@ -218,6 +220,12 @@ Public Class frm20190_Benutzerkonten
                 dtROWS = cDB.dtOJ.Select(strPcKRIT)
                 If dtROWS.Length > 0 Then
                     cDB.tACOBJ = CLng(dtROWS(0)("OBJNR"))
+                Else
+                    If cMES.showMesForm(lngPcOBJNR, 4, "DE") = False Then
+                        strPcERRTXT = "Bitte wählen Sie zunächst eine Funktion aus!"
+                        MessageBox.Show(strPcERRTXT)
+                    End If
+                    Exit Sub
                 End If
             End If
             ' Swaps the shared values for the chosen user and function, so the cDB calls below run
@@ -325,6 +333,7 @@ Public Class frm20190_Benutzerkonten
             chkPRT.Checked = False
             txtFUNK.Focus()
         Catch ex As Exception
+            If strALTUSER IsNot Nothing Then strPcUSER = strALTUSER : lngPcOBJNR = lngALTOBJNR : cDB.tAC_READ()
             strPcERRMES = ex.Message & vbLf &
             "Reason: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50) & vbLf &
             "Source: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50)
@@ -369,6 +378,12 @@ Public Class frm20190_Benutzerkonten
                 dtROWS = cDB.dtOJ.Select(strPcKRIT)
                 If dtROWS.Length > 0 Then
                     cDB.tACOBJ = CLng(dtROWS(0)("OBJNR"))
+                Else
+                    If cMES.showMesForm(lngPcOBJNR, 4, "DE") = False Then
+                        strPcERRTXT = "Bitte wählen Sie zunächst eine Funktion aus!"
+                        MessageBox.Show(strPcERRTXT)
+                    End If
+                    Exit Sub
                 End If
             End If
             strALTUSER = strPcUSER
@@ -403,7 +418,12 @@ Public Class frm20190_Benutzerkonten
             chkPRT.Checked = False
             txtFUNK.Focus()
         Catch ex As Exception
-
+            If strALTUSER IsNot Nothing Then strPcUSER = strALTUSER : lngPcOBJNR = lngALTOBJNR : cDB.tAC_READ()
+            strPcERRMES = ex.Message & vbLf &
+            "Reason: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50) & vbLf &
+            "Source: " & Microsoft.VisualBasic.Right(ex.StackTrace, 50)
+            strPcERRTXT = "Fehler beim Löschen Benutzerkonto!"
+            MessageBox.Show(strPcERRTXT)
         End Try
 
     End Sub
