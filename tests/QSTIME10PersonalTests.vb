@@ -167,7 +167,7 @@ Public Class QSTIME10PersonalTests
         Meldungen.Clear()
         ImFenster(Of frm20162_ZeitmodellWochen)(
             Function(w)
-                w.txt3TAZ.Text = "04:00"
+                w.txt3TAZ.Text = "09:00"
                 w.txt3ANF.Text = "07:55"
                 w.txt3END.Text = "16:00"
                 w.BUTH02.PerformClick()

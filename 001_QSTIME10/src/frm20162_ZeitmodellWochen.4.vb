@@ -166,9 +166,9 @@ Partial Public Class frm20162_ZeitmodellWochen
 
                     ' Fails when the target is larger than the span minus the three breaks. With
                     ' span 525, breaks 30 and 15, and target 480, the result is 480 − (525 − 45) =
-                    ' 0, so the day passes. With a target of 510 (08:30) the result is −30 and the
-                    ' day fails.
-                    If intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) < 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
+                    ' 0, so the day passes. With a target of 510 (08:30) the result is 30 and the
+                    ' day fails. A day without a span (no times, or over midnight) is not checked.
+                    If intPcPAUS > 0 And intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) > 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
                         bolERRORF1 = True
                         ' strPcERRMES is not declared in this method, so it is a field shared with
                         ' the rest of the class. Each failure overwrites it with the current day's
@@ -241,7 +241,7 @@ Partial Public Class frm20162_ZeitmodellWochen
                         intPcP3 = CInt(strPcSOLL)
                     End If
 
-                    If intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) < 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
+                    If intPcPAUS > 0 And intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) > 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
                         bolERRORF1 = True
                         strPcERRMES = "Bitte prüfen Sie Ihre Eingabe für " & strPcDAY & "!"
                         MessageBox.Show(strPcERRMES, "Falsche Eingabe", _
@@ -308,7 +308,7 @@ Partial Public Class frm20162_ZeitmodellWochen
                         intPcP3 = CInt(strPcSOLL)
                     End If
 
-                    If intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) < 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
+                    If intPcPAUS > 0 And intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) > 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
                         bolERRORF1 = True
                         strPcERRMES = "Bitte prüfen Sie Ihre Eingabe für " & strPcDAY & "!"
                         MessageBox.Show(strPcERRMES, "Falsche Eingabe", _
@@ -372,7 +372,7 @@ Partial Public Class frm20162_ZeitmodellWochen
                         intPcP3 = CInt(strPcSOLL)
                     End If
 
-                    If intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) < 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
+                    If intPcPAUS > 0 And intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) > 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
                         bolERRORF1 = True
                         strPcERRMES = "Bitte prüfen Sie Ihre Eingabe für " & strPcDAY & "!"
                         MessageBox.Show(strPcERRMES, "Falsche Eingabe", _
@@ -436,7 +436,7 @@ Partial Public Class frm20162_ZeitmodellWochen
                         intPcP3 = CInt(strPcSOLL)
                     End If
 
-                    If intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) < 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
+                    If intPcPAUS > 0 And intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) > 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
                         bolERRORF1 = True
                         strPcERRMES = "Bitte prüfen Sie Ihre Eingabe für " & strPcDAY & "!"
                         MessageBox.Show(strPcERRMES, "Falsche Eingabe", _
@@ -501,7 +501,7 @@ Partial Public Class frm20162_ZeitmodellWochen
                         intPcP3 = CInt(strPcSOLL)
                     End If
 
-                    If intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) < 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
+                    If intPcPAUS > 0 And intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) > 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
                         bolERRORF1 = True
                         strPcERRMES = "Bitte prüfen Sie Ihre Eingabe für " & strPcDAY & "!"
                         MessageBox.Show(strPcERRMES, "Falsche Eingabe", _
@@ -568,7 +568,7 @@ Partial Public Class frm20162_ZeitmodellWochen
 
                     ' Same comparison as on the other days. A failure here still counts toward the
                     ' overall result because bolERRORF1 is only tested after the loop.
-                    If intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) < 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
+                    If intPcPAUS > 0 And intPcSOLL - (intPcPAUS - intPcP1 - intPcP2 - intPcP3) > 0 Then               'Prüfen der SollZeit gegen Differenz Soll zu -Pausenzeit
                         bolERRORF1 = True
                         strPcERRMES = "Bitte prüfen Sie Ihre Eingabe für " & strPcDAY & "!"
                         MessageBox.Show(strPcERRMES, "Falsche Eingabe", _
