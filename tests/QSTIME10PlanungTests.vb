@@ -366,13 +366,13 @@ Public Class QSTIME10PlanungTests
         Assert.That(frm.dgv01.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(2).Value & " " & r.Cells(84).Value), [Is].EqualTo({"1001 ", "1002 U"}))
         frm.BUTH03.PerformClick()
         Assert.That(frm.dgv01.Columns(13).HeaderText, [Is].EqualTo("Bemerkung"))
-        ' ablehnen: der Kalender der Person im Zeitraum wird geleert; dann löschen
+        ' ablehnen: die Tage des Antrags verlassen den Kalender, der Krankentag bleibt; dann löschen
         Klicken(frm.dgv01, "3", "OnCellClick")
         frm.cbxSTATUS.Text = "4"
         Antworten.Enqueue(DialogResult.Yes)
         frm.BUTH02.PerformClick()
         Assert.That(Meldung("Der Personalkalender wurde gelöscht!"))
-        Assert.That(Kalender(), [Is].Empty)
+        Assert.That(Kalender(), [Is].EqualTo({"20270305 K "}))
         Klicken(frm.dgv01, "4", "OnCellClick")
         frm.cbxSTATUS.Text = "9"
         Antworten.Enqueue(DialogResult.Yes)

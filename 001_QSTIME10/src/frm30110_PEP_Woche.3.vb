@@ -238,15 +238,16 @@ Partial Public Class frm30110_PEP_Woche
 
             ' Alle Controls, die wir hinzugefügt haben, löschen
             strBUG = "118"
-            ' Runs backwards because RemoveAt shifts the indexes of later controls; only labels
-            ' named with the lblT prefix, the shift blocks made below, are removed.
+            ' Runs backwards because Dispose takes the label out and shifts the indexes of later
+            ' controls; only labels named with the lblT prefix, the shift blocks made below, go.
             For i = Me.Controls.Count - 1 To 0 Step -1
                 ' Ist das Control ein Label?
                 If TypeOf Me.Controls.Item(i) Is Label Then
                     ' Ist es ein von uns erstelltes Control?
                     If Strings.Left(Me.Controls.Item(i).Name, 4) = "lblT" Then
                         ' ja also löschen
-                        Me.Controls.RemoveAt(i)
+                        ToolTip1.SetToolTip(Me.Controls.Item(i), Nothing)
+                        Me.Controls.Item(i).Dispose()
                     End If
                 End If
             Next i

@@ -264,9 +264,10 @@ Public Class frm30300_Urlaubsantrag
 
     ''' <summary>
     ''' Loads the clicked request into the edit fields. The number comes from column 2 of the
-    ''' current row, which is "lfd. Nr." in the request-list layout.
+    ''' current row, which is "lfd. Nr." in the request-list layout; the planning grid loads nothing.
     ''' </summary>
     Private Sub dgv01_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv01.CellClick
+        If bolURLI = True Then Exit Sub
         Try
             ' When the grid has no current row, CurrentRow is Nothing. The exception that follows
             ' is reported by the Catch.
@@ -650,13 +651,13 @@ Public Class frm30300_Urlaubsantrag
                                     Dim lngBISDAT As Integer = Format(datBISDAT, "yyyyMMdd")
                                     .tPNNR = .drUA("UAPNNR").ToString
 
-                                    ' Deletes every calendar row of this person in the range,
-                                    ' whatever its PKTYP or remark, so entries that came from
-                                    ' elsewhere in those days are removed too.
+                                    ' Deletes the calendar rows of this person in the range that
+                                    ' a request wrote (remark "Url.-Antrag ..."); entries that came
+                                    ' from elsewhere in those days, such as sick days, stay.
                                     Dim strSQL As String = "DELETE tblPersonalKalender.PKMANR, tblPersonalKalender.PKSTORT, tblPersonalKalender.PKPNNR, tblPersonalKalender.PKDATUM, "
                                     strSQL += "tblPersonalKalender.* From tblPersonalKalender "
                                     strSQL += "WHERE (((tblPersonalKalender.PKMANR)=?) AND ((tblPersonalKalender.PKSTORT)=?) AND ((tblPersonalKalender.PKPNNR)=?) AND "
-                                    strSQL += "((tblPersonalKalender.PKDATUM) Between ? And ?));"
+                                    strSQL += "((tblPersonalKalender.PKDATUM) Between ? And ?) AND ((tblPersonalKalender.PKBEMERK) Like ?));"
 
                                     ' Runs on cDB.conFIL directly. That connection has to be
                                     ' closed at this point, because Open on an open connection
@@ -668,6 +669,7 @@ Public Class frm30300_Urlaubsantrag
                                         .Parameters.AddWithValue("@p3", cDB.tPNNR)
                                         .Parameters.AddWithValue("@p4", lngVONDAT)
                                         .Parameters.AddWithValue("@p5", lngBISDAT)
+                                        .Parameters.AddWithValue("@p6", "Url.-Antrag %")
                                     End With
                                     cDB.conFIL.Open()
                                     cmDEL07.ExecuteNonQuery()

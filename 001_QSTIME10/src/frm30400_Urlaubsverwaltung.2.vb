@@ -235,12 +235,12 @@ Partial Public Class frm30400_Urlaubsverwaltung
             ' where an exception occurred.
             strBUG = "118"
             ' Removes the bar labels added by the previous call, recognised by their "lblT" name
-            ' prefix. The loop runs backwards because RemoveAt shifts the indices of later
-            ' controls.
+            ' prefix. The loop runs backwards because Dispose takes each one out and shifts the
+            ' indices of later controls.
             For intZ1 As Integer = Me.Controls.Count - 1 To 0 Step -1
                 If TypeOf (Me.Controls.Item(intZ1)) Is Label Then
                     If Microsoft.VisualBasic.Left(Me.Controls.Item(intZ1).Name, 4) = "lblT" Then
-                        Me.Controls.RemoveAt(intZ1)
+                        Me.Controls.Item(intZ1).Dispose()
                     End If
                 End If
             Next intZ1
@@ -301,8 +301,8 @@ Partial Public Class frm30400_Urlaubsverwaltung
                             strBUG = "124"
                             ' Finds the employee's slot: an existing slot with the same PNNR, or
                             ' else the first empty one, so slots follow the order of first
-                            ' appearance. With more than ten employees no slot is found and
-                            ' intZPERS keeps its previous value.
+                            ' appearance. With more than ten employees no slot is found, and
+                            ' the days of those further employees are not drawn.
                             For intZ1 As Integer = 0 To 9
                                 If strARRPERS(intZ1) <> .drPKF("PNNR").ToString Then
                                     If strARRPERS(intZ1) = "" Then
@@ -331,7 +331,7 @@ Partial Public Class frm30400_Urlaubsverwaltung
                             intTAG = CInt(Microsoft.VisualBasic.Right(.drPKF("PKDATUM").ToString, 2)) - 1
                             intTAG += intERSTTG(intZ)
 
-                            arrLBL(intZ * 10 + intZPERS, intTAG) = 1
+                            If strARRPERS(intZPERS) = .drPKF("PNNR").ToString Then arrLBL(intZ * 10 + intZPERS, intTAG) = 1
                         Next
                     End If
                 End If
