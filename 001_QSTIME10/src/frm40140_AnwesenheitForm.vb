@@ -546,7 +546,7 @@ Public Class frm40140_AnwesenheitForm
                                         strSQLTMP = "UPDATE ttmpAnwesendTag SET ttmpAnwesendTag.ATHINWEIS = ?, "
                                         ' intPcZCHECK picks the column pair, for example the 3rd
                                         ' booking of a person writes ATSZ3 and ATBS3. Only nine
-                                        ' pairs exist, and no Case goes beyond 9.
+                                        ' pairs exist; a tenth booking and later set only the flags.
                                         Select Case intPcZCHECK
                                             Case 1
                                                 strSQLTMP += "ttmpAnwesendTag.ATSZ1 = ?, ttmpAnwesendTag.ATBS1 = ? "
@@ -635,7 +635,7 @@ Public Class frm40140_AnwesenheitForm
                                                             bolAuKom = False
                                                     End Select
 
-                                                    .ExecuteNonQuery()
+                                                    If intPcZCHECK <= 9 Then .ExecuteNonQuery()
                                                     .Dispose()
                                                 End With
                                             End Using

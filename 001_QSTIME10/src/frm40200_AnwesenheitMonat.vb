@@ -547,7 +547,7 @@ Public Class frm40200_AnwesenheitMonat
                 End While
                 While iMINUTE <> 0
                     iANFZEIT += 1
-                    If Strings.Left(Format(iANFZEIT, "0000"), 2) = "60" Then
+                    If Strings.Right(Format(iANFZEIT, "0000"), 2) = "60" Then
                         iANFZEIT += 100
                         iANFZEIT -= 60
                     End If

@@ -166,7 +166,7 @@ Partial Public Class frm40400_Monatsabschluss
                                 dblZKSALDO = 0
                             End If
 
-                            strZKABDATUM = .drPNF("PNZKABDAT").ToString
+                            strZKABDATUM = If(.drPNF("PNZKABDAT") Is DBNull.Value, "0", .drPNF("PNZKABDAT").ToString)
                             intZKJAHR = Strings.Left(strZKABDATUM, 4)
                             intZKMONAT = Strings.Right(strZKABDATUM, 2)
                             dblZKSALDOY = CStr(intZKJAHR) & Format(intZKMONAT, "00") & "01"
@@ -174,7 +174,7 @@ Partial Public Class frm40400_Monatsabschluss
                             strPcSQL = "SELECT tblMonatsabschluss.MOMANR, tblMonatsabschluss.MOSTORT, tblMonatsabschluss.MOPNNR, tblMonatsabschluss.MOJAHR, tblMonatsabschluss.MOMONAT, "
                             strPcSQL = strPcSQL & "tblMonatsabschluss.MOKTOAZ FROM tblMonatsabschluss "
                             strPcSQL = strPcSQL & "WHERE (((tblMonatsabschluss.MOMANR)=?) And ((tblMonatsabschluss.MOSTORT)=?) And ((tblMonatsabschluss.MOPNNR)=?) And "
-                            strPcSQL = strPcSQL & "((tblMonatsabschluss.MOJAHR)>=?) And ((tblMonatsabschluss.MOMONAT)>=?)) "
+                            strPcSQL = strPcSQL & "((tblMonatsabschluss.MOJAHR)=?) And ((tblMonatsabschluss.MOMONAT)>=?)) "
                             strPcSQL = strPcSQL & "ORDER BY tblMonatsabschluss.MOJAHR, tblMonatsabschluss.MOMONAT;"
 
                             Dim dbaZK_COMM As New OleDbCommand
@@ -182,9 +182,10 @@ Partial Public Class frm40400_Monatsabschluss
                             Dim dtaZK_TABL As New DataTable
                             Dim drZK_ROW As DataRow
 
-                            ' Adds up MOKTOAZ from the closings selected by this query, in year
-                            ' and month order, on top of the starting value.
-                            dbaZK_COMM = cDB.CRECOMM(strPcSQL, strPcMANR, strPcSTORT, CStr(.drPNF("PNNR")), intZKJAHR, intZKMONAT)
+                            ' Adds up MOKTOAZ from the closings of the closed year, from the start
+                            ' month when the account began that year, on top of the starting value;
+                            ' earlier years stand in PNZKANF since the year-end closing.
+                            dbaZK_COMM = cDB.CRECOMM(strPcSQL, strPcMANR, strPcSTORT, CStr(.drPNF("PNNR")), Math.Max(intZKJAHR, intJAHR), If(intZKJAHR < intJAHR, 1, intZKMONAT))
                             dbaZK_ADAP.SelectCommand = dbaZK_COMM
                             dbaZK_ADAP.Fill(dtaZK_TABL)
 

@@ -104,11 +104,10 @@ Public Class frm40500_Auftragszeiten
         Dim intZEITBIS As Integer = 0
         Dim intZEITPa As Integer = 0
 
-        ' The text must be exactly dd.MM.yyyy for the slicing to work. For "05.03.2017" it builds
-        ' "2017" & "03" & "05" = "20170305", which VB converts to the Integer 20170305, the same
-        ' yyyymmdd form as BKDATUM.
+        ' Any text that IsDate accepts is formatted as yyyyMMdd: "5.3.2017" gives "20170305",
+        ' which VB converts to the Integer 20170305, the same yyyymmdd form as BKDATUM.
         If IsDate(txtVONDAT.Text) = True Then
-            intTIMEVONDAT = Microsoft.VisualBasic.Right(txtVONDAT.Text, 4) & Mid(txtVONDAT.Text, 4, 2) & Microsoft.VisualBasic.Left(txtVONDAT.Text, 2)
+            intTIMEVONDAT = Format(CDate(txtVONDAT.Text), "yyyyMMdd")
         Else
             ' Message 2 is the "from date" error and message 3 (below) the "to date" error. As at
             ' load, the German text is only a fallback used when showMesForm returns False.
@@ -120,7 +119,7 @@ Public Class frm40500_Auftragszeiten
             Exit Sub
         End If
         If IsDate(txtBISDAT.Text) = True Then
-            intTIMEBISDAT = Microsoft.VisualBasic.Right(txtBISDAT.Text, 4) & Mid(txtBISDAT.Text, 4, 2) & Microsoft.VisualBasic.Left(txtBISDAT.Text, 2)
+            intTIMEBISDAT = Format(CDate(txtBISDAT.Text), "yyyyMMdd")
         Else
             If cMES.showMesForm(lngPcOBJNR, 3, "DE") = False Then
                 strPcERRTXT = "Feld <bis Datum> ist falsch!"
@@ -324,8 +323,9 @@ Public Class frm40500_Auftragszeiten
                                 strZTO(3) = Microsoft.VisualBasic.Left(strZEIT, 2) & ":" & Microsoft.VisualBasic.Right(strZEIT, 2)
                                 ' A break end is paired with the latest break start in
                                 ' strBUKEY(3). For 12:00 to 12:30 this adds 30 to intZEITPa, and
-                                ' several breaks in one day add up.
-                                tempTSVO = TimeSpan.Parse(strBUKEY(3))
+                                ' several breaks in one day add up. A break end without a start
+                                ' adds nothing.
+                                tempTSVO = TimeSpan.Parse(If(strBUKEY(3) = "", strZTO(3), strBUKEY(3)))
                                 tempTSBIS = TimeSpan.Parse(strZTO(3))
                                 Dim tempDIFF2 As TimeSpan = tempTSBIS.Subtract(tempTSVO)
                                 ' The midnight rule is the same as above. For 23:50 to 00:10 the
@@ -341,8 +341,9 @@ Public Class frm40500_Auftragszeiten
                                 ' An order end is paired with the latest order start in
                                 ' strBUKEY(2). For 07:30 to 11:45 this adds 255 minutes to
                                 ' intZEITBIS. Several order spans in one day add up, but only the
-                                ' last order number is kept.
-                                tempTSVO = TimeSpan.Parse(strBUKEY(2))
+                                ' last order number is kept. An order end without a start adds
+                                ' nothing.
+                                tempTSVO = TimeSpan.Parse(If(strBUKEY(2) = "", strZTO(2), strBUKEY(2)))
                                 tempTSBIS = TimeSpan.Parse(strZTO(2))
                                 Dim tempDIFF2 As TimeSpan = tempTSBIS.Subtract(tempTSVO)
                                 intZEITTMP = (tempDIFF2.Hours) * 60 + (tempDIFF2.Minutes)
