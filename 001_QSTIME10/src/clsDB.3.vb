@@ -110,6 +110,7 @@ Partial Public Class clsDB
                         conSQL.ExecuteNonQuery()
                         conSQL.Connection.Close()
                     Catch ex As Exception
+                        conSQL.Connection.Close()
                         MsgBox("Fehler beim Anlegen tblURLAUBSANTRAG: " & ex.Message)
                     End Try
                 End Using
@@ -152,6 +153,7 @@ Partial Public Class clsDB
                         conSQL.ExecuteNonQuery()
                         conSQL.Connection.Close()
                     Catch ex As Exception
+                        conSQL.Connection.Close()
                         MsgBox("Fehler beim Anlegen tblProtokollDSGVO: " & ex.Message)
                     End Try
                 End Using
@@ -526,6 +528,7 @@ Partial Public Class clsDB
                             conSQL.Connection.Close()
                             funCREFLD = True
                         Catch ex As Exception
+                            conSQL.Connection.Close()
                             ' In the conFIL branch the text is also kept in strPcERRTXT before
                             ' being shown, while the other two branches only display it.
                             strPcERRTXT = "Fehler beim Erweitern Tabelle " & strTABELLE & " " & vbCrLf & ex.Message
@@ -540,6 +543,7 @@ Partial Public Class clsDB
                             conSQL.Connection.Close()
                             funCREFLD = True
                         Catch ex As Exception
+                            conSQL.Connection.Close()
                             MsgBox("Fehler beim Erweitern Tabelle " & strTABELLE & " " & vbCrLf & ex.Message)
                         End Try
                     Case 3 '*** conTMP
@@ -551,6 +555,7 @@ Partial Public Class clsDB
                             conSQL.Connection.Close()
                             funCREFLD = True
                         Catch ex As Exception
+                            conSQL.Connection.Close()
                             MsgBox("Fehler beim Erweitern Tabelle " & strTABELLE & " " & vbCrLf & ex.Message)
                         End Try
                 End Select
