@@ -1,4 +1,4 @@
-Imports QSTIME10
+﻿Imports QSTIME10
 
 ''' <summary>Das Hauptprogramm QSTIME10: Anmeldung, Hauptauswahl, Beenden, Erinnerung an Urlaubsanträge.</summary>
 <TestFixture>
@@ -88,6 +88,16 @@ Public Class QSTIME10StartTests
         Assert.That(Warten(Function() Programme("QSTFST10.EXE").Count > 0), "Assistent nicht gestartet")
         Assert.That(frmKW.IsDisposed)
         Assert.That(Auswahl(), [Is].Null)
+        ' ohne den Schlüssel des Setups (erster Start) steht in strPcPROGPATH der Programmordner
+        For Each p In Programme("QSTFST10.EXE")
+            p.Kill()
+            p.WaitForExit(5000)
+        Next
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\BRIVIVEL\QSYTIME", False)
+        Environment.SetEnvironmentVariable("QST_EINGABEN", "CBXWIZZ;butOK")
+        ' der Assistent erbt die Ausgabe des Programms, sie endet erst mit ihm (TearDown)
+        Dim tskAUS = Task.Run(Function() StarteProzess(40, "QSTIME10", "strLCKEY211=" & New String("x"c, 14)))
+        Assert.That(Warten(Function() Programme("QSTFST10.EXE").Count > 0), If(tskAUS.IsCompleted, tskAUS.Result, ""))
     End Sub
 
     ''' <summary>

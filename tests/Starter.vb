@@ -3,7 +3,7 @@
 ''' mono QSYTIME.Tests.exe PROGRAMM [Feld=Wert …]. Die Felder (z. B. strLCKEY211) sind die, die die zweite
 ''' Schlüsseldatei der Installation liefert; ohne sie ist es der Start aus dem README. Meldungsfenster werden
 ''' beantwortet (QST_ANTWORTEN=Yes,No,…) und ihr Text steht als "MELDUNG: …" auf der Ausgabe. Eingaben in das
-''' erste Fenster: QST_EINGABEN=txtUSR=admin;txtPWD=x;butOK (Steuerelement=Text; ohne "=" wird es geklickt).
+''' erste Fenster: QST_EINGABEN=txtUSR=admin;txtPWD=x;butOK (Steuerelement=Text; ohne "=" wird es geklickt, ein Haken gesetzt).
 ''' </summary>
 Module Starter
     Sub Main(args() As String)
@@ -25,7 +25,13 @@ Module Starter
                                     timEIN.Stop()
                                     For Each strEIN In strEINGABEN.Split(";"c)
                                         Dim ctl As Control = Application.OpenForms(0).Controls.Find(strEIN.Split("="c)(0), True)(0)
-                                        If strEIN.Contains("=") Then ctl.Text = strEIN.Split("="c)(1) Else CType(ctl, Button).PerformClick()
+                                        If strEIN.Contains("=") Then
+                                            ctl.Text = strEIN.Split("="c)(1)
+                                        ElseIf TypeOf ctl Is CheckBox Then
+                                            CType(ctl, CheckBox).Checked = True
+                                        Else
+                                            CType(ctl, Button).PerformClick()
+                                        End If
                                     Next
                                 End Sub
         asm.EntryPoint.Invoke(Nothing, New Object() {args.Take(0).ToArray()})

@@ -74,6 +74,7 @@ Public Class frm10000_Kennwort
                 Dim myProcess As System.Diagnostics.Process
                 myProcess = New System.Diagnostics.Process()
                 strPcPROGPATH = Replace(strPcPROGPATH, "QSTIME10", "QSTFST10")
+                If System.IO.Directory.Exists(strPcPROGPATH) Then strPcPROGPATH = System.IO.Path.Combine(strPcPROGPATH, "QSTFST10.EXE")
                 myProcess.StartInfo.WindowStyle = ProcessWindowStyle.Normal
                 myProcess.StartInfo.FileName = strPcPROGPATH
                 myProcess.Start()
