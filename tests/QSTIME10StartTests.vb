@@ -1,4 +1,4 @@
-﻿Imports QSTIME10
+Imports QSTIME10
 
 ''' <summary>Das Hauptprogramm QSTIME10: Anmeldung, Hauptauswahl, Beenden, Erinnerung an Urlaubsanträge.</summary>
 <TestFixture>
