@@ -97,7 +97,8 @@ Public Class QSTIME10StartTests
         Environment.SetEnvironmentVariable("QST_EINGABEN", "CBXWIZZ;butOK")
         ' der Assistent erbt die Ausgabe des Programms, sie endet erst mit ihm (TearDown)
         Dim tskAUS = Task.Run(Function() StarteProzess(40, "QSTIME10", "strLCKEY211=" & New String("x"c, 14)))
-        Assert.That(Warten(Function() Programme("QSTFST10.EXE").Count > 0), If(tskAUS.IsCompleted, tskAUS.Result, ""))
+        Dim bolOK = Warten(Function() Programme("QSTFST10.EXE").Count > 0)
+        Assert.That(bolOK, If(bolOK, "", tskAUS.Result))
     End Sub
 
     ''' <summary>

@@ -19,7 +19,8 @@ Module Starter
         Dim strEINGABEN As String = Environment.GetEnvironmentVariable("QST_EINGABEN") & ""
         Dim timEIN As New Timer With {.Interval = 500, .Enabled = strEINGABEN <> ""}
         AddHandler timEIN.Tick, Sub()
-                                    If Application.OpenForms.Count = 0 OrElse Not Application.OpenForms(0).Visible Then Exit Sub
+                                    ' nicht, solange ein Meldungsfenster das Fenster sperrt (ein Klick darauf verfiele)
+                                    If Application.OpenForms.Count = 0 OrElse Not Application.OpenForms(0).Visible OrElse Not Application.OpenForms(0).Enabled Then Exit Sub
                                     ' nicht aus einem DoEvents heraus, das noch im Laden des Fensters läuft
                                     If New StackTrace().GetFrames().Any(Function(f) f.GetMethod().Name = "DoEvents") Then Exit Sub
                                     timEIN.Stop()
