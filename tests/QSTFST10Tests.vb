@@ -70,10 +70,9 @@ Public Class QSTFST10Tests
     <Test>
     Public Sub Willkommen_zeigt_den_Text_und_oeffnet_die_Anleitung()
         Assert.That(frm.lbl02.Text, Does.StartWith("Damit Sie möglichst schnell mit QUISY Time arbeiten können"))
-        Dim strPROT As String = AnzeigeMitschreiben(strDIR)
+        AnzeigeMitschreiben(strDIR)
         frm.Button1.PerformClick() ' die Anleitung, die install.sh in den Programmordner legt
-        Assert.That(Warten(Function() File.Exists(strPROT), 10), "kein Anzeigeprogramm aufgerufen " & String.Join(" | ", Meldungen))
-        Assert.That(File.ReadAllText(strPROT).Trim(), [Is].EqualTo(Path.Combine(Application.StartupPath, "QT_FIRST_STEPS.PDF")))
+        Assert.That(Angezeigt(Path.Combine(Application.StartupPath, "QT_FIRST_STEPS.PDF")), "kein Anzeigeprogramm aufgerufen " & String.Join(" | ", Meldungen))
     End Sub
 
     <Test>

@@ -203,8 +203,8 @@ Public Class QSTREG10Tests
         Dim strKOPIE As String = Path.Combine(strDIR, "GEOEFFNET.PDF")
         Environment.SetEnvironmentVariable("BROWSER", "cp %s " & strKOPIE) ' xdg-open gibt die Datei ohne Desktop an $BROWSER
         frm.Button1.PerformClick()
-        Assert.That(Warten(Function() File.Exists(strKOPIE), 10), "xdg-open nicht aufgerufen")
-        Assert.That(File.ReadAllBytes(strKOPIE), [Is].EqualTo(File.ReadAllBytes(Path.Combine(Application.StartupPath, "LIZENZ.PDF"))))
+        Dim bytPDF() As Byte = File.ReadAllBytes(Path.Combine(Application.StartupPath, "LIZENZ.PDF"))
+        Assert.That(Warten(Function() File.Exists(strKOPIE) AndAlso File.ReadAllBytes(strKOPIE).SequenceEqual(bytPDF), 10), "LIZENZ.PDF nicht über xdg-open geöffnet")
     End Sub
 
     <Test>
